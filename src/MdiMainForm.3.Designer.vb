@@ -1,0 +1,56 @@
+Partial Class MdiMainForm
+    Inherits ESH.Tools.Form
+
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_Email_Recive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_Email_Send As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_Email_Reciv_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_Email_Send_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents دبیرخانهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Send As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Send_E As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_AN_Recive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Recive_E As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents پزشکانToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Mt_S_Hesab As ToolStripMenuItem
+    Friend WithEvents Mt_S_Sandogh As ToolStripMenuItem
+    Friend WithEvents Mt_S_Shobe As ToolStripMenuItem
+    Friend WithEvents تعاریفToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents Mt_K_Khayer_Edit As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents کمکهاینقدیToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents کمکهایغیرنقدیToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents تخلیهصندوقهاToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents گزارشاتToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents Show_Panel_Report As Button
+    Friend WithEvents Report_Panel As Panel
+    Friend WithEvents CMS_Report As ContextMenuStrip
+    Friend WithEvents TS_SR_Del As ToolStripMenuItem
+    Friend WithEvents TS_SR_Edit As ToolStripMenuItem
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents ToolStripStatusLabel2 As ToolStripDropDownButton
+    Friend WithEvents TL_Short_New As ToolStripMenuItem
+    Friend WithEvents TL_Short_Save As ToolStripMenuItem
+    Friend WithEvents TL_Short_Edit As ToolStripMenuItem
+    Friend WithEvents Mt_ST_Update As ToolStripMenuItem
+    Friend WithEvents Mt_K_Report As ToolStripMenuItem
+    Friend WithEvents MT_K_Naghd As ToolStripMenuItem
+    Friend WithEvents MT_K_Naghd_Edit As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents Mt_K_Khayer As ToolStripMenuItem
+    Friend WithEvents MT_S_Takhlie As ToolStripMenuItem
+    Friend WithEvents MT_S_Takhlie_Edit As ToolStripMenuItem
+    Friend WithEvents Mt_S_Tahsildar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents انجامخدماتبرایخیرینToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_K_Khadamat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,50 @@
+Partial Class MdiMainForm
+    Inherits ESH.Tools.Form
+
+    Friend WithEvents Mt_M_Darkhast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_M_Darkhast_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_M_Mosavabe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_M_Mosavabe_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents کاربرانToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_ST_U_Tarif As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_ST_U_Setting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_ST_U_Report As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents گزارشاتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_M_Reprot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_K_Zebh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_K_Zebh_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MT_K_Ghabz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_K_Vosol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MT_S_Sodor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_S_Report As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_Report_K_Aytam As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_AN_Tamas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Tamas_E As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator41 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_AN_Note As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Note_E As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator42 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MT_K_Tahod_M As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_K_Tahod_M_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_S_Bank As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GR_Other As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdRefresh As System.Windows.Forms.Button
+    Friend WithEvents cmdPrint As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents DGW_Other As System.Windows.Forms.DataGridView
+    Friend WithEvents GR_Note As System.Windows.Forms.GroupBox
+    Friend WithEvents DGW_Note As System.Windows.Forms.DataGridView
+    Friend WithEvents GR_Erja As System.Windows.Forms.GroupBox
+    Friend WithEvents DGW_Erja As System.Windows.Forms.DataGridView
+    Friend WithEvents Show_Panel As System.Windows.Forms.Button
+    Friend WithEvents Z_Date1 As ESH.Tools.Z_Date
+End Class

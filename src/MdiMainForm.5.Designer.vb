@@ -1,0 +1,52 @@
+Partial Class MdiMainForm
+    Inherits ESH.Tools.Form
+
+    Friend WithEvents Time_Event As System.Windows.Forms.Timer
+    Friend WithEvents Tim_Panel As System.Windows.Forms.Timer
+    Friend WithEvents Tim_SMA As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripSeparator43 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents مدیریتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TL_SMA_Short_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TL_SMA_Short_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TL_SMA_Short_Reset As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tsl_Tavalod_KH As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Tsl_Tavalod_MA As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Z_Chart1 As Renbeno.Z_Chart
+    Friend WithEvents Time_First_Load As System.Windows.Forms.Timer
+    Friend WithEvents MT_S_Vosol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents S_SEND_Khayer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_K_Sanad As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_K_Faktor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents حقوقومستمریToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_HG_Sodor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_HG_Avamel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_HG_Avamel_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator44 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_HG_Kasr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator45 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_HG_Kasr_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_HG_Zakhire As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_HG_Zakhire_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_HG_Vosol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator46 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_M_Tahghigh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_M_Tahghigh_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator47 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_M_Tahsili As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_M_Tahsili_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_S_ADD_Convert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CallLine1 As ESH.VOIP.CallLine
+    Friend WithEvents وامقرضالحسنهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_MV_Vam As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_MV_Vam_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator48 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator49 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_M_Sabad As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_M_Sabad_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator50 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_M_Havale_Groh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator51 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MT_K_Barcode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents قبوضچاپیToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_KD_Daste As System.Windows.Forms.ToolStripMenuItem
+End Class
