@@ -24,7 +24,7 @@ Partial Class Frm_AN_Copy_Dtl
         Me.ToltHelp = New System.Windows.Forms.ToolTip(Me.components)
         Me.CmdSave = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.Z_Users = New ESH.Tools.Z_SH()
+        Me.Z_Users = New Z_SH()
         Me.txtAdd = New ESH.Tools.Textbox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GroupBox1.SuspendLayout()
@@ -88,7 +88,7 @@ Partial Class Frm_AN_Copy_Dtl
         Me.Z_Users.Name_Code = "Code_TC"
         Me.Z_Users.Name_Name = "Name_TC"
         Me.Z_Users.Name_Table = "T_Contact"
-        Me.Z_Users.Noe_Form = ESH.Tools.Z_SH.Noe_SMA.AN_Contact
+        Me.Z_Users.Noe_Form = Z_SH.Noe_SMA.AN_Contact
         Me.Z_Users.NoeCode = 0
         Me.Z_Users.Size = New System.Drawing.Size(656, 36)
         Me.Z_Users.SQL = Nothing
@@ -137,7 +137,7 @@ Partial Class Frm_AN_Copy_Dtl
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents CmdExit As System.Windows.Forms.Button
     Friend WithEvents CmdSave As System.Windows.Forms.Button
-    Friend WithEvents Z_Users As ESH.Tools.Z_SH
+    Friend WithEvents Z_Users As Z_SH
     Friend WithEvents txtAdd As ESH.Tools.Textbox
     Friend WithEvents Label1 As System.Windows.Forms.Label
 End Class

@@ -17,7 +17,7 @@ Public Class Frm_AN_Copy_Dtl
         Select Case IS_User
             Case True
                 Z_Users.Caption = "پرسنل :"
-                Z_Users.Noe_Form = ESH.Tools.Z_SH.Noe_SMA.User_Setting
+                Z_Users.Noe_Form = Z_SH.Noe_SMA.User_Setting
             Case False
 
         End Select

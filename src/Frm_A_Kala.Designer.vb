@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Frm_A_Kala
-    Inherits RALVELIN.Tools.Form
+    Inherits ESH.Tools.Form
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -27,11 +27,11 @@ Partial Class Frm_A_Kala
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.GRP = New System.Windows.Forms.GroupBox
         Me.TRV = New System.Windows.Forms.TreeView
-        Me.MSH = New RALVELIN.Tools.RALVELINDataGridView
-        Me.CheckBox1 = New RALVELIN.Tools.Checkbox
+        Me.MSH = New ESH.Tools.ESHDataGridView
+        Me.CheckBox1 = New ESH.Tools.Checkbox
         Me.cmdFind = New System.Windows.Forms.Button
         Me.Label2 = New System.Windows.Forms.Label
-        Me.txtFind = New RALVELIN.Tools.Textbox
+        Me.txtFind = New ESH.Tools.Textbox
         Me.CmdEdit = New System.Windows.Forms.Button
         Me.CmdNew = New System.Windows.Forms.Button
         Me.cmdDelete = New System.Windows.Forms.Button
@@ -167,7 +167,7 @@ Partial Class Frm_A_Kala
         Me.txtFind.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txtFind.IS_NextFocus = False
-        Me.txtFind.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.Ingore
+        Me.txtFind.IS_Number = ESH.Tools.Textbox.Noe_Text.Ingore
         Me.txtFind.IS_Validate = False
         Me.txtFind.Location = New System.Drawing.Point(794, 36)
         Me.txtFind.MaxLength = 150
@@ -241,11 +241,11 @@ Partial Class Frm_A_Kala
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents GRP As System.Windows.Forms.GroupBox
     Friend WithEvents TRV As System.Windows.Forms.TreeView
-    Friend WithEvents MSH As RALVELIN.Tools.RALVELINDataGridView
-    Friend WithEvents CheckBox1 As RALVELIN.Tools.Checkbox
+    Friend WithEvents MSH As ESH.Tools.ESHDataGridView
+    Friend WithEvents CheckBox1 As ESH.Tools.Checkbox
     Friend WithEvents cmdFind As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents txtFind As RALVELIN.Tools.Textbox
+    Friend WithEvents txtFind As ESH.Tools.Textbox
     Friend WithEvents CmdEdit As System.Windows.Forms.Button
     Friend WithEvents CmdNew As System.Windows.Forms.Button
     Friend WithEvents cmdDelete As System.Windows.Forms.Button

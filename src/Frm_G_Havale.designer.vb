@@ -20,7 +20,7 @@ Partial Class Frm_G_Havale
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim Cls_Custome1 As ESH.Public.Cls_Custome = New ESH.Public.Cls_Custome()
+        Dim Cls_Custome1 As Cls_Custome = New Cls_Custome()
         Me.ToltHelp = New System.Windows.Forms.ToolTip(Me.components)
         Me.CmdExit = New System.Windows.Forms.Button()
         Me.Cmd_Chart = New System.Windows.Forms.Button()

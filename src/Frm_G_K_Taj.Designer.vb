@@ -69,7 +69,7 @@ Partial Class Frm_G_K_Taj
         Me.CHB_ADD = New ESH.Tools.Checkbox()
         Me.txt_Ehda = New ESH.Tools.Textbox()
         Me.CHB_Ehda = New ESH.Tools.Checkbox()
-        Me.Z_Marhom = New ESH.Tools.Z_Select()
+        Me.Z_Marhom = New Z_Select()
         Me.CHB_Marhom = New ESH.Tools.Checkbox()
         Me.Z_Date5 = New Renbeno.Z_Date()
         Me.Z_Date6 = New Renbeno.Z_Date()
@@ -1020,7 +1020,7 @@ Partial Class Frm_G_K_Taj
     Friend WithEvents Z_Hesab1 As Renbeno.Z_SH
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents Z_Costume1 As Renbeno.Z_Costume
-    Friend WithEvents Z_Marhom As ESH.Tools.Z_Select
+    Friend WithEvents Z_Marhom As Z_Select
     Friend WithEvents txt_Ehda As ESH.Tools.Textbox
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents Z_List_Sefaresh As Renbeno.Z_Select_Report

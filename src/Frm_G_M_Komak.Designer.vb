@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Frm_G_M_Komak
-    Inherits RALVELIN.Tools.Form
+    Inherits ESH.Tools.Form
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -27,26 +27,26 @@ Partial Class Frm_G_M_Komak
         Me.cmdSMS = New System.Windows.Forms.Button()
         Me.Cmd_Chart = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.CHB_Contact = New RALVELIN.Tools.Checkbox()
-        Me.CHB_Date = New RALVELIN.Tools.Checkbox()
+        Me.CHB_Contact = New ESH.Tools.Checkbox()
+        Me.CHB_Date = New ESH.Tools.Checkbox()
         Me.lblAz1 = New System.Windows.Forms.Label()
         Me.lblAz3 = New System.Windows.Forms.Label()
         Me.lblTa3 = New System.Windows.Forms.Label()
         Me.lblTa1 = New System.Windows.Forms.Label()
-        Me.CHB_Noe = New RALVELIN.Tools.Checkbox()
-        Me.COM_Noe = New RALVELIN.Tools.ComboBox()
+        Me.CHB_Noe = New ESH.Tools.Checkbox()
+        Me.COM_Noe = New ESH.Tools.ComboBox()
         Me.lblTa_KH = New System.Windows.Forms.Label()
-        Me.CHB_Mojavez = New RALVELIN.Tools.Checkbox()
+        Me.CHB_Mojavez = New ESH.Tools.Checkbox()
         Me.lblAz_KH = New System.Windows.Forms.Label()
         Me.Z_Date2 = New Renbeno.Z_Date()
         Me.Z_Date1 = New Renbeno.Z_Date()
-        Me.Z_Price_1 = New RALVELIN.Tools.Z_Price()
-        Me.Z_Price_2 = New RALVELIN.Tools.Z_Price()
-        Me.txtCode1 = New RALVELIN.Tools.Textbox()
-        Me.txtCode2 = New RALVELIN.Tools.Textbox()
+        Me.Z_Price_1 = New ESH.Tools.Z_Price()
+        Me.Z_Price_2 = New ESH.Tools.Z_Price()
+        Me.txtCode1 = New ESH.Tools.Textbox()
+        Me.txtCode2 = New ESH.Tools.Textbox()
         Me.Z_Hesab1 = New Renbeno.Z_SH()
         Me.lblHesab_Ta = New System.Windows.Forms.Label()
-        Me.CHB_Hesab = New RALVELIN.Tools.Checkbox()
+        Me.CHB_Hesab = New ESH.Tools.Checkbox()
         Me.lblHesab_AZ = New System.Windows.Forms.Label()
         Me.Z_Hesab2 = New Renbeno.Z_SH()
         Me.GroupBox1.SuspendLayout()
@@ -344,7 +344,7 @@ Partial Class Frm_G_M_Komak
         Me.txtCode1.Enabled = False
         Me.txtCode1.IS_NextFocus = True
         Me.txtCode1.IS_No_Clear = False
-        Me.txtCode1.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.Int
+        Me.txtCode1.IS_Number = ESH.Tools.Textbox.Noe_Text.Int
         Me.txtCode1.IS_Validate = True
         Me.txtCode1.Location = New System.Drawing.Point(214, 23)
         Me.txtCode1.MaxLength = 6
@@ -358,7 +358,7 @@ Partial Class Frm_G_M_Komak
         Me.txtCode2.Enabled = False
         Me.txtCode2.IS_NextFocus = True
         Me.txtCode2.IS_No_Clear = False
-        Me.txtCode2.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.Int
+        Me.txtCode2.IS_Number = ESH.Tools.Textbox.Noe_Text.Int
         Me.txtCode2.IS_Validate = True
         Me.txtCode2.Location = New System.Drawing.Point(12, 23)
         Me.txtCode2.MaxLength = 6
@@ -490,29 +490,29 @@ Partial Class Frm_G_M_Komak
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents CmdExit As System.Windows.Forms.Button
     Friend WithEvents CmdReport As System.Windows.Forms.Button
-    Friend WithEvents CHB_Contact As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Contact As ESH.Tools.Checkbox
     Friend WithEvents Z_Date1 As Z_Date
     Friend WithEvents Z_Date2 As Z_Date
-    Friend WithEvents CHB_Date As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Date As ESH.Tools.Checkbox
     Friend WithEvents lblAz1 As System.Windows.Forms.Label
     Friend WithEvents lblAz3 As System.Windows.Forms.Label
     Friend WithEvents lblTa3 As System.Windows.Forms.Label
     Friend WithEvents lblTa1 As System.Windows.Forms.Label
-    Friend WithEvents CHB_Noe As RALVELIN.Tools.Checkbox
-    Friend WithEvents COM_Noe As RALVELIN.Tools.ComboBox
+    Friend WithEvents CHB_Noe As ESH.Tools.Checkbox
+    Friend WithEvents COM_Noe As ESH.Tools.ComboBox
     Friend WithEvents lblTa_KH As System.Windows.Forms.Label
-    Friend WithEvents CHB_Mojavez As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Mojavez As ESH.Tools.Checkbox
     Friend WithEvents lblAz_KH As System.Windows.Forms.Label
     Friend WithEvents cmdEmail As System.Windows.Forms.Button
     Friend WithEvents cmdSMS As System.Windows.Forms.Button
     Friend WithEvents Cmd_Chart As System.Windows.Forms.Button
-    Friend WithEvents Z_Price_1 As RALVELIN.Tools.Z_Price
-    Friend WithEvents Z_Price_2 As RALVELIN.Tools.Z_Price
-    Friend WithEvents txtCode1 As RALVELIN.Tools.Textbox
-    Friend WithEvents txtCode2 As RALVELIN.Tools.Textbox
+    Friend WithEvents Z_Price_1 As ESH.Tools.Z_Price
+    Friend WithEvents Z_Price_2 As ESH.Tools.Z_Price
+    Friend WithEvents txtCode1 As ESH.Tools.Textbox
+    Friend WithEvents txtCode2 As ESH.Tools.Textbox
     Friend WithEvents Z_Hesab1 As Z_SH
     Friend WithEvents lblHesab_Ta As Label
-    Friend WithEvents CHB_Hesab As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Hesab As ESH.Tools.Checkbox
     Friend WithEvents lblHesab_AZ As Label
     Friend WithEvents Z_Hesab2 As Z_SH
 End Class

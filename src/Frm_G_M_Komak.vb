@@ -1,4 +1,4 @@
-Imports RALVELIN.Tools
+Imports ESH.Tools
 
 Public Class Frm_G_M_Komak
 

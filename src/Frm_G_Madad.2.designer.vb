@@ -1,63 +1,63 @@
 Partial Class Frm_G_Madad
-    Inherits RALVELIN.Tools.Form
+    Inherits ESH.Tools.Form
 
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents CmdExit As System.Windows.Forms.Button
     Friend WithEvents CmdReport As System.Windows.Forms.Button
-    Friend WithEvents CHB_Madad As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_Elat As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_Masir As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_Vaziat As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_Maskan As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Madad As ESH.Tools.Checkbox
+    Friend WithEvents CHB_Elat As ESH.Tools.Checkbox
+    Friend WithEvents CHB_Masir As ESH.Tools.Checkbox
+    Friend WithEvents CHB_Vaziat As ESH.Tools.Checkbox
+    Friend WithEvents CHB_Maskan As ESH.Tools.Checkbox
     Friend WithEvents CmdReport_Komak As System.Windows.Forms.Button
     Friend WithEvents Cmd_Chart_M As System.Windows.Forms.Button
     Friend WithEvents CmdReport_Ghabz As System.Windows.Forms.Button
-    Friend WithEvents txtDore1 As RALVELIN.Tools.Textbox
-    Friend WithEvents txtDore2 As RALVELIN.Tools.Textbox
+    Friend WithEvents txtDore1 As ESH.Tools.Textbox
+    Friend WithEvents txtDore2 As ESH.Tools.Textbox
     Friend WithEvents Z_Date_Az_D1 As Z_Date
     Friend WithEvents Z_Date_Az_D2 As Z_Date
     Friend WithEvents Z_Date_Ta_D1 As Z_Date
     Friend WithEvents Z_Date_Ta_D2 As Z_Date
     Friend WithEvents Z_Madad As Z_SH
     Friend WithEvents lblaz_D3 As System.Windows.Forms.Label
-    Friend WithEvents CHB_Price_AZ_1 As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_D2 As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Price_AZ_1 As ESH.Tools.Checkbox
+    Friend WithEvents CHB_D2 As ESH.Tools.Checkbox
     Friend WithEvents lblaz_D2 As System.Windows.Forms.Label
-    Friend WithEvents CHB_D1 As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_D1 As ESH.Tools.Checkbox
     Friend WithEvents lblaz_D1 As System.Windows.Forms.Label
     Friend WithEvents lblta_D3 As System.Windows.Forms.Label
     Friend WithEvents lblta_D2 As System.Windows.Forms.Label
     Friend WithEvents lblta_D1 As System.Windows.Forms.Label
-    Friend WithEvents CMB_BGN As RALVELIN.Tools.ComboBox
-    Friend WithEvents CHB_C_BGN As RALVELIN.Tools.Checkbox
+    Friend WithEvents CMB_BGN As ESH.Tools.ComboBox
+    Friend WithEvents CHB_C_BGN As ESH.Tools.Checkbox
     Friend WithEvents CmdReport_Naghd As System.Windows.Forms.Button
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
-    Friend WithEvents CHB_ADD As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_Khadamat As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_Poshesh As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_Sahm_M As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_ADD As ESH.Tools.Checkbox
+    Friend WithEvents CHB_Khadamat As ESH.Tools.Checkbox
+    Friend WithEvents CHB_Poshesh As ESH.Tools.Checkbox
+    Friend WithEvents CHB_Sahm_M As ESH.Tools.Checkbox
     Friend WithEvents lblTa_Radif As System.Windows.Forms.Label
     Friend WithEvents lblaz_Radif As System.Windows.Forms.Label
-    Friend WithEvents CHB_Dore As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Dore As ESH.Tools.Checkbox
     Friend WithEvents Z_List_Elat As Z_Select_Report
-    Friend WithEvents Z_PriceAZ_3 As RALVELIN.Tools.Z_Price
+    Friend WithEvents Z_PriceAZ_3 As ESH.Tools.Z_Price
     Friend WithEvents Z_List_Masir As Z_Select_Report
     Friend WithEvents Z_List_Khadamat As Z_Select_Report
     Friend WithEvents Z_List_Poshesh As Z_Select_Report
     Friend WithEvents Z_List_Sahm_M As Z_Select_Report
     Friend WithEvents lblta_D4 As System.Windows.Forms.Label
     Friend WithEvents lblaz_D4 As System.Windows.Forms.Label
-    Friend WithEvents CHB_Price_AZ_2 As RALVELIN.Tools.Checkbox
-    Friend WithEvents Z_PriceTa_3 As RALVELIN.Tools.Z_Price
+    Friend WithEvents CHB_Price_AZ_2 As ESH.Tools.Checkbox
+    Friend WithEvents Z_PriceTa_3 As ESH.Tools.Z_Price
     Friend WithEvents lblTa_Price As System.Windows.Forms.Label
     Friend WithEvents lblaz_Price As System.Windows.Forms.Label
-    Friend WithEvents CHB_Price_AZ_3 As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Price_AZ_3 As ESH.Tools.Checkbox
     Friend WithEvents lblTa_KM As System.Windows.Forms.Label
     Friend WithEvents lblaz_KM As System.Windows.Forms.Label
-    Friend WithEvents CHB_Aele As RALVELIN.Tools.Checkbox
-    Friend WithEvents txtAele1 As RALVELIN.Tools.Textbox
-    Friend WithEvents txtAele2 As RALVELIN.Tools.Textbox
+    Friend WithEvents CHB_Aele As ESH.Tools.Checkbox
+    Friend WithEvents txtAele1 As ESH.Tools.Textbox
+    Friend WithEvents txtAele2 As ESH.Tools.Textbox
 End Class

@@ -1,67 +1,67 @@
 Partial Class Frm_G_Pardakht
-    Inherits RALVELIN.Tools.Form
+    Inherits ESH.Tools.Form
 
     Friend WithEvents ToltHelp As System.Windows.Forms.ToolTip
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents CmdExit As System.Windows.Forms.Button
     Friend WithEvents CmdReport As System.Windows.Forms.Button
-    Friend WithEvents CHB_Noe As RALVELIN.Tools.Checkbox
-    Friend WithEvents COM_Noe As RALVELIN.Tools.ComboBox
+    Friend WithEvents CHB_Noe As ESH.Tools.Checkbox
+    Friend WithEvents COM_Noe As ESH.Tools.ComboBox
     Friend WithEvents Cmd_Chart As System.Windows.Forms.Button
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents Z_Sandogh1 As Renbeno.Z_SH
-    Friend WithEvents Z_Price_Check2 As RALVELIN.Tools.Z_Price
-    Friend WithEvents txtFish1 As RALVELIN.Tools.Textbox
+    Friend WithEvents Z_Price_Check2 As ESH.Tools.Z_Price
+    Friend WithEvents txtFish1 As ESH.Tools.Textbox
     Friend WithEvents Z_Date3 As Renbeno.Z_Date
     Friend WithEvents Z_Date4 As Renbeno.Z_Date
     Friend WithEvents lblaz_D2 As System.Windows.Forms.Label
     Friend WithEvents lblTa_D2 As System.Windows.Forms.Label
-    Friend WithEvents Z_Price_Check1 As RALVELIN.Tools.Z_Price
-    Friend WithEvents txtFish2 As RALVELIN.Tools.Textbox
-    Friend WithEvents CHB_Price_Check As RALVELIN.Tools.Checkbox
+    Friend WithEvents Z_Price_Check1 As ESH.Tools.Z_Price
+    Friend WithEvents txtFish2 As ESH.Tools.Textbox
+    Friend WithEvents CHB_Price_Check As ESH.Tools.Checkbox
     Friend WithEvents lblaz_Price_Check As System.Windows.Forms.Label
     Friend WithEvents lblTa_Price_Check As System.Windows.Forms.Label
-    Friend WithEvents CHB_Fish As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Fish As ESH.Tools.Checkbox
     Friend WithEvents lblaz_Fish As System.Windows.Forms.Label
     Friend WithEvents lblTa_Fish As System.Windows.Forms.Label
-    Friend WithEvents CHB_Sandogh As RALVELIN.Tools.Checkbox
-    Friend WithEvents txt_Matn_BGN As RALVELIN.Tools.Textbox
-    Friend WithEvents CHB_Matn As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Sandogh As ESH.Tools.Checkbox
+    Friend WithEvents txt_Matn_BGN As ESH.Tools.Textbox
+    Friend WithEvents CHB_Matn As ESH.Tools.Checkbox
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
-    Friend WithEvents txt_Ghabz1 As RALVELIN.Tools.Textbox
-    Friend WithEvents txt_Ghabz2 As RALVELIN.Tools.Textbox
-    Friend WithEvents CHB_Ghabz As RALVELIN.Tools.Checkbox
+    Friend WithEvents txt_Ghabz1 As ESH.Tools.Textbox
+    Friend WithEvents txt_Ghabz2 As ESH.Tools.Textbox
+    Friend WithEvents CHB_Ghabz As ESH.Tools.Checkbox
     Friend WithEvents lblAz4 As System.Windows.Forms.Label
     Friend WithEvents lblTa4 As System.Windows.Forms.Label
-    Friend WithEvents CHB_Pardakh_CH As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_Contact As RALVELIN.Tools.Checkbox
-    Friend WithEvents CHB_Tahsildar As RALVELIN.Tools.Checkbox
-    Friend WithEvents txtCode1 As RALVELIN.Tools.Textbox
+    Friend WithEvents CHB_Pardakh_CH As ESH.Tools.Checkbox
+    Friend WithEvents CHB_Contact As ESH.Tools.Checkbox
+    Friend WithEvents CHB_Tahsildar As ESH.Tools.Checkbox
+    Friend WithEvents txtCode1 As ESH.Tools.Textbox
     Friend WithEvents lblAz1 As System.Windows.Forms.Label
-    Friend WithEvents CHB_Code As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Code As ESH.Tools.Checkbox
     Friend WithEvents Z_Contact As Renbeno.Z_SH
     Friend WithEvents Z_Date1 As Renbeno.Z_Date
     Friend WithEvents Z_Tahsildar As Renbeno.Z_SH
     Friend WithEvents Z_Date2 As Renbeno.Z_Date
-    Friend WithEvents CHB_Date As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Date As ESH.Tools.Checkbox
     Friend WithEvents lblAz3 As System.Windows.Forms.Label
     Friend WithEvents lblTa1 As System.Windows.Forms.Label
-    Friend WithEvents CHB_Sarfasl As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Sarfasl As ESH.Tools.Checkbox
     Friend WithEvents lblTa3 As System.Windows.Forms.Label
     Friend WithEvents lblAz_Price As System.Windows.Forms.Label
     Friend WithEvents Z_Sarfasl As Renbeno.Z_SH
-    Friend WithEvents CHB_Price As RALVELIN.Tools.Checkbox
-    Friend WithEvents txtCode2 As RALVELIN.Tools.Textbox
+    Friend WithEvents CHB_Price As ESH.Tools.Checkbox
+    Friend WithEvents txtCode2 As ESH.Tools.Textbox
     Friend WithEvents lblTa_Price As System.Windows.Forms.Label
-    Friend WithEvents Z_Price_1 As RALVELIN.Tools.Z_Price
-    Friend WithEvents Z_Price_2 As RALVELIN.Tools.Z_Price
+    Friend WithEvents Z_Price_1 As ESH.Tools.Z_Price
+    Friend WithEvents Z_Price_2 As ESH.Tools.Z_Price
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents Z_Costume1 As Renbeno.Z_Costume
-    Friend WithEvents CHB_Bank As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Bank As ESH.Tools.Checkbox
     Friend WithEvents Z_Bank1 As Renbeno.Z_SH
-    Friend WithEvents CHB_Date2 As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Date2 As ESH.Tools.Checkbox
     Friend WithEvents Z_Pardakht_CH As Renbeno.Z_SH
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents CHB_Bank_Bes As RALVELIN.Tools.Checkbox
+    Friend WithEvents CHB_Bank_Bes As ESH.Tools.Checkbox
 End Class

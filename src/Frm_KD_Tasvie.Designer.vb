@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Frm_KD_Tasvie
-  Inherits RALVELIN.Tools.Form
+  Inherits ESH.Tools.Form
 
   'Form overrides dispose to clean up the component list.
   <System.Diagnostics.DebuggerNonUserCode()> _
@@ -27,15 +27,15 @@ Partial Class Frm_KD_Tasvie
     Me.GroupBox1 = New System.Windows.Forms.GroupBox()
     Me.Z_User_Combo1 = New Renbeno.Z_User_Combo()
     Me.Label10 = New System.Windows.Forms.Label()
-    Me.txtMatn = New RALVELIN.Tools.Textbox()
+    Me.txtMatn = New ESH.Tools.Textbox()
     Me.Z_Date1 = New Renbeno.Z_Date()
     Me.GroupBox2 = New System.Windows.Forms.GroupBox()
     Me.Z_Tahsildar = New Renbeno.Z_SH()
     Me.Label3 = New System.Windows.Forms.Label()
-    Me.txt_Code = New RALVELIN.Tools.Textbox()
+    Me.txt_Code = New ESH.Tools.Textbox()
     Me.Z_Date2 = New Renbeno.Z_Date()
     Me.Label1 = New System.Windows.Forms.Label()
-    Me.Z_Price = New RALVELIN.Tools.Z_Price()
+    Me.Z_Price = New ESH.Tools.Z_Price()
     Me.Label4 = New System.Windows.Forms.Label()
     Me.Label5 = New System.Windows.Forms.Label()
     Me.GroupBox1.SuspendLayout()
@@ -125,7 +125,7 @@ Partial Class Frm_KD_Tasvie
     Me.txtMatn.BackColor = System.Drawing.Color.White
     Me.txtMatn.IS_NextFocus = True
     Me.txtMatn.IS_No_Clear = False
-    Me.txtMatn.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.T_Text
+    Me.txtMatn.IS_Number = ESH.Tools.Textbox.Noe_Text.T_Text
     Me.txtMatn.IS_Validate = False
     Me.txtMatn.Location = New System.Drawing.Point(12, 261)
     Me.txtMatn.MaxLength = 200
@@ -195,7 +195,7 @@ Partial Class Frm_KD_Tasvie
     Me.txt_Code.Enabled = False
     Me.txt_Code.IS_NextFocus = True
     Me.txt_Code.IS_No_Clear = False
-    Me.txt_Code.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.T_Number
+    Me.txt_Code.IS_Number = ESH.Tools.Textbox.Noe_Text.T_Number
     Me.txt_Code.IS_Validate = False
     Me.txt_Code.Location = New System.Drawing.Point(429, 32)
     Me.txt_Code.MaxLength = 9
@@ -291,16 +291,16 @@ Partial Class Frm_KD_Tasvie
   Friend WithEvents CmdExit As System.Windows.Forms.Button
   Friend WithEvents CmdSave As System.Windows.Forms.Button
   Friend WithEvents Label10 As System.Windows.Forms.Label
-  Friend WithEvents txtMatn As RALVELIN.Tools.Textbox
+  Friend WithEvents txtMatn As ESH.Tools.Textbox
   Friend WithEvents Z_Date1 As Renbeno.Z_Date
   Friend WithEvents Z_User_Combo1 As Renbeno.Z_User_Combo
   Friend WithEvents Z_Tahsildar As Renbeno.Z_SH
   Friend WithEvents Label3 As System.Windows.Forms.Label
-  Friend WithEvents txt_Code As RALVELIN.Tools.Textbox
+  Friend WithEvents txt_Code As ESH.Tools.Textbox
   Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
   Friend WithEvents Z_Date2 As Renbeno.Z_Date
   Friend WithEvents Label1 As System.Windows.Forms.Label
-  Friend WithEvents Z_Price As RALVELIN.Tools.Z_Price
+  Friend WithEvents Z_Price As ESH.Tools.Z_Price
   Friend WithEvents Label4 As System.Windows.Forms.Label
   Friend WithEvents Label5 As System.Windows.Forms.Label
 End Class

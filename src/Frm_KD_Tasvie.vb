@@ -65,7 +65,7 @@ Public Class Frm_KD_Tasvie
     S = "UPDATE KD_Ghabz SET Date_KD_Tasvie=@Date_KD_Tasvie,Matn_KD_Tasvie=@Matn_KD_Tasvie,Price_KD_Ghabz=@Price_KD_Ghabz,BGN=@BGN,Code_User=@Code_User,Date_Update=Getdate(),Save_Setting=@Save_Setting "
     S &= "WHERE Code_KD_Ghabz = @STID "
 
-    Dim P As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
+    Dim P As New ESH.Data.Databank.ESH_ParametrCollection
     P.Add("@STID", SqlDbType.Int, Code_KD_Ghabz, False, 0)
     P.Add("@Date_KD_Tasvie", SqlDbType.VarChar, Z_Date1.Text, False, 0)
     P.Add("@Matn_KD_Tasvie", SqlDbType.VarChar, txtMatn.Text, False, 0)

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Frm_K_G_Ghabz
-    Inherits RALVELIN.Tools.Form
+    Inherits ESH.Tools.Form
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -26,14 +26,14 @@ Partial Class Frm_K_G_Ghabz
         Me.CmdSave = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label10 = New System.Windows.Forms.Label()
-        Me.txtMatn = New RALVELIN.Tools.Textbox()
+        Me.txtMatn = New ESH.Tools.Textbox()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.txt_Sanad = New RALVELIN.Tools.Textbox()
+        Me.txt_Sanad = New ESH.Tools.Textbox()
         Me.Z_Date1 = New Renbeno.Z_Date()
         Me.Z_Tahsildar = New Renbeno.Z_SH()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.Z_Price1 = New RALVELIN.Tools.Z_Price()
+        Me.Z_Price1 = New ESH.Tools.Z_Price()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Z_Khayer = New Renbeno.Z_SH()
         Me.Z_Hesab = New Renbeno.Z_SH()
@@ -111,7 +111,7 @@ Partial Class Frm_K_G_Ghabz
         '
         Me.txtMatn.IS_NextFocus = True
         Me.txtMatn.IS_No_Clear = False
-        Me.txtMatn.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.Text
+        Me.txtMatn.IS_Number = ESH.Tools.Textbox.Noe_Text.Text
         Me.txtMatn.IS_Validate = False
         Me.txtMatn.Location = New System.Drawing.Point(12, 152)
         Me.txtMatn.MaxLength = 100
@@ -146,7 +146,7 @@ Partial Class Frm_K_G_Ghabz
         '
         Me.txt_Sanad.IS_NextFocus = True
         Me.txt_Sanad.IS_No_Clear = False
-        Me.txt_Sanad.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.Code
+        Me.txt_Sanad.IS_Number = ESH.Tools.Textbox.Noe_Text.Code
         Me.txt_Sanad.IS_Validate = False
         Me.txt_Sanad.Location = New System.Drawing.Point(6, 23)
         Me.txt_Sanad.MaxLength = 8
@@ -288,15 +288,15 @@ Partial Class Frm_K_G_Ghabz
     Friend WithEvents CmdExit As System.Windows.Forms.Button
     Friend WithEvents CmdSave As System.Windows.Forms.Button
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents txtMatn As RALVELIN.Tools.Textbox
+    Friend WithEvents txtMatn As ESH.Tools.Textbox
     Friend WithEvents Z_Date1 As Renbeno.Z_Date
     Friend WithEvents Z_Tahsildar As Renbeno.Z_SH
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Z_Price1 As RALVELIN.Tools.Z_Price
+    Friend WithEvents Z_Price1 As ESH.Tools.Z_Price
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Z_Khayer As Renbeno.Z_SH
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents txt_Sanad As RALVELIN.Tools.Textbox
+    Friend WithEvents txt_Sanad As ESH.Tools.Textbox
     Friend WithEvents Z_Hesab As Renbeno.Z_SH
 End Class

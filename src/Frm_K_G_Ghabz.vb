@@ -1,4 +1,4 @@
-Imports RALVELIN.Tools
+Imports ESH.Tools
 Public Class Frm_K_G_Ghabz
     Private Code_Ghabz As Long
 
@@ -51,7 +51,7 @@ Public Class Frm_K_G_Ghabz
         SQL_Str &= " Update K_Ghabz Set Code_KT=@Code_KT,Price=@Price,Date_K_Ghabz=@Date_K_Ghabz,Babat=@Babat,Date_Update=Getdate(),Save_Setting=@Save_Setting,Code_Sanad=@Code_Sanad,Code_HS=@Code_HS " & _
                  " Where Code_K_Ghabz = " & Me.Code_Ghabz
 
-        Dim Parameter As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
+        Dim Parameter As New ESH.Data.Databank.ESH_ParametrCollection
 
         Parameter.Add("@Code_KT", SqlDbType.BigInt, Z_Tahsildar.ID, False, 0)
         Parameter.Add("@Date_K_Ghabz", SqlDbType.VarChar, Z_Date1.Text, False, 0)

@@ -272,7 +272,7 @@ Partial Class Frm_K_Other
         Me.Z_Hesab.Name_Code = "Code_HS"
         Me.Z_Hesab.Name_Name = "Name_HS"
         Me.Z_Hesab.Name_Table = "S_Hesab"
-        Me.Z_Hesab.Noe_Form = ESH.Tools.Z_SH.Noe_SMA.S_Hesab
+        Me.Z_Hesab.Noe_Form = Z_SH.Noe_SMA.S_Hesab
         Me.Z_Hesab.NoeCode = 0
         Me.Z_Hesab.Size = New System.Drawing.Size(448, 36)
         Me.Z_Hesab.SQL = "AND BGN = 1 AND Noe_HS =1"
@@ -319,7 +319,7 @@ Partial Class Frm_K_Other
         Me.Z_Khayer.Name_Code = "Code_KH"
         Me.Z_Khayer.Name_Name = "Name_KH + ' ' + Fame_KH"
         Me.Z_Khayer.Name_Table = "K_Khayer"
-        Me.Z_Khayer.Noe_Form = ESH.Tools.Z_SH.Noe_SMA.K_Khayer
+        Me.Z_Khayer.Noe_Form = Z_SH.Noe_SMA.K_Khayer
         Me.Z_Khayer.NoeCode = 0
         Me.Z_Khayer.Size = New System.Drawing.Size(431, 36)
         Me.Z_Khayer.SQL = Nothing
@@ -350,7 +350,7 @@ Partial Class Frm_K_Other
         Me.Z_Tahsildar.Name_Code = "Code_KT"
         Me.Z_Tahsildar.Name_Name = "Name_KT + ' ' + Fame_KT"
         Me.Z_Tahsildar.Name_Table = "S_Tahsildar"
-        Me.Z_Tahsildar.Noe_Form = ESH.Tools.Z_SH.Noe_SMA.S_Tahsildar
+        Me.Z_Tahsildar.Noe_Form = Z_SH.Noe_SMA.S_Tahsildar
         Me.Z_Tahsildar.NoeCode = 0
         Me.Z_Tahsildar.Size = New System.Drawing.Size(670, 36)
         Me.Z_Tahsildar.SQL = Nothing

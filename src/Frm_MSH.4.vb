@@ -1,7 +1,7 @@
-Imports RALVELIN.Tools
+Imports ESH.Tools
 Imports Janus.Windows.GridEX
 Partial Public Class Frm_MSH
-    Inherits RALVELIN.Tools.Form
+    Inherits ESH.Tools.Form
 
 #Region "مناسبتها"
 

@@ -3,7 +3,6 @@ Partial Public Class Frm_MSH
     Inherits ESH.Tools.Form
 
     Dim MainName As String
-    Dim MainCodeName As String
     Dim Noe_form As Z_SH.Noe_SMA
     Private SQL_Filter As String
     Private MSH_Code As Long

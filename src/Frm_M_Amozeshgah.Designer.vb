@@ -20,7 +20,7 @@ Partial Class Frm_M_Amozeshgah
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim Cls_Custome1 As ESH.Tools.Cls_Custome = New ESH.Tools.Cls_Custome()
+        Dim Cls_Custome1 As Cls_Custome = New Cls_Custome()
         Me.CmdExit = New System.Windows.Forms.Button()
         Me.ToltHelp = New System.Windows.Forms.ToolTip(Me.components)
         Me.CmdSave = New System.Windows.Forms.Button()

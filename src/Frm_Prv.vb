@@ -330,7 +330,7 @@ ErroeHandle:
                 Show_Kartex_K(Val(MSH.CurrentDataRow(0)))
             Case Enum_Noe_Prv.K_Naghd
                 ' When the opened form returns Yes, the grid is rebuilt with an empty Sql_str.
-                If MDL_Form_Load(Me, New Frm_K_Naghd(Val(MSH.CurrentDataRow(0)), False), True, True) = Windows.Forms.DialogResult.Yes Then SMA("")
+                If MDL_Form_Load(Me, New Frm_K_Naghd(CLng(Val(MSH.CurrentDataRow(0))), False), True, True) = Windows.Forms.DialogResult.Yes Then SMA("")
             Case Enum_Noe_Prv.K_Havale
                 If MDL_Form_Load(Me, New Frm_K_Havale(Val(MSH.CurrentDataRow(0))), True, True) = Windows.Forms.DialogResult.Yes Then SMA("")
             Case Enum_Noe_Prv.K_Takhlie

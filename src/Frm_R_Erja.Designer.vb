@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Frm_R_Erja
-    Inherits RALVELIN.Tools.Form
+    Inherits ESH.Tools.Form
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -26,10 +26,10 @@ Partial Class Frm_R_Erja
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
-        Me.COM_Fori = New RALVELIN.Tools.ComboBox
-        Me.COM_Mahr = New RALVELIN.Tools.ComboBox
+        Me.COM_Fori = New ESH.Tools.ComboBox
+        Me.COM_Mahr = New ESH.Tools.ComboBox
         Me.Label3 = New System.Windows.Forms.Label
-        Me.txtMatn = New RALVELIN.Tools.Textbox
+        Me.txtMatn = New ESH.Tools.Textbox
         Me.Z_Users = New Z_SH
         Me.Z_SL_Mozo = New Z_Select
         Me.GroupBox1.SuspendLayout()
@@ -141,7 +141,7 @@ Partial Class Frm_R_Erja
         '
         Me.txtMatn.IS_NextFocus = True
         Me.txtMatn.IS_No_Clear = False
-        Me.txtMatn.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.Moteni
+        Me.txtMatn.IS_Number = ESH.Tools.Textbox.Noe_Text.Moteni
         Me.txtMatn.IS_Validate = False
         Me.txtMatn.Location = New System.Drawing.Point(13, 102)
         Me.txtMatn.MaxLength = 250
@@ -218,10 +218,10 @@ Partial Class Frm_R_Erja
     Friend WithEvents CmdSave As System.Windows.Forms.Button
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents COM_Fori As RALVELIN.Tools.ComboBox
-    Friend WithEvents COM_Mahr As RALVELIN.Tools.ComboBox
+    Friend WithEvents COM_Fori As ESH.Tools.ComboBox
+    Friend WithEvents COM_Mahr As ESH.Tools.ComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents txtMatn As RALVELIN.Tools.Textbox
+    Friend WithEvents txtMatn As ESH.Tools.Textbox
     Friend WithEvents Z_Users As Z_SH
     Friend WithEvents Z_SL_Mozo As Z_Select
 End Class

@@ -1,5 +1,5 @@
-Imports RALVELIN.Tools
-Imports RALVELIN.Public.Cls_Public
+Imports ESH.Tools
+Imports ESH.Public.Cls_Public
 Public Class Frm_R_Erja
     Dim TableCode As String
     Dim TableName As String

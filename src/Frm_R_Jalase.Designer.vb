@@ -20,7 +20,7 @@ Partial Class Frm_R_Jalase
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim Cls_Custome1 As ESH.Public.Cls_Custome = New ESH.Public.Cls_Custome()
+        Dim Cls_Custome1 As Cls_Custome = New Cls_Custome()
         Me.CmdExit = New System.Windows.Forms.Button()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.ToltHelp = New System.Windows.Forms.ToolTip(Me.components)

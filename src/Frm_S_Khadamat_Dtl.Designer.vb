@@ -199,7 +199,7 @@ Partial Class Frm_S_Khadamat_Dtl
         Me.Z_KH_DTL.Name_Code = "ID_KH"
         Me.Z_KH_DTL.Name_Name = "Sharh"
         Me.Z_KH_DTL.Name_Table = "S_Khadamat_List"
-        Me.Z_KH_DTL.Noe_Form = ESH.Tools.Z_SH.Noe_SMA.S_Khadamat_List
+        Me.Z_KH_DTL.Noe_Form = Z_SH.Noe_SMA.S_Khadamat_List
         Me.Z_KH_DTL.NoeCode = 0
         Me.Z_KH_DTL.Size = New System.Drawing.Size(319, 37)
         Me.Z_KH_DTL.SQL = Nothing

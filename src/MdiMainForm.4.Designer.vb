@@ -46,5 +46,5 @@ Partial Class MdiMainForm
     Friend WithEvents GR_Erja As System.Windows.Forms.GroupBox
     Friend WithEvents DGW_Erja As System.Windows.Forms.DataGridView
     Friend WithEvents Show_Panel As System.Windows.Forms.Button
-    Friend WithEvents Z_Date1 As ESH.Tools.Z_Date
+    Friend WithEvents Z_Date1 As Z_Date
 End Class

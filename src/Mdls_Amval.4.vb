@@ -1,7 +1,7 @@
-Imports RALVELIN.VOIP
-Imports RALVELIN.SMS
-Imports RALVELIN.Public
-Imports RALVELIN.Error
+Imports ESH.VOIP
+Imports ESH.SMS
+Imports ESH.Public
+Imports ESH.Error
 
 Partial Module Mdls_Amval
 
@@ -189,7 +189,7 @@ Partial Module Mdls_Amval
         Export_File.WriteTo(Server.BaseStream)
         Server.Close()
 
-        Dim Atach(0) As RALVELIN.Tools.Z_Atach.File_Atach
+        Dim Atach(0) As ESH.Tools.Z_Atach.File_Atach
         ' Reads the size from disk after the writer is closed, so the full length is counted.
         Atach(0).Load(Filename, A_Path, My.Computer.FileSystem.GetFileInfo(A_Path).Length, False)
         MdiMainForm.Z_Email1.Send_One(MdiMainForm, Report_Email_Add, Filename, "", Atach)
@@ -199,7 +199,7 @@ Partial Module Mdls_Amval
     Public Sub Load_Dashboard(ByVal Meform As Form, Optional ByVal myDataTable As DataSet = Nothing)
         E_Public.Mdl_Wait(Meform, "لطفا چند لحظه صبر كنيد...")
         If Not myDataTable Is Nothing Then
-            Dim D_report As New RALVELIN.Dashboard.frm_D_Viewer(myDataTable)
+            Dim D_report As New ESH.Dashboard.frm_D_Viewer(myDataTable)
             D_report.Show(Meform)
             E_Public.Mdl_Wait_Remove(Meform)
         Else
@@ -208,7 +208,7 @@ Partial Module Mdls_Amval
             SqlCon.db_Database = E_Data.db_Name
             SqlCon.db_Username = E_Data.db_UserName
             SqlCon.db_Pass = E_Data.db_Password
-            Dim D_report2 As New RALVELIN.Dashboard.frm_D_Viewer(My.Application.Info.DirectoryPath & "\Dashboard\", SqlCon)
+            Dim D_report2 As New ESH.Dashboard.frm_D_Viewer(My.Application.Info.DirectoryPath & "\Dashboard\", SqlCon)
             D_report2.Show(Meform)
             E_Public.Mdl_Wait_Remove(Meform)
         End If
@@ -220,7 +220,7 @@ Partial Module Mdls_Amval
         ' Rejects the entry when MeDate is later than Date_F plus the configured days. For
         ' example, with 10 days, anything past Date_F + 10 fails.
         If MeDate > E_Date.Mdl_Date_Add(Date_F, xMist_Day) Then
-            E_Error.MDL_MsgBox("تاریخ انتخابی شما خارج از محدوده تعریفی در تنظیمات نرم افزار می باشد", RALVELIN_Error.Noe_Msgbox.No, "", RALVELIN_Error.Noe_Button.No)
+            E_Error.MDL_MsgBox("تاریخ انتخابی شما خارج از محدوده تعریفی در تنظیمات نرم افزار می باشد", ESH_Error.Noe_Msgbox.No, "", ESH_Error.Noe_Button.No)
             Return Nothing
         End If
         Return True
@@ -232,11 +232,11 @@ Partial Module Mdls_Amval
         E_Public.Mdl_Wait_Remove(MeForm)
     End Sub
 
-    Private WithEvents Frm_FTP_Back As RALVELIN.Tools.frm_FTP_Back
+    Private WithEvents Frm_FTP_Back As ESH.Tools.frm_FTP_Back
     Public Sub Back_FTP_Load(ByVal Meform As Form, ByVal Prefix As String)
         ' A new form and a new handler are attached on each call.
         Frm_FTP_Back = Nothing
-        Frm_FTP_Back = New RALVELIN.Tools.frm_FTP_Back(Prefix)
+        Frm_FTP_Back = New ESH.Tools.frm_FTP_Back(Prefix)
         Frm_FTP_Back.E_Back = E_Back
         AddHandler Frm_FTP_Back.Panel_SMA, AddressOf SMA_Panel
         Call MDL_Form_Load(Meform, Frm_FTP_Back, True, True)

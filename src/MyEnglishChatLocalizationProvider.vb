@@ -1,4 +1,4 @@
-Imports RALVELIN.Data
+Imports ESH.Data
 Imports Telerik.WinControls.Localization
 
 Public Class MyEnglishChatLocalizationProvider
