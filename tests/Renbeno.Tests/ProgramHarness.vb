@@ -1,0 +1,95 @@
+Imports System.Reflection
+Imports System.Threading
+Imports Renbeno
+
+''' <summary>
+''' Starts the program behind its licence check, as shared/DESIGN.md says: the splash's stages run one
+''' by one on the program's UI thread, except that the lock object is set without Check_Lock; then the
+''' first user logs in through Mdl_UserCheck and MdiMainForm is shown. Tests run their UI code through
+''' OnUI, and answer the program's modal forms through WhenShown.
+''' </summary>
+Public Module ProgramHarness
+    Private ui As Thread
+    Private host As Control
+    Private started As Boolean
+
+    ''' <summary>Runs code on the program's UI thread, which keeps a message loop running.</summary>
+    Public Sub OnUI(ByVal action As Action)
+        If ui Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            ui = New Thread(Sub()
+                                host = New Control()
+                                Dim h As IntPtr = host.Handle
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+            ui.SetApartmentState(ApartmentState.STA)
+            ui.IsBackground = True
+            ui.Start()
+            ready.WaitOne()
+        End If
+        Dim err As Exception = Nothing
+        host.Invoke(New MethodInvoker(Sub()
+                                          Try
+                                              action()
+                                          Catch ex As Exception
+                                              err = ex
+                                          End Try
+                                      End Sub))
+        If err IsNot Nothing Then Throw New TargetInvocationException(err)
+    End Sub
+
+    Public Function OnUI(Of T)(ByVal f As Func(Of T)) As T
+        Dim r As T
+        OnUI(Sub() r = f())
+        Return r
+    End Function
+
+    ''' <summary>
+    ''' Once a form of type T shows (also inside ShowDialog, whose loop runs the timer), runs the action on
+    ''' it; call it before the code that opens the form.
+    ''' </summary>
+    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+        OnUI(Sub()
+                 Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
+                 AddHandler tm.Tick, Sub()
+                                         For Each f As Form In Application.OpenForms
+                                             If TypeOf f Is T AndAlso f.Visible Then
+                                                 tm.Stop()
+                                                 tm.Dispose()
+                                                 action(DirectCast(f, T))
+                                                 Exit For
+                                             End If
+                                         Next
+                                     End Sub
+                 tm.Start()
+             End Sub)
+    End Sub
+
+    ''' <summary>The splash's stages behind the lock, the first user's login and the main window.</summary>
+    Public Sub StartBehindLock()
+        If started Then Return
+        Harness.WriteServerSetting()
+        OnUI(Sub()
+                 ' What Frm_Splash's constructor joins.
+                 AddHandler E_Public.User_Log_Event, AddressOf MdlUser.Amval_User_Log
+                 AddHandler E_User.MSG_Box, AddressOf subMain.MSH_BOX
+                 If Not E_Data.Dir_Server(-1) Then Throw New InvalidOperationException("Dir_Server")
+                 If Not Mdl_Setting_File_Load() Then Throw New InvalidOperationException("Mdl_Setting_File_Load")
+                 If Not E_Data.Database_Open(E_Data.db_Name, E_Data.db_Name, "\") Then Throw New InvalidOperationException("Database_Open")
+                 Mdl_Setting_Update_Master()
+                 If Not Mdl_Setting_Data_load() Then Throw New InvalidOperationException("Mdl_Setting_Data_load")
+                 MDL_Date_Sync()
+                 ' The lock stage: the lock object is set, its check is not run.
+                 GetType(MdlsPoblic).Assembly.GetType("Renbeno.MdlsLock").GetField("ESH_Lock", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, New ESH.HardLock.E_Lock(E_Error, E_Public))
+                 E_Back = New ESH.Data.BackUP(E_Data.Con, E_Data.IS_Server)
+                 Dim cx7 As New ESH.Tools.Set_New(E_Data, E_Public, E_Error, E_User)
+                 Mdl_Back_UP_Setting()
+                 MDL_Short_Load()
+                 MDL_SMS_Replace()
+                 If Not Mdl_UserCheck(Renbeno.My.MyProject.Forms.Frm_ST_Load, 1, "1") Then Throw New InvalidOperationException("Mdl_UserCheck")
+                 Renbeno.My.MyProject.Forms.MdiMainForm.Show()
+             End Sub)
+        started = True
+    End Sub
+End Module
