@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
-# Starts what stands in for SQL Server, when it is not running yet: a private PostgreSQL
-# cluster on loopback and the TDS stand-in (stubs/SqlServer) in front of it.
-# Ports: RENBENO_PG_PORT (55432) and RENBENO_TDS_PORT (14330); state in RENBENO_STATE (/tmp/renbeno).
+# Starts what stands in for SQL Server: a private PostgreSQL cluster on loopback (when not running yet)
+# and the TDS stand-in (stubs/SqlServer) in front of it; a stand-in this script started before is restarted,
+# so a new build is used. Ports: RENBENO_PG_PORT (55432) and RENBENO_TDS_PORT (14330); state in RENBENO_STATE (/tmp/renbeno).
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
 pg_port=${RENBENO_PG_PORT:-55432}
@@ -17,10 +17,18 @@ if ! "$pgbin/pg_isready" -q -h 127.0.0.1 -p "$pg_port"; then
 fi
 as_pg "'$pgbin/psql' -h 127.0.0.1 -p $pg_port -U postgres -tAc \"select 1 from pg_database where datname='renbeno'\"" | grep -q 1 ||
   as_pg "'$pgbin/createdb' -h 127.0.0.1 -p $pg_port -U postgres renbeno"
-if ! (exec 3<>/dev/tcp/127.0.0.1/"$tds_port") 2>/dev/null; then
+listening() { (exec 3<>/dev/tcp/127.0.0.1/"$tds_port") 2>/dev/null; }
+pidfile="$state/sqlserver.$tds_port.pid"
+if [ -f "$pidfile" ]; then
+  kill "$(cat "$pidfile")" 2>/dev/null || true
+  rm -f "$pidfile"
+  for i in $(seq 50); do listening || break; sleep 0.1; done
+fi
+if ! listening; then
   dll="$here/bin/Release/net10.0/SqlServer.dll"
   [ -f "$dll" ] || dotnet build -c Release "$here/SqlServer.vbproj" >/dev/null
   nohup dotnet "$dll" "$tds_port" "Host=127.0.0.1;Port=$pg_port;Username=postgres;Database=renbeno" >"$state/sqlserver.log" 2>&1 &
-  for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/"$tds_port") 2>/dev/null && break; sleep 0.2; done
-  (exec 3<>/dev/tcp/127.0.0.1/"$tds_port") 2>/dev/null || { cat "$state/sqlserver.log"; exit 1; }
+  echo $! >"$pidfile"
+  for i in $(seq 100); do listening && break; sleep 0.2; done
+  listening || { cat "$state/sqlserver.log"; exit 1; }
 fi
