@@ -63,7 +63,7 @@ Public Class Frm_AN_Copy
     Private Sub cmdSDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSDelete.Click
         ' The question comes before the selection check, so with no row selected a Yes still does
         ' nothing.
-        If MDL_MsgBox("حذف شود؟", ESH_Error.Noe_Msgbox.MsgBoxYes_No, "", ESH_Error.Noe_Button.None) <> MsgBoxResult.Yes Then
+        If E_Error.MDL_MsgBox("حذف شود؟", ESH_Error.Noe_Msgbox.MsgBoxYes_No, "", ESH_Error.Noe_Button.None) <> MsgBoxResult.Yes Then
             Exit Sub
         End If
         If DGW.CurrentRow Is Nothing Then Exit Sub
@@ -75,7 +75,7 @@ Public Class Frm_AN_Copy
     End Sub
 
     Private Sub cmdSDelete2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSDelete2.Click
-        If MDL_MsgBox("حذف شود؟", ESH_Error.Noe_Msgbox.MsgBoxYes_No, "", ESH_Error.Noe_Button.None) <> MsgBoxResult.Yes Then
+        If E_Error.MDL_MsgBox("حذف شود؟", ESH_Error.Noe_Msgbox.MsgBoxYes_No, "", ESH_Error.Noe_Button.None) <> MsgBoxResult.Yes Then
             Exit Sub
         End If
         If DGW2.CurrentRow Is Nothing Then Exit Sub

@@ -90,16 +90,16 @@ Public Class Frm_G_Tahod_M
         If CHB_C_Shive.Checked Then Query &= " AND K_Tahod_M.Modat_Tahod = " & CMB_Modat_K.Modat()
         ' Every branch builds on this view, and Del_Filde is run on it only after each branch's
         ' own view has been passed to Del_Filde.
-        Dim StrPRV_Table = Get_TMP_Name("CR_Rpt_", False)
+        Dim StrPRV_Table = E_Public.Get_TMP_Name("CR_Rpt_", False)
         ' If the view can't be created, nothing is opened.
-        If Not ExecuteNonquery(Me, " Create View " & StrPRV_Table & " AS " &
+        If Not E_Data.ExecuteNonquery(Me, " Create View " & StrPRV_Table & " AS " &
             "Select K_Tahod_M.* from K_Tahod_M inner Join K_Khayer On K_Tahod_M.Code_KH=K_Khayer.Code_KH Where Code_K_Tahod_M > 0 " & Query) Then Exit Sub
 
         Select Case sender.name
             Case CmdReport.Name
                 MDL_Form_Load(Me, New Frm_Prv(StrPRV_Table, Frm_Prv.Enum_Noe_Prv.K_Tahod_M, Me.Text, Nothing, Nothing), False, True)
             Case Cmd_Chart.Name
-                Dim StrC_Table = Get_TMP_Name("C_Rpt_", False)
+                Dim StrC_Table = E_Public.Get_TMP_Name("C_Rpt_", False)
 
                 ' The chart takes the registration date as its date axis and the amount as a
                 ' bigint.
@@ -108,11 +108,11 @@ Public Class Frm_G_Tahod_M
                 Q &= ",dbo.Get_Child(Code_SL_Shive) as [شیوه پرداخت] "
                 Q &= ",dbo.Get_Name_KT(Code_KT) as [تحصیلدار] "
                 Q &= " From " & StrPRV_Table & " AS T "
-                If Not ExecuteNonquery(Me, Q) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, Q) Then Exit Sub
                 MDL_Chart_Load(Me, StrC_Table, True, "ریال")
-                If Not ExecuteNonquery(Me, " Del_Filde " & StrC_Table) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & StrC_Table) Then Exit Sub
             Case cmdSMS.Name
-                Dim StrS = Get_TMP_Name("C_SMS_", False)
+                Dim StrS = E_Public.Get_TMP_Name("C_SMS_", False)
                 Dim l = "Select K.Code_KH as Code_SMS,dbo.Get_Child(K.Code_SL_Onvan) as Onvan "
                 l &= ",  K.Name_KH + ' ' + K.Fame_KH as Name_SMS, K.Mobile,Code_K_Tahod_M as Code_SMS2,"
                 ' Donors whose mobile is three characters or shorter are left out of the sending
@@ -120,16 +120,16 @@ Public Class Frm_G_Tahod_M
                 l &= 26 & " as Noe_Form From " & StrPRV_Table & " K_Tahod_M Inner Join K_Khayer K On K.Code_KH = K_Tahod_M.Code_KH Where len(K.Mobile) > 3 "
 
 
-                If Not ExecuteNonquery(Me, " Create View " & StrS & " AS " & l) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & StrS & " AS " & l) Then Exit Sub
 
                 Dim Magic_SMS_List = MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Tahod_M)
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(
                               StrS, MdiMainForm.Z_SMS1, Magic_SMS_List, Nothing, Nothing), True, True)
 
-                If Not ExecuteNonquery(Me, " Del_Filde " & StrS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & StrS) Then Exit Sub
         End Select
 
-        If Not ExecuteNonquery(Me, " Del_Filde " & StrPRV_Table) Then
+        If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & StrPRV_Table) Then
             Exit Sub
         End If
     End Sub

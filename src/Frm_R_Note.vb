@@ -25,7 +25,7 @@ Public Class Frm_R_Note
         COM_Fori.SelectedIndex = 0
         COM_Mahr.SelectedIndex = 0
         ' The recipient list starts with the current user.
-        Z_List_Users.ID = z_User.Code_User
+        Z_List_Users.ID = E_User.z_User.Code_User
 
         Z_Date1.Reset()
         Z_Time1.Reset(Date.MinValue)
@@ -126,7 +126,7 @@ L0:
                 .Add("@Fori_R_Note", SqlDbType.TinyInt, COM_Fori.SelectedIndex, False, 0)
                 .Add("@Matn_R_Note", SqlDbType.VarChar, txtMatn.Text, False, 0)
                 .Add("@Onvan_R_Note", SqlDbType.VarChar, txtOnvan.Text, False, 0)
-                .Add("@Code_User_Note", SqlDbType.Int, z_User.Code_User, False, 0)
+                .Add("@Code_User_Note", SqlDbType.Int, E_User.z_User.Code_User, False, 0)
                 .Add("@Code_User", SqlDbType.Int, Z_List_Users.ID_List(I), False, 0)
                 .Add("@Code_Shobe", SqlDbType.Int, Code_Shobe, False, 0)
                 ' Every save, including an edit, marks the note as unread again.

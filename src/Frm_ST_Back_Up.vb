@@ -15,10 +15,10 @@ Public Class Frm_ST_Back_Up
         Dispose()
     End Sub
     Sub CmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSave.Click
-        Mdl_Wait(Me, "در حال پشتيبانگيري...")
+        E_Public.Mdl_Wait(Me, "در حال پشتيبانگيري...")
         If CmdSave.Enabled = False Then Exit Sub
-        Back_Data(Me, Back_Db_Name, txtDir.Text, True)
-        Mdl_Wait_Remove(Me)
+        E_Back.Back_Data(Me, Back_Db_Name, txtDir.Text, True)
+        E_Public.Mdl_Wait_Remove(Me)
     End Sub
     Private Sub TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles _
         txtDir.KeyPress
@@ -33,32 +33,32 @@ Public Class Frm_ST_Back_Up
         CmdSave.Enabled = True
         ' Without client backup permission, a non-server workstation cannot save at all, so Save
         ' is disabled and the path is never filled in.
-        If Back_Client = False And IS_Server = False Then
-            MDL_MsgBox("پشتيبانگيري رمزنگاري شده فقط در سيستم سرور قابل اجرا مي باشد", ESH.Error.ESH_Error.Noe_Msgbox.Warning, "", ESH.Error.ESH_Error.Noe_Button.OK)
+        If E_Back.Back_Client = False And E_Data.IS_Server = False Then
+            E_Error.MDL_MsgBox("پشتيبانگيري رمزنگاري شده فقط در سيستم سرور قابل اجرا مي باشد", ESH.Error.ESH_Error.Noe_Msgbox.Warning, "", ESH.Error.ESH_Error.Noe_Button.OK)
             CmdSave.Enabled = False
             Exit Sub
         End If
         ' On a user workstation the path stays read-only, and plain backups are written on the
         ' server.
-        If IS_Server = False Then     'رايانه کاربر
+        If E_Data.IS_Server = False Then     'رايانه کاربر
             CmdSelect.Enabled = False
             txtDir.Enabled = False
-            If Back_UP_Enc Then
-                MDL_MsgBox("پشتيبانگيري رمزنگاري شده فقط در سيستم سرور قابل اجرا مي باشد", ESH.Error.ESH_Error.Noe_Msgbox.Warning, "", ESH.Error.ESH_Error.Noe_Button.OK)
+            If E_Back.Back_UP_Enc Then
+                E_Error.MDL_MsgBox("پشتيبانگيري رمزنگاري شده فقط در سيستم سرور قابل اجرا مي باشد", ESH.Error.ESH_Error.Noe_Msgbox.Warning, "", ESH.Error.ESH_Error.Noe_Button.OK)
                 CmdSave.Enabled = False
             Else
-                MDL_MsgBox( _
+                E_Error.MDL_MsgBox( _
                     "مسير پشتيبانگيري فقط در سرور قابل تغيير است" & vbNewLine & _
                     "در صورت صحيح بودن مسير در سرور،  فايل پشتيبان در سرور ذخيره مي شود", ESH.Error.ESH_Error.Noe_Msgbox.Information, "", ESH.Error.ESH_Error.Noe_Button.OK)
 
             End If
         End If
-        CMD.InitialDirectory = Back_UP_Dir
+        CMD.InitialDirectory = E_Back.Back_UP_Dir
         Dim Dir As String = Nothing
         ' Name_Dore_Back reads Back_Db_Name, so it must be set first.
-        Back_Db_Name = db_Name
+        Back_Db_Name = E_Data.db_Name
         Dir = CMD.InitialDirectory
-        If Back_UP_Sub And CMD.InitialDirectory = Back_UP_Dir Then Dir = Back_UP_Dir
+        If E_Back.Back_UP_Sub And CMD.InitialDirectory = E_Back.Back_UP_Dir Then Dir = E_Back.Back_UP_Dir
 
         ' No separator is inserted here, so Back_UP_Dir must end with a backslash.
         txtDir.Text = Dir & Name_Dore_Back()
@@ -67,7 +67,7 @@ Public Class Frm_ST_Back_Up
     End Sub
     Private Function Name_Dore_Back() As String
         Dim Enc As String = ".BAK"
-        If Back_UP_Enc = True Then Enc = ".EBF"
+        If E_Back.Back_UP_Enc = True Then Enc = ".EBF"
         ' Slashes become "_" and "-" so the name is a valid file name; hour and minute are not
         ' zero-padded, so 9:05 gives "_9-5".
         Return Replace(Back_Db_Name, "/", "_") & "(" & Replace(MeDate, "/", "-") & "_" & Now.Hour & "-" & _
@@ -85,17 +85,17 @@ Public Class Frm_ST_Back_Up
             .CheckPathExists = True
             .OverwritePrompt = True
 
-            .FileName = Back_UP_Dir & S
+            .FileName = E_Back.Back_UP_Dir & S
             .Filter = "Sytetia BackUp File|*.*"
 
             .Title = "پشتيبانگيري از اطلاعات"
 
             Dim ress As DialogResult
             ' Input language is English only while the dialog is open.
-            Mdl_Chang_Lang(ChangLang.Eng)
+            E_Public.Mdl_Chang_Lang(ESH.Public.Poblic.Zen_Noe_Lang.Eng)
             ress = .ShowDialog
             If ress = System.Windows.Forms.DialogResult.OK Then txtDir.Text = .FileName
-            Mdl_Chang_Lang(ChangLang.Fa)
+            E_Public.Mdl_Chang_Lang(ESH.Public.Poblic.Zen_Noe_Lang.Fa)
 
         End With
 

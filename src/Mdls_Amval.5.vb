@@ -8,6 +8,8 @@ Partial Module Mdls_Amval
     Public Web_Madad_Enc As String = "<WEB_MADAD_ENCRYPTION_KEY>"
     ''' <summary>The milliseconds of the main window's fading out when the program closes.</summary>
     Public ShowWindowHideTime As Integer = 300
+    ''' <summary>The database prefix of a closed period being viewed; empty for the current one, whose lists may be edited.</summary>
+    Public Dore As String = ""
 
     ''' <summary>
     ''' Run after the settings are read: the current period must be one of A_T_Dore; when the setting

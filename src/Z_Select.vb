@@ -133,6 +133,12 @@ Public Class Z_Select
         End Set
     End Property
 
+    ''' <summary>A table to list instead of a base list: its first two columns of SQL_Select are the code and the name.</summary>
+    Public Property Name_Table As String = ""
+    Public Property SQL_Select As String = "*"
+    Public Property Name_Color As String
+    Private Col_Code As String, Col_Name As String
+
     ''' <summary>The Code_ST_Child of the entry.</summary>
     Public Property ID As Object
         Get
@@ -207,7 +213,14 @@ Public Class Z_Select
         If IS_Loaded Then Exit Sub
         IS_Loaded = True
         Dim Typed As String = cmbList.Text
-        Dim DT As DataTable = List_Items(FindForm(), _Noe_Form, _SQL_Filter)
+        Dim DT As DataTable
+        If Name_Table <> "" Then
+            DT = New DataTable
+            E_Data.Open_Data(FindForm(), DT, "SELECT " & SQL_Select & " FROM " & Name_Table & " WHERE 1 = 1 " & _SQL_Filter & " ORDER BY 1", True)
+            If DT.Columns.Count > 1 Then Col_Code = DT.Columns(0).ColumnName : Col_Name = DT.Columns(1).ColumnName
+        Else
+            DT = List_Items(FindForm(), _Noe_Form, _SQL_Filter)
+        End If
         Codes.Clear()
         cmbList.Items.Clear()
         For Each Row As DataRow In DT.Rows
@@ -235,8 +248,17 @@ Public Class Z_Select
             Show_ID()
             Return False
         End If
-        Dim New_Code As Long = E_Data.Max_Data(FindForm(), "ST_Child", "Code_ST_Child", 1)
         Dim P As New ESH.Data.Databank.ESH_ParametrCollection
+        If Name_Table <> "" Then
+            Dim Code_T As Long = E_Data.Max_Data(FindForm(), Name_Table, Col_Code, 1)
+            P.Add("@Code", SqlDbType.BigInt, Code_T)
+            P.Add("@Name", SqlDbType.NVarChar, Name)
+            If Not E_Data.ExecuteNonquery(FindForm(), "INSERT INTO " & Name_Table & " (" & Col_Code & ", " & Col_Name & ") VALUES (@Code, @Name)", CommandType.Text, P.Params, True) Then Return False
+            IS_Loaded = False
+            ID = Code_T
+            Return True
+        End If
+        Dim New_Code As Long = E_Data.Max_Data(FindForm(), "ST_Child", "Code_ST_Child", 1)
         P.Add("@Code", SqlDbType.BigInt, New_Code)
         P.Add("@Name", SqlDbType.NVarChar, Name)
         P.Add("@GH", SqlDbType.BigInt, CLng(_Noe_Form))

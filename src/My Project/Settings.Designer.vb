@@ -68,4 +68,13 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+        Friend ReadOnly Property Settings() As Global.Renbeno.My.MySettings
+            Get
+                Return Global.Renbeno.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

@@ -63,7 +63,17 @@ Namespace ESH.Data
                 If Dir.Trim = "" Then Dir = Path.Combine(Databank.Program_Dir, "BackUp")
                 If Back_UP_Sub Then Dir = Path.Combine(Dir, MeDate.Substring(0, 7).Replace("/", "-"))
                 If IS_Server Then Directory.CreateDirectory(Dir)
-                Dim Bak As String = Path.Combine(Dir, db_Name & "(" & MeDate.Replace("/", "-") & "_" & Now.Hour & "-" & Now.Minute & ").BAK")
+                Return Back_Data(Meform, db_Name, Path.Combine(Dir, db_Name & "(" & MeDate.Replace("/", "-") & "_" & Now.Hour & "-" & Now.Minute & ").BAK"), IS_Msg)
+            Catch ex As Exception
+                If Databank.Z_Error IsNot Nothing Then Databank.Z_Error.Error_Box(ex, Meform, IS_Msg, "پشتیبان گیری", db_Name)
+                Return ""
+            End Try
+        End Function
+
+        ''' <summary>Backs the database up into the file named (its .EBF twin, encrypted, when Back_UP_Enc).
+        ''' Returns the file made, "" when it fails.</summary>
+        Public Function Back_Data(ByVal Meform As Object, ByVal db_Name As String, ByVal Bak As String, Optional ByVal IS_Msg As Boolean = True) As String
+            Try
                 If Con.State <> ConnectionState.Open Then Con.Open()
                 Z_Run(Con, "BACKUP DATABASE " & Databank.Z_Name(db_Name) & " TO DISK = " & Z_Disk(Bak))
                 If Back_UP_Enc Then

@@ -281,6 +281,11 @@ Namespace ESH.Data
             End Try
         End Function
 
+        ''' <summary>The same with the parameters of a collection, as the chat form calls it.</summary>
+        Public Function ExecuteNonquery(ByVal Meform As Object, ByVal Sql As String, ByVal Params As ESH_ParametrCollection, ByVal IS_Msg As Boolean) As Boolean
+            Return ExecuteNonquery(Meform, Sql, CommandType.Text, Params.Params, IS_Msg)
+        End Function
+
         ''' <summary>Runs a command, filling DT with what it returns when DT is given.</summary>
         Public Function Sql_Command(ByVal Meform As Object, ByVal Sql As String, Optional ByVal IS_Msg As Boolean = True,
                                     Optional ByVal TableName As String = "", Optional ByVal DT As DataTable = Nothing) As Boolean

@@ -99,7 +99,7 @@ Namespace ESH.[Public]
         End Function
 
         ''' <summary>A fresh name for a temporary table or view: the prefix and a unique suffix.</summary>
-        Public Function Get_TMP_Name(ByVal Prefix As String, Optional ByVal IS_Table As Boolean = False) As String
+        Public Function Get_TMP_Name(Optional ByVal Prefix As String = "TMP_", Optional ByVal IS_Table As Boolean = False) As String
             Dim n As Integer = Threading.Interlocked.Increment(TMP_Count)
             Return Prefix & Now.ToString("yyMMddHHmmss") & "_" & n & "_" & Guid.NewGuid.ToString("N").Substring(0, 8)
         End Function
