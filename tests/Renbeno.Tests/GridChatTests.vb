@@ -102,7 +102,7 @@ Public Class GridChatTests
             Dim Sent As ChatTextMessage = Nothing
             AddHandler Chat.SendMessage, Sub(s, e) Sent = TryCast(e.Message, ChatTextMessage)
             F.Show()
-            Dim Box = CType(Chat.Controls.Find("Message_Text", True).Single, TextBox)
+            Dim Box = CType(Chat.Controls.Find("Message_Text", True).Single, System.Windows.Forms.TextBox)
             Box.Text = "رسید شما صادر شد"
             CType(Chat.Controls.Find("Send", True).Single, Button).PerformClick()
 
