@@ -244,8 +244,8 @@ Partial Class Frm_Android_Setting
     End Sub
     Friend WithEvents ToltHelp As ToolTip
     Friend WithEvents GroupBox1 As GroupBox
-    Friend WithEvents CmdExit As Button
-    Friend WithEvents CmdSave As Button
+    Friend WithEvents CmdExit As System.Windows.Forms.Button
+    Friend WithEvents CmdSave As System.Windows.Forms.Button
     Friend WithEvents Label5 As Label
     Friend WithEvents ToolTip1 As ToolTip
     Friend WithEvents Label3 As Label

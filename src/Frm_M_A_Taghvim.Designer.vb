@@ -885,7 +885,7 @@ Partial Class Frm_M_A_Taghvim
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents CMS As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents TMI_Yad As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CmdSave As Button
-    Friend WithEvents cmdPer As Button
-    Friend WithEvents cmdNext As Button
+    Friend WithEvents CmdSave As System.Windows.Forms.Button
+    Friend WithEvents cmdPer As System.Windows.Forms.Button
+    Friend WithEvents cmdNext As System.Windows.Forms.Button
 End Class

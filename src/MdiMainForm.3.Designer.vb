@@ -27,7 +27,7 @@ Partial Class MdiMainForm
     Friend WithEvents کمکهایغیرنقدیToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents تخلیهصندوقهاToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents گزارشاتToolStripMenuItem1 As ToolStripMenuItem
-    Friend WithEvents Show_Panel_Report As Button
+    Friend WithEvents Show_Panel_Report As System.Windows.Forms.Button
     Friend WithEvents Report_Panel As Panel
     Friend WithEvents CMS_Report As ContextMenuStrip
     Friend WithEvents TS_SR_Del As ToolStripMenuItem
