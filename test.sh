@@ -7,9 +7,11 @@ dotnet build -c Release tests/Renbeno.Tests/Renbeno.Tests.vbproj -nologo -v q
 export RENBENO_TDS_PORT=${RENBENO_TDS_PORT:-14330}
 stubs/SqlServer/serve.sh
 out=tests/Renbeno.Tests/bin/Release/net48
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+# The runner sits beside the tests and keeps one app domain, so the program's folder is the tests' folder
+# and the program's main window is not closed (which would end the process) before the summary.
+cp -n ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out/"
 set +e
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$out/Renbeno.Tests.dll" -xml "$out/results.xml" "$@"
+(cd "$out" && MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Renbeno.Tests.dll -noappdomain -xml results.xml "$@")
 rc=$?
 set -e
 [ -f "$out/results.xml" ] || exit 1

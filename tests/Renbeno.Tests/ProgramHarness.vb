@@ -12,6 +12,8 @@ Public Module ProgramHarness
     Private ui As Thread
     Private host As Control
     Private started As Boolean
+    ''' <summary>Errors that escaped the program's handlers on the UI thread.</summary>
+    Public ReadOnly UI_Errors As New List(Of Exception)
 
     ''' <summary>Runs code on the program's UI thread, which keeps a message loop running.</summary>
     Public Sub OnUI(ByVal action As Action)
@@ -20,6 +22,10 @@ Public Module ProgramHarness
             ui = New Thread(Sub()
                                 host = New Control()
                                 Dim h As IntPtr = host.Handle
+                                ' An error in one of the program's own timers or handlers is kept for the tests and
+                                ' the loop goes on, as the program's error dialog would let it.
+                                Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                                AddHandler Application.ThreadException, Sub(s, e) UI_Errors.Add(e.Exception)
                                 ready.Set()
                                 Application.Run()
                             End Sub)
