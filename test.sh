@@ -10,6 +10,7 @@ out=tests/Renbeno.Tests/bin/Release/net48
 # The runner sits beside the tests and keeps one app domain, so the program's folder is the tests' folder
 # and the program's main window is not closed (which would end the process) before the summary.
 cp -n ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out/"
+rm -f "$out/results.xml"
 set +e
 (cd "$out" && MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Renbeno.Tests.dll -noappdomain -xml results.xml "$@")
 rc=$?

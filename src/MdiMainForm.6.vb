@@ -136,7 +136,7 @@ Partial Public Class MdiMainForm
         With DGW
             ' Every dashboard query must return the urgency (Fori) value as its last column. It is
             ' hidden here and read below for the row colour.
-            .Columns(.Columns.Count - 1).Width = 0
+            .Columns(.Columns.Count - 1).Width = .Columns(.Columns.Count - 1).MinimumWidth
             .Columns(.Columns.Count - 1).Visible = False
             .RowHeadersVisible = False
             .ColumnHeadersHeight = 30

@@ -27,7 +27,15 @@ Public Module ProgramHarness
                                 Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
                                 AddHandler Application.ThreadException, Sub(s, e) UI_Errors.Add(e.Exception)
                                 ready.Set()
-                                Application.Run()
+                                Do
+                                    Try
+                                        Application.Run()
+                                        Exit Do
+                                    Catch ex As Exception
+                                        ' Under Mono an error in a timer's handler leaves the loop: keep it, run on.
+                                        UI_Errors.Add(ex)
+                                    End Try
+                                Loop
                             End Sub)
             ui.SetApartmentState(ApartmentState.STA)
             ui.IsBackground = True
