@@ -5,9 +5,11 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build -c Release stubs/SqlServer/SqlServer.vbproj -nologo -v q
+dotnet build -c Release stubs/WebServices/WebServices.vbproj -nologo -v q
 dotnet build -c Release src/Renbeno.vbproj -nologo -v q
 export RENBENO_TDS_PORT=${RENBENO_TDS_PORT:-14330}
 stubs/SqlServer/serve.sh
+stubs/WebServices/serve.sh
 app=src/bin/Release/net48
 mkdir -p "$app/Setting"
 printf 'Server=127.0.0.1\nPort=%s\n' "$RENBENO_TDS_PORT" > "$app/Setting/Server.ini"

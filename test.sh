@@ -3,6 +3,7 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build -c Release stubs/SqlServer/SqlServer.vbproj -nologo -v q
+dotnet build -c Release stubs/WebServices/WebServices.vbproj -nologo -v q
 dotnet build -c Release tests/Renbeno.Tests/Renbeno.Tests.vbproj -nologo -v q
 export RENBENO_TDS_PORT=${RENBENO_TDS_PORT:-14330}
 stubs/SqlServer/serve.sh

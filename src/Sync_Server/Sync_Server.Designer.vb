@@ -45,6 +45,7 @@ Namespace Sync_Server
     <System.CodeDom.Compiler.GeneratedCode("System.Web.Services", "4.8.9221.0")>
     Public Delegate Sub _Send_SarfaslCompletedEventHandler(ByVal sender As Object, ByVal e As _Send_SarfaslCompletedEventArgs)
 
+#If False Then ' These repeat Reference.vb's classes with Result As String; Reference.vb's match WS_Data.vb's results.
     Partial Public Class Check_Sync_ClassCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
 
@@ -268,5 +269,6 @@ Namespace Sync_Server
             End Get
         End Property
     End Class
+#End If
 
 End Namespace
