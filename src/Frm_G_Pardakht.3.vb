@@ -63,6 +63,7 @@ Partial Public Class Frm_G_Pardakht
         If Me.CHB_Bank.Checked Then Filter &= " AND S_Pardakht.Code_Bank = " & Val(Me.Z_Bank1.ID)
         If Me.CHB_Tahsildar.Checked Then Filter &= " AND S_Pardakht.Code_KT = " & Me.Z_Tahsildar.Val_ID
         If Me.CHB_Shobe_Bed.Checked Then Filter &= " AND S_Pardakht.Code_Shobe_Bed = " & Me.Z_Shobe_Bed.Val_ID
+        If Me.CHB_Pesonel_Bed.Checked Then Filter &= " AND S_Pardakht.Code_Personel_Bed = " & Me.Z_Pesonel_Bed.Val_ID
 
         If Me.CHB_Type_bes.Checked Then
             Filter &= " AND Type_Bes = " & CMB_Type_Bes.SelectedIndex
@@ -74,6 +75,7 @@ Partial Public Class Frm_G_Pardakht
         If Me.CHB_Bank_Bes.Checked Then Filter &= " AND S_Pardakht.Code_Bank_Bes = " & Val(Me.Z_Bank_Bes.ID)
         If Me.CHB_Tahsildar_Bes.Checked Then Filter &= " AND S_Pardakht.Code_KT_Bes = " & Me.Z_Tahsildar_Bes.Val_ID
         If Me.CHB_Shobe_Bes.Checked Then Filter &= " AND S_Pardakht.Code_Shobe_Bes = " & Me.Z_Shobe_Bes.Val_ID
+        If Me.CHB_Pesonel_Bes.Checked Then Filter &= " AND S_Pardakht.Code_Personel_Bes = " & Me.Z_Pesonel_Bes.Val_ID
 
         If Me.CHB_Noe.Checked Then Filter &= " AND Noe_S_Pardakht = " & Me.COM_Noe.SelectedIndex
         If Me.CHB_Shobe.Checked Then Filter &= " AND Code_Shobe = " & Me.Z_Shobe.Val_ID
