@@ -104,7 +104,7 @@ Public Class GridChatTests
             F.Show()
             Dim Box = CType(Chat.Controls.Find("Message_Text", True).Single, System.Windows.Forms.TextBox)
             Box.Text = "رسید شما صادر شد"
-            CType(Chat.Controls.Find("Send", True).Single, Button).PerformClick()
+            CType(Chat.Controls.Find("Send", True).Single, System.Windows.Forms.Button).PerformClick()
 
             Assert.NotNull(Sent)
             Assert.Equal("رسید شما صادر شد", Sent.Message)

@@ -100,7 +100,7 @@ Public Class MsgBoxTests
                                If F Is Nothing Then Exit Sub
                                T.Stop()
                                Seen = F.RightToLeft.ToString & ":" & String.Join(",", F.Controls.OfType(Of FlowLayoutPanel).Single.Controls.Cast(Of Control).Select(Function(b) b.Text))
-                               CType(F.Controls.Find("Cmd_No", True).Single, Button).PerformClick()
+                               CType(F.Controls.Find("Cmd_No", True).Single, System.Windows.Forms.Button).PerformClick()
                            End Sub
         T.Start()
         Assert.Equal(MsgBoxResult.No, E_Error.MDL_MsgBox("حذف شود؟", ESH_Error.Noe_Msgbox.MsgBoxYes_No, "", ESH_Error.Noe_Button.None))
