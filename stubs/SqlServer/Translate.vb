@@ -386,7 +386,7 @@ Friend Class Xl
         End If
         ' split on UNION / EXCEPT / INTERSECT at depth 0
         Dim parts As New List(Of String)
-        Dim st = a, first = True
+        Dim st = a, first = True, firstB = a
         Dim d = 0
         Dim sbq As New StringBuilder
         For i = a To b
@@ -404,7 +404,7 @@ Friend Class Xl
             If atEnd AndAlso Not first Then
                 ' ORDER BY after the last member orders the whole union
                 Dim ob = FindTop(st, b, "ORDER")
-                If ob >= 0 Then tail = " " & Tr(ob, b) : b = ob
+                If ob >= 0 Then tail = " " & UnionOrder(a, firstB, ob, b) : b = ob
                 sbq.Append(SelectCore(st, b, top AndAlso first, If(first, intoName, Nothing), True))
                 sbq.Append(tail)
                 Exit For
@@ -414,12 +414,36 @@ Friend Class Xl
                 Exit For
             End If
             sbq.Append(SelectCore(st, i, top AndAlso first, If(first, intoName, Nothing), True))
+            If first Then firstB = i
             first = False
             sbq.Append(" " & Toks(i).U & " ")
             st = i + 1
             If At(st).U = "ALL" Then sbq.Append("ALL ") : st += 1
         Next
         Return sbq.ToString()
+    End Function
+
+    ''' <summary>ORDER BY [ob,b) of a union whose first SELECT is [a,fb): as in SQL Server, an item naming a column that
+    ''' the first SELECT gave an alias orders by that alias.</summary>
+    Private Function UnionOrder(ByVal a As Integer, ByVal fb As Integer, ByVal ob As Integer, ByVal b As Integer) As String
+        Dim aliases As New Dictionary(Of String, Integer)
+        If At(a).U = "SELECT" Then
+            Dim lEnd = FindTop(a + 1, fb, "FROM")
+            For Each seg In SplitCommas(a + 1, If(lEnd < 0, fb, lEnd))
+                Dim e = seg(1) - 1
+                If e - 2 >= seg(0) AndAlso At(e - 1).U = "AS" AndAlso At(e - 2).IsName Then aliases(At(e - 2).U) = e
+            Next
+        End If
+        Dim items As New List(Of String)
+        For Each seg In SplitCommas(ob + 2, b)
+            Dim k = seg(0)
+            If At(k).IsName AndAlso aliases.ContainsKey(At(k).U) AndAlso (k + 1 = seg(1) OrElse At(k + 1).U = "ASC" OrElse At(k + 1).U = "DESC") Then
+                items.Add(Tr(aliases(At(k).U), aliases(At(k).U) + 1) & " " & Tr(k + 1, seg(1)))
+            Else
+                items.Add(Tr(seg(0), seg(1)))
+            End If
+        Next
+        Return "ORDER BY " & String.Join(", ", items)
     End Function
 
     ''' <summary>One SELECT [DISTINCT] [TOP n [PERCENT]] list [INTO x] [FROM ...] ... ; inUnion: LIMIT needs parentheses.</summary>

@@ -165,6 +165,8 @@ Public Class SqlServerTests
             Assert.Equal("12307", Scalar(con, "SELECT '123' + right('00' + ltrim(7), 2)"))
             Assert.Equal("نام: ردیف1 - 1.0000", Scalar(con, "SELECT TOP 1 N'نام: ' + Name_K + ' - ' + ltrim(Price) FROM K_Test WHERE Name_K = N'ردیف1'"))
             Assert.Equal(DBNull.Value, Scalar(con, "SELECT 'a' + NULL"))
+            ' After a UNION, ORDER BY may name a column that the first SELECT renamed.
+            Assert.Equal(maxCode, Scalar(con, "SELECT Code_K AS [کد] FROM K_Test UNION ALL SELECT Code_K FROM K_Test WHERE Code_K < 0 ORDER BY Code_K DESC"))
         End Using
     End Sub
 
