@@ -100,7 +100,7 @@ On Error GoTo Err_
         SQL = "Select Code_ANC ,Code_TC as [کد مخاطب],dbo.Get_Name_Contact(Code_TC) as [نام مخاطب],Matn_ANC as [توضیح] From " & TMP_Ronevesht & " Where Code_TC > 0"
         E_Data.SMA(Me, DGW2, SQL, -1, -1)
 
-        DGW.Columns(0).Width = 0
+        DGW.Columns(0).Width = DGW.Columns(0).MinimumWidth
         DGW.Columns(1).Width = 100
         DGW.Columns(2).Width = 200
         DGW.Columns(3).Width = 350

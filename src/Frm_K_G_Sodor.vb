@@ -99,7 +99,7 @@ Public Class Frm_K_G_Sodor
                 Order_By = "Code_KH"
         End Select
 
-        Dim Table As String = "#" & E_Public.Get_TMP_Name(Me.Name, True)
+        Dim Table As String = "##" & E_Public.Get_TMP_Name(Me.Name, True)
         Dim Date_KH_AZ As String = "1390"
         ' Closing period as "YYYY/MM" with a zero-padded month. For example, year 1393 with the
         ' third month selected gives "1393/03".
@@ -131,8 +131,8 @@ Public Class Frm_K_G_Sodor
         ' table.
         SQL_Temp &= " , cast(0 As bigint) As Price_Kol "
 
-        ' SELECT INTO creates the working table. The "#" prefix makes it a SQL Server temporary
-        ' table tied to this connection.
+        ' SELECT INTO creates the working table. The "##" prefix makes it a SQL Server global
+        ' temporary table, which outlives this parameterized batch (a "#" table would not).
         SQL_Temp &= " INTO " & Table & " from K_Khayer Where Code_KH >0 " & SQL_Filter & SQL_Date
         SQL_Temp &= IIf(CMB_List.SelectedIndex = 0, "", " And IS_K = 1 ")
         SQL_Temp &= " Order By " & Order_By

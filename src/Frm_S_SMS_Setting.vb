@@ -101,7 +101,7 @@ Public Class Frm_S_SMS_Setting
             Select Case CType(.Rows(0)("Noe_Form"), Z_SH.Noe_SMA)
                 Case Z_SH.Noe_SMA.K_Khayer
                     CB_Form.SelectedIndex = 0
-                Case Z_SH.Noe_SMA.S_Sandogh
+                Case Z_SH.Noe_SMA.K_Sandogh
                     CB_Form.SelectedIndex = 1
                 Case Z_SH.Noe_SMA.K_Naghd
                     CB_Form.SelectedIndex = 2

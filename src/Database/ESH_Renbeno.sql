@@ -106,6 +106,8 @@ CREATE TABLE M_Naghd (Code_M_Naghd bigint NOT NULL PRIMARY KEY, Date_M_Naghd cha
 GO
 CREATE TABLE M_Havale (Code_MAH bigint NOT NULL PRIMARY KEY, Date_MAH char(10), SN_MAH varchar(50), Code_MA bigint, Code_TC int, Code_Shobe_ACC bigint, Code_Personel_ACC bigint, Code_HS int, Code_M_Mosavabe int, IS_Faktor int, Price_Kol money, Date_Tahvil char(10), Date_TG char(10), Sharh_MAH nvarchar(max), BGN tinyint DEFAULT 1, Code_User int, Date_Update datetime DEFAULT getdate(), Save_Setting nvarchar(100), Code_Shobe int, Level_U tinyint DEFAULT 0, ACC_BGN tinyint DEFAULT 1, Noe_Faktor tinyint DEFAULT 0)
 GO
+CREATE TABLE M_Taghvim (Date_M_Taghvim char(10) NOT NULL PRIMARY KEY, Afrad int, Code_User int, Date_Update datetime DEFAULT getdate())
+GO
 CREATE TABLE M_Havale_DTL (ID_MAH int IDENTITY(1,1) PRIMARY KEY, Code_MAH bigint, Code_Dore smallint, Code_AN int, Code_K int, Sharh_K nvarchar(max), Code_VH int, Num_F float, Zarib float, Price money)
 GO
 CREATE TABLE M_Sabad (Code_Sabad int NOT NULL PRIMARY KEY, Sharh_Sabad nvarchar(max), BGN tinyint DEFAULT 1, Code_User int, Date_Update datetime DEFAULT getdate(), Save_Setting nvarchar(100), Code_Shobe int, Level_U tinyint DEFAULT 0)

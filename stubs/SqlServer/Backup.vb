@@ -104,7 +104,7 @@ Partial Friend Class Session
             Try
                 PgExec("DROP SCHEMA IF EXISTS " & Xl.Q(sch) & " CASCADE; CREATE SCHEMA " & Xl.Q(sch) & "; DELETE FROM tsql.names WHERE sch = " & lit & "; DELETE FROM tsql.procs WHERE sch = " & lit)
                 PgExec("INSERT INTO tsql.names VALUES (" & lit & ", '', '', " & Xl.Lit(db) & ", NULL) ON CONFLICT DO NOTHING")
-                PgExec("SET LOCAL search_path TO " & Xl.Q(sch) & ", tsql")
+                PgExec("SET LOCAL search_path TO " & Xl.Q(sch) & ", tsql; SET LOCAL check_function_bodies = off")
                 For k = 1 To r.ReadInt32()
                     Dim tbl = GetS(r), col = GetS(r), nm = GetS(r), tt = GetS(r)
                     PgExec("INSERT INTO tsql.names VALUES (" & lit & ", " & Xl.Lit(tbl) & ", " & Xl.Lit(col) & ", " & Xl.Lit(nm) & ", " & Xl.Lit(tt) & ") ON CONFLICT DO NOTHING")

@@ -2,7 +2,7 @@
 Imports Npgsql
 
 Friend Module Compat
-    Private Const Version As Integer = 5
+    Private Const Version As Integer = 6
 
     Private Const Script As String = "
 CREATE SCHEMA IF NOT EXISTS tsql;
@@ -223,6 +223,7 @@ BEGIN
   parts := string_to_array(replace(replace(replace(n, '[', ''), ']', ''), '""', ''), '.');
   o := lower(parts[array_length(parts, 1)]);
   IF left(o, 1) = '#' THEN
+    IF upper(rtrim(typ)) <> 'U' THEN RETURN NULL; END IF;  -- a temporary object is a table
     SELECT c.oid::int INTO r FROM pg_class c WHERE c.relnamespace = pg_my_temp_schema() AND c.relname = o;
     RETURN r;
   END IF;

@@ -22,7 +22,7 @@ Partial Friend Class Session
                 If into IsNot Nothing Then
                     Dim temp = into.StartsWith("#")
                     StmtDone(&HC1, RunPg("CREATE " & If(temp, "TEMP ", "") & "TABLE " & into.TrimStart("#"c) & " AS " & q, Nothing), True)
-                    If temp Then NoteTemp(into.TrimStart("#"c))
+                    If temp AndAlso Not into.StartsWith("#""##") Then NoteTemp(into.TrimStart("#"c)) ' a ## table outlives its batch
                     Return
                 End If
                 Dim rows As Long = 0

@@ -385,7 +385,7 @@ Partial Friend Class Session
         Else
             Dim st = i
             x.ReadName(i)
-            procName = String.Join(".", x.Toks.GetRange(st, i - st).Select(Function(t) If(t.Kind = TokKind.QIdent, "[" & t.Text & "]", t.Text)))
+            procName = String.Join("", x.Toks.GetRange(st, i - st).Select(Function(t) If(t.Kind = TokKind.QIdent, "[" & t.Text & "]", t.Text)))
         End If
         Dim args As New List(Of ProcArg)
         For Each seg In x.SplitCommas(i, b)

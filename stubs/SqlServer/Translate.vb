@@ -470,7 +470,12 @@ Friend Class Xl
         If fromAt >= 0 AndAlso Toks(fromAt).U = "INTO" Then top = False   ' a new table's columns all need names
         Dim items As New List(Of String)
         For Each seg In SplitCommas(i, listEnd)
-            items.Add(SelectItem(seg(0), seg(1), top))
+            ' SELECT NULL ... INTO makes an int column in SQL Server (PostgreSQL would make it text)
+            If fromAt >= 0 AndAlso Toks(fromAt).U = "INTO" AndAlso Toks(seg(0)).U = "NULL" AndAlso (seg(1) = seg(0) + 1 OrElse Toks(seg(0) + 1).U = "AS") Then
+                items.Add("CAST(NULL AS integer)" & SelectItem(seg(0), seg(1), top).Substring(4))
+            Else
+                items.Add(SelectItem(seg(0), seg(1), top))
+            End If
         Next
         Dim sb As New StringBuilder(head & String.Join(", ", items))
         Dim restA = listEnd

@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports System.Threading
+Imports System.Linq
 Imports Renbeno
 
 ''' <summary>
@@ -105,5 +106,69 @@ Public Module ProgramHarness
                  Renbeno.My.MyProject.Forms.MdiMainForm.Show()
              End Sub)
         started = True
+    End Sub
+End Module
+
+''' <summary>
+''' Small helpers the program tests share: SQL on the program's own connection (on its UI thread), a form
+''' opened and closed around some steps, a main-menu item clicked as the user clicks it, and a modal
+''' entry form filled and saved.
+''' </summary>
+Public Module ProgramData
+    Public Function Find(ByVal Sql As String) As Object
+        Return ProgramHarness.OnUI(Function() MdlsPoblic.E_Data.Find_Data(Nothing, Sql))
+    End Function
+
+    Public Function Count(ByVal Sql As String) As Long
+        Return CLng(Val(Convert.ToString(Find(Sql))))
+    End Function
+
+    Public Sub Exec(ByVal Sql As String)
+        ProgramHarness.OnUI(Sub() Xunit.Assert.True(MdlsPoblic.E_Data.ExecuteNonquery(Nothing, Sql, CommandType.Text, Nothing, True, 0), Sql))
+    End Sub
+
+    ''' <summary>Opens a form (its Load runs), runs the steps on it and closes it.</summary>
+    Public Sub With_Form(Of T As Form)(ByVal Make As Func(Of T), ByVal Steps As Action(Of T))
+        ProgramHarness.OnUI(Sub()
+                                Dim F As T = Make()
+                                Try
+                                    F.Show()
+                                    Steps(F)
+                                Finally
+                                    F.Dispose()
+                                End Try
+                            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a main-menu item (its Click handler runs, as the user's click runs it); when the item opens
+    ''' a Frm_MSH list in the main window, runs the steps on that list and closes it.
+    ''' </summary>
+    Public Sub Menu_Click(ByVal Item As Func(Of MdiMainForm, ToolStripItem), Optional ByVal Steps As Action(Of Frm_MSH) = Nothing)
+        ProgramHarness.OnUI(Sub()
+                                Dim M As MdiMainForm = Renbeno.My.MyProject.Forms.MdiMainForm
+                                Dim Before As New List(Of Frm_MSH)(M.Controls.OfType(Of Frm_MSH))
+                                Item(M).PerformClick()
+                                Dim L As Frm_MSH = M.Controls.OfType(Of Frm_MSH).FirstOrDefault(Function(F) Not Before.Contains(F))
+                                If Steps Is Nothing Then Return
+                                Xunit.Assert.True(L IsNot Nothing, "no list opened: " & ESH.Error.ESH_Error.Last_Message)
+                                Try
+                                    Steps(L)
+                                Finally
+                                    L.Dispose()
+                                End Try
+                            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Once a modal form of type T shows, fills it and clicks its Save (CmdSave_Click, from its CmdSave); a form that Save
+    ''' left open is closed, so that a refused save fails the test instead of hanging it.
+    ''' </summary>
+    Public Sub Fill_And_Save(Of T As Form)(ByVal Fill As Action(Of T))
+        ProgramHarness.WhenShown(Of T)(Sub(F)
+                                           Fill(F)
+                                           CObj(F).CmdSave_Click(F.Controls.Find("CmdSave", True).FirstOrDefault(), EventArgs.Empty)
+                                           If F.DialogResult = DialogResult.None Then F.Close()
+                                       End Sub)
     End Sub
 End Module

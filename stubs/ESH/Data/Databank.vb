@@ -43,6 +43,8 @@ Namespace ESH.Data
                     If Value Is Nothing Then Return DBNull.Value
                 End If
                 If TypeOf Value Is String AndAlso Z_Is_Number(Type) Then Value = Val(Value.ToString.Replace(",", ""))
+                ' A ticked box goes as 1 (VB's True is -1, which CByte makes 255), as SqlClient converts it.
+                If TypeOf Value Is Boolean AndAlso Z_Is_Number(Type) Then Value = If(CBool(Value), 1, 0)
                 Select Case Type
                     Case SqlDbType.BigInt : Return CLng(Value)
                     Case SqlDbType.Int : Return CInt(Value)
@@ -268,6 +270,7 @@ Namespace ESH.Data
         Public Function ExecuteNonquery(ByVal Meform As Object, ByVal Sql As String, Optional ByVal CmdType As CommandType = CommandType.Text,
                                         Optional ByVal Params As SqlParameter() = Nothing, Optional ByVal IS_Msg As Boolean = True,
                                         Optional ByRef Affected As Long = 0) As Boolean
+            If String.IsNullOrEmpty(Sql) Then Return True   ' nothing to run: callers chain optional statements (Frm_K_G_Sodor_Dtl)
             Dim Cmd As SqlCommand = Nothing
             Try
                 Cmd = Z_Command(Sql, CmdType, Params)

@@ -110,9 +110,9 @@ Namespace ESH.Tools
             If Not IS_No_Clear Then MyBase.Clear()
         End Sub
 
-        ''' <summary>False, with a message and the focus here, when the box is empty.</summary>
+        ''' <summary>False, with a message and the focus here, when the box is enabled and empty.</summary>
         Public Function Check_Validate(Optional ByVal Caption As String = Nothing) As Boolean
-            If Text.Trim <> "" Then Return True
+            If Not Enabled OrElse Text.Trim <> "" Then Return True
             E_Error.EmptyError(Me, If(Caption, Caption_Of(Me)))
             Return False
         End Function
