@@ -295,6 +295,7 @@ Public Class DonorScreensTests
         Fill_And_Save(Of Frm_K_Naghd)(Sub(F)
                                           Assert.False(F.Z_Khayer.Enabled)
                                           Code = CLng(F.txtCode.Z_Val)
+                                          F.CMB_Shive.SelectedIndex = 0        ' this constructor leaves the payment mode unchosen
                                           F.Z_Price.z_Price = 120000
                                           F.Z_Hesab.ID = Code_HS
                                           F.Z_Sandogh.ID = Code_SN
