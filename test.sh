@@ -11,17 +11,29 @@ out=tests/Renbeno.Tests/bin/Release/net48
 # The runner sits beside the tests and keeps one app domain, so the program's folder is the tests' folder
 # and the program's main window is not closed (which would end the process) before the summary.
 find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -maxdepth 1 -type f -exec cp -n {} "$out/" \;
-rm -f "$out/results.xml"
-set +e
-(cd "$out" && MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Renbeno.Tests.dll -noappdomain -xml results.xml "$@")
-
-set -e
-[ -f "$out/results.xml" ] || exit 1
-# The results file decides: Mono may trip over the program's windows while the process ends, after the run.
-python3 - "$out/results.xml" <<'PY'
-import sys, xml.etree.ElementTree as ET
-a = ET.parse(sys.argv[1]).getroot().find('assembly')
-failed = int(a.get('failed')) + int(a.get('errors') or 0)
-print(f"{a.get('passed')} passed, {failed} failed, {a.get('skipped')} skipped")
-sys.exit(1 if failed or a.get('total') == '0' else 0)
+rm -f "$out"/results*.xml
+# Each test class runs in a process of its own (the program starts anew behind its lock in each), with a
+# time limit, so that one class's stuck window can't hold up the others; the results files decide.
+run() { (cd "$out" && MONO_IOMAP=all timeout -k 10 "${RENBENO_CLASS_TIMEOUT:-300}" xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Renbeno.Tests.dll -noappdomain -xml "results$1.xml" "${@:2}") || true; pkill -f "xml results$1.xml" || true; }
+if [ $# -gt 0 ]; then
+  run "" "$@"
+else
+  for c in $(grep -l "<Fact" tests/Renbeno.Tests/*.vb | xargs grep -h "^Public Class " | awk '{print $3}'); do
+    run "-$c" -class "Renbeno.Tests.$c"
+    [ -f "$out/results-$c.xml" ] || echo "$c: no results (stopped after ${RENBENO_CLASS_TIMEOUT:-300} s)" | tee -a "$out/missing.txt"
+  done
+fi
+python3 - "$out" <<'PY'
+import sys, glob, os, xml.etree.ElementTree as ET
+out = sys.argv[1]
+passed = failed = skipped = 0
+for f in glob.glob(os.path.join(out, 'results*.xml')):
+    a = ET.parse(f).getroot().find('assembly')
+    passed += int(a.get('passed')); skipped += int(a.get('skipped'))
+    failed += int(a.get('failed')) + int(a.get('errors') or 0)
+missing = os.path.join(out, 'missing.txt')
+if os.path.exists(missing):
+    failed += len(open(missing).read().splitlines()); os.remove(missing)
+print(f"{passed} passed, {failed} failed, {skipped} skipped")
+sys.exit(1 if failed or passed == 0 else 0)
 PY
