@@ -30,9 +30,9 @@ import sys, glob, os, xml.etree.ElementTree as ET
 out = sys.argv[1]
 passed = failed = skipped = 0
 for f in glob.glob(os.path.join(out, 'results*.xml')):
-    a = ET.parse(f).getroot().find('assembly')
-    passed += int(a.get('passed')); skipped += int(a.get('skipped'))
-    failed += int(a.get('failed')) + int(a.get('errors') or 0)
+    for a in ET.parse(f).getroot().iter('assembly'):
+        passed += int(a.get('passed') or 0); skipped += int(a.get('skipped') or 0)
+        failed += int(a.get('failed') or 0) + int(a.get('errors') or 0)
 missing = os.path.join(out, 'missing.txt')
 if os.path.exists(missing):
     failed += len(open(missing).read().splitlines()); os.remove(missing)
