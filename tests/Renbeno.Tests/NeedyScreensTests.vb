@@ -399,23 +399,28 @@ Public Class NeedyScreensTests
     <Fact>
     Public Sub M10_Taghvim_FromTheMenu_SavesTheDaysFamilySize()
         Dim Day As String = Nothing
-        ' The form's Load lays the days out with DoEvents between them, so the steps wait for the last day.
-        Dim Steps As Action(Of Frm_M_Taghvim) = Nothing
-        Steps = Sub(F)
-                    Dim Z As Z_Taghvim_Tozi = F.Controls.OfType(Of Z_Taghvim_Tozi).FirstOrDefault(Function(X) X.Visible AndAlso Convert.ToString(X.z_Date).EndsWith("/10"))
-                    If Z Is Nothing OrElse Not F.Text.Contains(Left(MeDate, 4)) Then ProgramHarness.WhenShown(Steps) : Return
-                    Try
-                        Day = Z.z_Date
-                        Z.Z_Afrad = 99
-                        F.CmdSave_Click(Nothing, EventArgs.Empty)
-                    Finally
-                        F.Close()
-                    End Try
-                End Sub
-        ProgramHarness.WhenShown(Steps)
         Exec("DELETE FROM M_Taghvim WHERE Date_M_Taghvim = '" & Left(MeDate, 8) & "10'")
-        Menu_Click(Function(M) M.Mt_M_TG)
-        Assert.True(Left(MeDate, 8) & "10" = Day, String.Join(" | ", ProgramHarness.UI_Errors))
+        ' With the program's setting for screens inside the main window (IS_Modal off), the menu item opens
+        ' the calendar there and returns, once its Load has laid out the month.
+        Mdls_Amval.IS_Modal = False
+        Try
+            Menu_Click(Function(M) M.Mt_M_TG)
+        Finally
+            Mdls_Amval.IS_Modal = True
+        End Try
+        ProgramHarness.OnUI(Sub()
+                                Dim F As Frm_M_Taghvim = Main().Controls.OfType(Of Frm_M_Taghvim).First()
+                                Try
+                                    Dim Z As Z_Taghvim_Tozi = F.Controls.OfType(Of Z_Taghvim_Tozi).First(Function(X) X.Visible AndAlso Convert.ToString(X.z_Date).EndsWith("/10"))
+                                    Day = Z.z_Date
+                                    Z.Z_Afrad = 99
+                                    F.CmdSave_Click(Nothing, EventArgs.Empty)
+                                Finally
+                                    F.Close()
+                                    F.Dispose()
+                                End Try
+                            End Sub)
+        Assert.Equal(Left(MeDate, 8) & "10", Day)
         Saved("M_Taghvim Where Date_M_Taghvim = '" & Day & "' AND Afrad = 99")
     End Sub
 
