@@ -29,31 +29,6 @@ Public Class AccountFormsTests
         ESH_Error.AutoAnswer = Nothing
     End Sub
 
-    Private Shared Function Find(ByVal Sql As String) As Object
-        Return ProgramHarness.OnUI(Function() MdlsPoblic.E_Data.Find_Data(Nothing, Sql))
-    End Function
-
-    Private Shared Function Count(ByVal Sql As String) As Long
-        Return CLng(Val(Convert.ToString(Find(Sql))))
-    End Function
-
-    Private Shared Sub Exec(ByVal Sql As String)
-        ProgramHarness.OnUI(Sub() Assert.True(MdlsPoblic.E_Data.ExecuteNonquery(Nothing, Sql, CommandType.Text, Nothing, True, 0), Sql))
-    End Sub
-
-    ''' <summary>Opens a form (its Load runs), runs the steps on it and closes it.</summary>
-    Private Shared Sub With_Form(Of T As Form)(ByVal Make As Func(Of T), ByVal Steps As Action(Of T))
-        ProgramHarness.OnUI(Sub()
-                                Dim F As T = Make()
-                                Try
-                                    F.Show()
-                                    Steps(F)
-                                Finally
-                                    F.Dispose()
-                                End Try
-                            End Sub)
-    End Sub
-
     Private Shared Sub Seed()
         Dim U As String = ", 1, 1, " & MdlUser.Code_Shobe & ", 0)"
         Exec("DELETE FROM S_Hesab WHERE Code_HS IN (" & Code_HS & "," & Code_HS2 & ")")

@@ -28,24 +28,6 @@ Public Class DonorForms1Tests
         ESH_Error.AutoAnswer = Nothing
     End Sub
 
-    Private Shared Function Find(ByVal Sql As String) As Object
-        Return ProgramHarness.OnUI(Function() MdlsPoblic.E_Data.Find_Data(Nothing, Sql))
-    End Function
-
-    Private Shared Function Count(ByVal Sql As String) As Long
-        Return CLng(Val(Convert.ToString(Find(Sql))))
-    End Function
-
-    Private Shared Sub Exec(ByVal Sql As String)
-        ProgramHarness.OnUI(Sub() Assert.True(MdlsPoblic.E_Data.ExecuteNonquery(Nothing, Sql, CommandType.Text, Nothing, True, 0), Sql))
-    End Sub
-
-    ''' <summary>Deletes a record as the Frm_MSH list does.</summary>
-    Private Shared Sub Delete_Row(ByVal Table As String, ByVal Code_Name As String, ByVal Code As Long)
-        ProgramHarness.OnUI(Sub() Assert.True(MdlsPoblic.E_Data.MsgBox_Delete(Nothing, Table, Code_Name, Code, "", "", False, False)))
-        Assert.Equal(0L, Count("Select Count(*) From " & Table & " Where " & Code_Name & " = " & Code))
-    End Sub
-
     ''' <summary>The record is a row of its Frm_MSH list (the list's own query, filtered to the record).</summary>
     Private Shared Sub In_List(ByVal Noe As Z_SH.Noe_SMA, ByVal Filter As String, ByVal Code As Long)
         Dim Found As Boolean
@@ -58,19 +40,6 @@ Public Class DonorForms1Tests
                                 End Try
                             End Sub)
         Assert.True(Found, Noe.ToString & " " & Code & ": " & ESH_Error.Last_Message)
-    End Sub
-
-    ''' <summary>Opens a form (its Load runs), runs the steps on it and closes it.</summary>
-    Private Shared Sub With_Form(Of T As Form)(ByVal Make As Func(Of T), ByVal Steps As Action(Of T))
-        ProgramHarness.OnUI(Sub()
-                                Dim F As T = Make()
-                                Try
-                                    F.Show()
-                                    Steps(F)
-                                Finally
-                                    F.Dispose()
-                                End Try
-                            End Sub)
     End Sub
 
     ''' <summary>

@@ -28,38 +28,6 @@ Public Class NeedyFormsTests
         ESH_Error.AutoAnswer = Nothing
     End Sub
 
-    Private Shared Function Find(ByVal Sql As String) As Object
-        Return ProgramHarness.OnUI(Function() MdlsPoblic.E_Data.Find_Data(Nothing, Sql))
-    End Function
-
-    Private Shared Function Count(ByVal Sql As String) As Long
-        Return CLng(Val(Convert.ToString(Find(Sql))))
-    End Function
-
-    Private Shared Sub Exec(ByVal Sql As String)
-        ProgramHarness.OnUI(Sub() Assert.True(MdlsPoblic.E_Data.ExecuteNonquery(Nothing, Sql, CommandType.Text, Nothing, True, 0), Sql))
-    End Sub
-
-    ''' <summary>Deletes a record as the Frm_MSH list does.</summary>
-    Private Shared Sub Delete_Row(ByVal Table As String, ByVal Code_Name As String, ByVal Code As Long)
-        ProgramHarness.OnUI(Sub() Assert.True(MdlsPoblic.E_Data.MsgBox_Delete(Nothing, Table, Code_Name, Code, "", "", False, False)))
-        Assert.Equal(0L, Count("Select Count(*) From " & Table & " Where " & Code_Name & " = " & Code))
-    End Sub
-
-    ''' <summary>Opens a form (its Load runs), runs the steps on it and closes it.</summary>
-    Private Shared Sub With_Form(Of T As Form)(ByVal Make As Func(Of T), ByVal Steps As Action(Of T))
-        ProgramHarness.OnUI(Sub()
-                                ESH_Error.Last_Message = ""
-                                Dim F As T = Make()
-                                Try
-                                    F.Show()
-                                    Steps(F)
-                                Finally
-                                    F.Dispose()
-                                End Try
-                            End Sub)
-    End Sub
-
     ''' <summary>The save did not go through, and the user was told why.</summary>
     Private Shared Sub Refused(ByVal F As Form, ByVal Reason As String)
         Assert.NotEqual(DialogResult.Yes, F.DialogResult)

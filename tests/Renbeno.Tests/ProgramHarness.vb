@@ -130,6 +130,7 @@ Public Module ProgramData
     ''' <summary>Opens a form (its Load runs), runs the steps on it and closes it.</summary>
     Public Sub With_Form(Of T As Form)(ByVal Make As Func(Of T), ByVal Steps As Action(Of T))
         ProgramHarness.OnUI(Sub()
+                                ESH.Error.ESH_Error.Last_Message = ""
                                 Dim F As T = Make()
                                 Try
                                     F.Show()
@@ -138,6 +139,12 @@ Public Module ProgramData
                                     F.Dispose()
                                 End Try
                             End Sub)
+    End Sub
+
+    ''' <summary>Deletes a record as the Frm_MSH list does.</summary>
+    Public Sub Delete_Row(ByVal Table As String, ByVal Code_Name As String, ByVal Code As Long)
+        ProgramHarness.OnUI(Sub() Xunit.Assert.True(MdlsPoblic.E_Data.MsgBox_Delete(Nothing, Table, Code_Name, Code, "", "", False, False)))
+        Xunit.Assert.Equal(0L, Count("Select Count(*) From " & Table & " Where " & Code_Name & " = " & Code))
     End Sub
 
     ''' <summary>

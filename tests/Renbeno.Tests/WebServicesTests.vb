@@ -152,26 +152,6 @@ Public Class WebServicesTests
         Assert.Equal(1L, WS.Get_Renbeno_Info(7001, "pw", U2.Code_Renbeno).Count_Madad)
     End Sub
 
-    Private Shared Function Find(ByVal Sql As String) As Object
-        Return ProgramHarness.OnUI(Function() MdlsPoblic.E_Data.Find_Data(Nothing, Sql))
-    End Function
-
-    Private Shared Sub Exec(ByVal Sql As String)
-        ProgramHarness.OnUI(Sub() Assert.True(MdlsPoblic.E_Data.ExecuteNonquery(Nothing, Sql, CommandType.Text, Nothing, True, 0), Sql))
-    End Sub
-
-    Private Shared Sub With_Form(Of T As Form)(ByVal Make As Func(Of T), ByVal Steps As Action(Of T))
-        ProgramHarness.OnUI(Sub()
-                                Dim F As T = Make()
-                                Try
-                                    F.Show()
-                                    Steps(F)
-                                Finally
-                                    F.Dispose()
-                                End Try
-                            End Sub)
-    End Sub
-
     Private Sub Sync_Form(ByVal IS_Send As Boolean, ByVal Shobe As String, ByVal Pass As String)
         With_Form(Function() New Frm_ST_Sync(IS_Send),
                   Sub(F)
