@@ -142,7 +142,7 @@ Public Class Frm_A_Kala
         If CheckBox1.Checked Then
             ' Stock is computed per item only while the box is checked, using the database of this
             ' period.
-            sql &= " " & A_Data_Base(Code_Dore) & "dbo.A_Mojody(Code_K," & Val(TableName) & "," & 0 & ",'" & Replace(cDate_F, "'", "''") & "') as [موجودي],0 as ID_FF "
+            sql &= " " & A_Data_Base(Code_Dore) & "dbo.A_Mojody(Code_K," & cCode_Anbar & "," & 0 & ",'" & Replace(cDate_F, "'", "''") & "') as [موجودي],0 as ID_FF "
         Else
             sql &= " Null as [موجودي],0 as ID_FF "
         End If

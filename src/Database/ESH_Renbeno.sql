@@ -265,7 +265,7 @@ CREATE TABLE A_T_Anbar (Code_AN int NOT NULL PRIMARY KEY, Name_AN nvarchar(100),
 GO
 CREATE TABLE A_T_Groh (Code_A_T_Groh int NOT NULL PRIMARY KEY, Name_A_T_Groh nvarchar(100), Code_A_GH int, NG varchar(200))
 GO
-CREATE TABLE A_T_Kala (Code_K int NOT NULL PRIMARY KEY, Name_K nvarchar(100), SN_K varchar(50), Name_KE nvarchar(100), Code_VH int, Code_AT int, Code_A_KNoe int, Code_A_T_Groh int, Min_K money, Max_K money, Had_K money, Price_Pish money, Matn nvarchar(max), BGN tinyint DEFAULT 1, Code_User int, Date_Update datetime DEFAULT getdate(), Save_Setting nvarchar(100), Code_Shobe int, Level_U tinyint DEFAULT 0)
+CREATE TABLE A_T_Kala (Code_K int NOT NULL PRIMARY KEY, Name_K nvarchar(100), SN_K varchar(50), Name_KE nvarchar(100), Matn nvarchar(max), Min_K money, Max_K money, Had_K money, Code_VH int, Code_AT int, Code_A_KNoe int, Code_A_T_Groh int, BGN tinyint DEFAULT 1, Price_Pish money, Code_User int, Date_Update datetime DEFAULT getdate(), Save_Setting nvarchar(100), Code_Shobe int, Level_U tinyint DEFAULT 0)
 GO
 CREATE TABLE A_Eftetahie (Code_AE int NOT NULL PRIMARY KEY, Date_EF char(10), Code_AN int, Code_K int, Code_VH int, Num_F float, Price money, BGN tinyint DEFAULT 1, Code_User int, Date_Update datetime DEFAULT getdate(), Save_Setting nvarchar(100), Code_Shobe int, Level_U tinyint DEFAULT 0)
 GO
@@ -861,9 +861,9 @@ EXEC (@S)
 END
 GO
 -- rows to start: settings, the current period, the main branch, tree roots, base-list kinds
-INSERT INTO Setting (Code_Set, Titr_Report, Company_Desc, Company_ADD, Code_Dore, Ghabz_K_Naghd, Ghabz_K_Havale, Ghabz_S_Khadamat, Bank_Melat_SH, Bank_Meli_SH, Bank_Saderat_SH, IS_Sandogh_SS, IS_Editable, IS_Wait, IS_Finger, IS_Shobe, IS_CodeMelli, IS_Naghd_GS, IS_Log_New, IS_Date_Riali, Noe_SN_Takhlie, Voip_hostname, Voip_port, Voip_username, Voip_password, Voip_City, Voip_Code, Voip_SIPType, Back_Dir, Back_Auto, Back_Sub, Back_Client, Back_Enc, Back_Pass) VALUES (1, N'', N'', N'', 1, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, 0, 1, 0, 0, '', 0, '', '', '', '', 'SIP', N'', 0, 0, 0, 0, '')
+INSERT INTO Setting (Code_Set, Titr_Report, Company_Desc, Company_ADD, Code_Dore, Ghabz_K_Naghd, Ghabz_K_Havale, Ghabz_S_Khadamat, Bank_Melat_SH, Bank_Meli_SH, Bank_Saderat_SH, IS_Sandogh_SS, IS_Editable, IS_Wait, IS_Finger, IS_Shobe, IS_CodeMelli, IS_Naghd_GS, IS_Log_New, IS_Date_Riali, Noe_SN_Takhlie, Voip_hostname, Voip_port, Voip_username, Voip_password, Voip_City, Voip_Code, Voip_SIPType, Back_Dir, Back_Auto, Back_Sub, Back_Client, Back_Enc, Back_Pass) VALUES (1, N'', N'', N'', 0, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, 0, 1, 0, 0, '', 0, '', '', '', '', 'SIP', N'', 0, 0, 0, 0, '')
 GO
-INSERT INTO A_T_Dore (Code_Dore, Name_Dore, Data_Dore, BGN) VALUES (1, N'دوره جاری', N'ESH_Renbeno', 1)
+INSERT INTO A_T_Dore (Code_Dore, Name_Dore, Data_Dore, BGN) VALUES (0, N'دوره جاری', N'ESH_Renbeno', 1)
 GO
 INSERT INTO S_Shobe (Code_Shobe, Name_Shobe, Noe_Shobe, BGN) VALUES (100, N'دفتر مرکزی', 0, 1)
 GO

@@ -75,7 +75,7 @@ Public Class NeedyScreensTests
         Exec("INSERT INTO A_T_Kala (Code_K, Name_K, BGN) VALUES (9171, N'روغن', 1)")
         Dim MAH As Long = Count("Select ISNULL(Max(Code_MAH),0) + 1 From M_Havale")
         Exec("INSERT INTO M_Havale (Code_MAH, Date_MAH, Code_MA, Code_HS, Price_Kol, BGN) VALUES (" & MAH & ", '1390/02/01', " & Code_MA & ", " & Code_HS & ", 5000, 1)")
-        Exec("INSERT INTO M_Havale_DTL (Code_MAH, Code_Dore, Code_AN, Code_K, Num_F, Zarib, Price) VALUES (" & MAH & ", 1, 1, 9171, 5, 1, 1000)")
+        Exec("INSERT INTO M_Havale_DTL (Code_MAH, Code_Dore, Code_AN, Code_K, Num_F, Zarib, Price) VALUES (" & MAH & ", 0, 1, 9171, 5, 1, 1000)")
         Exec("INSERT INTO M_Darman (Code_M_Darman, Date_M_Darman, Code_MA, Code_Dr, Price_M_Darman, Price_M_Darman2, Code_HS, BGN) VALUES (" &
              Count("Select ISNULL(Max(Code_M_Darman),0) + 1 From M_Darman") & ", '1390/02/01', " & Code_MA & ", " & Code_Dr & ", 1000, 1000, " & Code_HS & ", 1)")
         Exec("INSERT INTO M_Madarek (Code_SMD, Date_SMD, Code_MA, BGN) VALUES (" & Count("Select ISNULL(Max(Code_SMD),0) + 1 From M_Madarek") & ", '1390/02/01', " & Code_MA & ", 1)")
