@@ -14,7 +14,8 @@ find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -maxdepth 1 -type 
 rm -f "$out"/results*.xml
 # Each test class runs in a process of its own (the program starts anew behind its lock in each), with a
 # time limit, so that one class's stuck window can't hold up the others; the results files decide.
-run() { (cd "$out" && MONO_IOMAP=all timeout -k 10 "${RENBENO_CLASS_TIMEOUT:-300}" xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Renbeno.Tests.dll -noappdomain -xml "results$1.xml" "${@:2}") || true; pkill -f "xml results$1.xml" || true; }
+# The results file's full path names this run's processes alone (another checkout may be running its own).
+run() { (cd "$out" && MONO_IOMAP=all timeout -k 10 "${RENBENO_CLASS_TIMEOUT:-300}" xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Renbeno.Tests.dll -noappdomain -xml "$PWD/results$1.xml" "${@:2}") || true; pkill -f "xml $PWD/$out/results$1.xml" || true; }
 if [ $# -gt 0 ]; then
   run "" "$@"
 else
