@@ -45,10 +45,10 @@ Public Class Frm_R_Event_Paraf
 
     Private Function Save_Data() As Boolean
         Dim Sql As String
-        Sql = " Insert into R_Event (Code_User,Noe_Event,Status_Event,Date_Event,Fori_Event,Code_ANS,Code_ANR,Code_Mail,ID_RCV,ID_Event_G,Matn_Event) "
+        Sql = " Insert into R_Event (Code_User,Noe_Event,Status_Event,Date_Event,Fori_Event,Code_ANS,Code_ANR,Code_Mail,ID_RCV,Code_R_Note,ID_Event_G,Matn_Event) "
         ' The new row copies the original's fields, stores its ID_Event as ID_Event_G, and doubles
         ' quotes so the note stays inside the SQL literal.
-        Sql += " Select " & Val(Z_Users.ID) & "," & 50 & ",Status_Event,Getdate(),Fori_Event,Code_ANS,Code_ANR,Code_Mail,ID_RCV,ID_Event," & _
+        Sql += " Select " & Val(Z_Users.ID) & "," & 50 & ",Status_Event,Getdate(),Fori_Event,Code_ANS,Code_ANR,Code_Mail,ID_RCV,Code_R_Note,ID_Event," & _
         "'" & txtMatn.Text.Trim.Replace("'", "''") & "'" & _
         " From R_Event Where ID_Event = " & Me.ID_Event_G
 

@@ -45,7 +45,7 @@ Public Module Mdls_Event
                 Sql = Ins & "Code_Mail) VALUES (@Code_User, @Noe, 1, GETDATE(), 0, @Code)"
             Case Event_Class.Event_Type.Paraf
                 Sql = Ins & "Code_R_Paraf, Matn_Event) SELECT N.Code_User_Note, @Noe, 1, GETDATE(), N.Fori_R_Note, P.Code_R_Paraf, P.Matn_R_Paraf FROM R_Paraf P INNER JOIN R_Note N ON P.Code_R_Note = N.Code_R_Note WHERE P.Code_R_Paraf = @Code AND N.Code_User_Note > 0; " &
-                      Ins & "Code_R_Paraf, Matn_Event) SELECT E.Code_User_Erja, @Noe, 1, GETDATE(), E.Fori_R_Erja, P.Code_R_Paraf, P.Matn_R_Paraf FROM R_Paraf P INNER JOIN R_Erja E ON P.Code_Erja = E.Code_Erja WHERE P.Code_R_Paraf = @Code AND E.Code_User_Erja > 0"
+                      Ins & "Code_R_Paraf, Matn_Event) SELECT E.Code_User_Erja, @Noe, 1, GETDATE(), E.Fori_R_Erja, P.Code_R_Paraf, P.Matn_R_Paraf FROM R_Paraf P INNER JOIN R_Erja E ON P.Code_Erja = E.Code_R_Erja WHERE P.Code_R_Paraf = @Code AND E.Code_User_Erja > 0"
             Case Else
                 Return False
         End Select
@@ -56,12 +56,16 @@ Public Module Mdls_Event
         Return E_Data.ExecuteNonquery(Meform, Sql, CommandType.Text, Params.Params, True, 0)
     End Function
 
-    ''' <summary>Pops up each new event of the user once (the timer of the main window calls it).</summary>
+    ''' <summary>
+    ''' Pops up once each event of the user neither received yet (no Date_Recive: an event forwarded by
+    ''' Frm_R_Event_Paraf keeps the status of the one it forwards) nor archived (the timer of the main
+    ''' window calls it).
+    ''' </summary>
     Public Sub MDL_Event_Load(ByVal Meform As Form)
         Dim DT As New DataTable
         Dim Params As New ESH.Data.Databank.ESH_ParametrCollection
         Params.Add("@Code_User", SqlDbType.Int, E_User.z_User.Code_User)
-        If Not E_Data.Open_Data(Meform, DT, "SELECT ID_Event FROM R_Event WHERE Code_User = @Code_User AND Status_Event = 1 ORDER BY ID_Event", Params.Params, False) Then Exit Sub
+        If Not E_Data.Open_Data(Meform, DT, "SELECT ID_Event FROM R_Event WHERE Code_User = @Code_User AND Date_Recive IS NULL AND Status_Event < 10 ORDER BY ID_Event", Params.Params, False) Then Exit Sub
         For Each Row As DataRow In DT.Rows
             Dim ID_Event As Long = CLng(Row(0))
             If Shown.Contains(ID_Event) Then Continue For

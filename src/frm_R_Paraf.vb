@@ -76,7 +76,7 @@ Public Class Frm_R_Paraf
 
             Case Mdls_Event.Zen_Noe_Event.Erja
                 FieldName = "Code_Erja"
-                FarSQLText = " Update R_Erja Set BGS= " & COM_BGS.SelectedIndex + 1 & " , BGN = " & COM_BGN.SelectedIndex + 2 & " Where " & FieldName & " = " & Code_Event
+                FarSQLText = " Update R_Erja Set BGS= " & COM_BGS.SelectedIndex + 1 & " , BGN = " & COM_BGN.SelectedIndex + 2 & " Where Code_R_Erja = " & Code_Event
 
         End Select
 
