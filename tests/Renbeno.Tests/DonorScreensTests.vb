@@ -270,6 +270,32 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
+    Public Sub K08_G_Ghabz_EditedFromTheCollectionList_SavesTheReceipt()
+        Exec("DELETE FROM K_Ghabz WHERE Code_KH = 918106")
+        Exec("DELETE FROM K_Khayer WHERE Code_KH = 918106")
+        Exec("INSERT INTO K_Khayer (Code_KH, Name_KH, Fame_KH, BGN, Code_User, Code_Shobe, Level_U) VALUES (918106, N'سارا', N'ویرایش قبض', 1, 1, " & MdlUser.Code_Shobe & ", 0)")
+        Exec("INSERT INTO K_Ghabz (Code_K_Ghabz, Date_K_Ghabz, Code_KH, Code_KT, Code_HS, Price, Babat, Noe_Ghabz, BGN, Code_User, Code_Shobe, Level_U) VALUES (918106, '1402/01/01', 918106, " & Code_KT & ", " & Code_HS & ", 50000, N'مشارکت', 25, 1, 1, " & MdlUser.Code_Shobe & ", 0)")
+        Donor_Filter(918106, 918106)
+        ProgramHarness.WhenShown(Of Frm_K_G_Vosol)(Sub(F)
+                                                       F.Cmd_Filter.PerformClick()
+                                                       F.CmdReport_Click(F.CmdReport, EventArgs.Empty)
+                                                       If F.Visible Then F.Close()
+                                                   End Sub)
+        ' The list's save button edits the receipt of the current row.
+        ProgramHarness.WhenShown(Of Frm_S_Pr)(Sub(P)
+                                                  P.CmdSave_Click(P.CmdSave, EventArgs.Empty)
+                                                  P.Close()
+                                              End Sub)
+        Fill_And_Save(Of Frm_K_G_Ghabz)(Sub(F)
+                                            Assert.Equal(50000.0, F.Z_Price1.z_Price)
+                                            F.Z_Price1.z_Price = 70000
+                                            F.txtMatn.Text = "مشارکت ویرایش شده"
+                                        End Sub)
+        Menu_Click(Function(M) M.MT_K_Vosol)
+        Saved("K_Ghabz Where Code_K_Ghabz = 918106 AND Price = 70000 AND Babat = N'مشارکت ویرایش شده' AND Code_KH = 918106 AND BGN = 1")
+    End Sub
+
+    <Fact>
     Public Sub K15_KD_Tasvie_FromTheListOfPrintedReceipts_SettlesTheReceipt()
         Exec("DELETE FROM KD_Ghabz WHERE Code_KD_Ghabz = 918105")
         Exec("INSERT INTO KD_Ghabz (Code_KD_Ghabz, SN_KD_Ghabz, Code_KT, Date_KD_Tahvil, Matn_KD_Tahvil, BGN, Code_User, Code_Shobe, Level_U) VALUES (918105, 918105, " & Code_KT & ", '1402/01/01', N'تحویل صفحه', 2, 1, " & MdlUser.Code_Shobe & ", 0)")
