@@ -489,7 +489,7 @@ Partial Class Frm_AN_Jalase
         Me.Z_Costume1.Font = New System.Drawing.Font("B Traffic", 12.0!, System.Drawing.FontStyle.Bold)
         Me.Z_Costume1.Location = New System.Drawing.Point(99, 7)
         Me.Z_Costume1.Name = "Z_Costume1"
-        Me.Z_Costume1.Name_Table = "H_Hamayesh"
+        Me.Z_Costume1.Name_Table = "AN_Jalase"
         Me.Z_Costume1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.Z_Costume1.Size = New System.Drawing.Size(611, 368)
         Me.Z_Costume1.TabIndex = 3

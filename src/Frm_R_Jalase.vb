@@ -131,6 +131,10 @@ Public Class Frm_R_Jalase
         Prm.Add("@Date_M_Darkhast", SqlDbType.VarChar, Z_Date1.Text, False, 0)
         Prm.Add("@Code_MA", SqlDbType.Int, Z_Afrad.ID, False, 0)
         Prm.Add("@Code_Sl_Noe", SqlDbType.Int, Z_Sl_Noe.ID, False, 0)
+        ' The form has no price, result or request list: the request is saved without them (price 0, as Frm_M_Darkhast saves one unpriced).
+        Prm.Add("@Price_M_Darkhast", SqlDbType.Int, 0, False, 0)
+        Prm.Add("@Code_SL_Natije", SqlDbType.Int, Nothing, True, 0)
+        Prm.Add("@Z_List_Darkhast", SqlDbType.VarChar, Nothing, True, 0)
         Prm.Add("@Matn_M_Darkhast", SqlDbType.VarChar, Textbox1.Text, False, 0)
         Prm.Add("@BGN", SqlDbType.TinyInt, 1, False, 0)
 

@@ -43,6 +43,7 @@ Partial Class Frm_R_Tamas
         Me.CmdExit = New System.Windows.Forms.Button()
         Me.Z_User_Combo1 = New Renbeno.Z_User_Combo()
         Me.CmdSave = New System.Windows.Forms.Button()
+        Me.CmdErja = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -253,6 +254,18 @@ Partial Class Frm_R_Tamas
         Me.txtMatn.Size = New System.Drawing.Size(540, 110)
         Me.txtMatn.TabIndex = 17
         '
+        'CmdErja
+        '
+        Me.CmdErja.BackColor = My.MySettings.Default.Cmd_BackColor
+        Me.CmdErja.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.CmdErja.Location = New System.Drawing.Point(558, 340)
+        Me.CmdErja.Name = "CmdErja"
+        Me.CmdErja.Size = New System.Drawing.Size(70, 35)
+        Me.CmdErja.TabIndex = 19
+        Me.CmdErja.Text = "ارجاع"
+        Me.ToltHelp.SetToolTip(Me.CmdErja, "ارجاع تماس به کاربر")
+        Me.CmdErja.UseVisualStyleBackColor = False
+        '
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.CmdSave)
@@ -301,6 +314,7 @@ Partial Class Frm_R_Tamas
         '
         Me.CancelButton = Me.CmdExit
         Me.ClientSize = New System.Drawing.Size(640, 520)
+        Me.Controls.Add(Me.CmdErja)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.txtMatn)
         Me.Controls.Add(Me.Label7)
@@ -350,4 +364,5 @@ Partial Class Frm_R_Tamas
     Friend WithEvents CmdExit As System.Windows.Forms.Button
     Friend WithEvents Z_User_Combo1 As Renbeno.Z_User_Combo
     Friend WithEvents CmdSave As System.Windows.Forms.Button
+    Friend WithEvents CmdErja As System.Windows.Forms.Button
 End Class

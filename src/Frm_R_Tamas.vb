@@ -3,10 +3,13 @@ Imports ESH.Data
 ''' A phone call (R_Tamas): when and with whom, its kind, reason and result (base lists) and a note.
 ''' The person called is a donor (Code_KH), a member of a needy family (Code_MA) or a contact
 ''' (Code_TC); for a charity box, a collector or a doctor the call keeps his name and number alone.
+''' A referral of the call to a user (Frm_R_Erja, R_Erja) is saved with it.
 ''' </summary>
 Public Class Frm_R_Tamas
 
     Private TableCode As Long
+    ''' <summary>The call's referral (Frm_R_Erja fills it); saved with the call when it has a subject.</summary>
+    Private Erja_Obj As New Frm_R_Erja.Erja_Obj_Str
     ''' <summary>The kinds of person CMB_CRM offers, in its order, and the column of each one's number.</summary>
     Private Shared ReadOnly Kinds() As Z_SH.Noe_SMA = {Z_SH.Noe_SMA.K_Khayer, Z_SH.Noe_SMA.K_Sandogh, Z_SH.Noe_SMA.M_Afrad, Z_SH.Noe_SMA.S_Tahsildar, Z_SH.Noe_SMA.M_Doctor, Z_SH.Noe_SMA.AN_Contact}
     Private Shared ReadOnly Tel_Cols() As String = {"ISNULL(NULLIF(Tel1, ''), Mobile)", "ISNULL(NULLIF(Tel, ''), Mobile)", "Mobile_MA", "Mobile", "ISNULL(NULLIF(Tel1, ''), Mobile)", "ISNULL(NULLIF(Tel_TC, ''), Mobile)"}
@@ -97,9 +100,17 @@ Public Class Frm_R_Tamas
         If Not Z_SL_Elat.Check_Validate() Then Exit Sub
         If Not Z_SL_Natije.Check_Validate() Then Exit Sub
         If Save_Data() Then
+            ' The referral is of the call's code as saved (Save_Data may renumber a repeated code).
+            Erja_Obj.Code_R_Tamas = txtCode.Z_Val
+            If Not MDL_CRM_SAVE_Erja(Me, Erja_Obj.Code_R_Tamas, Erja_Obj) Then Exit Sub
             E_Public.User_Log(ESH.Public.User.ZS_User_Log.New_Edit, txtCode.Text, Me.Text)
             Me.DialogResult = System.Windows.Forms.DialogResult.Yes
         End If
+    End Sub
+
+    Private Sub CmdErja_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdErja.Click
+        ' Frm_R_Erja shows itself modally in its constructor and writes Erja_Obj back on its save.
+        Call New Frm_R_Erja(Erja_Obj).Dispose()
     End Sub
 
     Public Sub L_Data()
