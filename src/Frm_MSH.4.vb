@@ -60,10 +60,12 @@ Partial Public Class Frm_MSH
         xFind.New_List("Code_User", "كد كاربر", Find_Object.Noe_Object.Num, -1, True)
         xFind.New_List("Name_User", "نام كاربر", Find_Object.Noe_Object.Txt, -1, True)
 
-        ' Mobile and email columns, and the VOIP button, are added only for users allowed to see
-        ' contact details.
+        ' Mobile and email columns, and the VOIP, SMS and email buttons, are added only for users
+        ' allowed to see contact details.
         If E_User.IS_Mobile_View_K Then
             cmdVOIP.Visible = True
+            cmdSMS.Visible = True
+            cmdEmail.Visible = True
             xFind.New_List("Mobile_User", "همراه", Find_Object.Noe_Object.Txt, -1, True)
             xFind.New_List("Email_User", "آدرس ايميل", Find_Object.Noe_Object.Txt, -1, True)
         End If

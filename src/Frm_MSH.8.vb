@@ -69,6 +69,7 @@ Partial Public Class Frm_MSH
         MSH.Format_Auto()
     End Sub
     Sub SMA_S_Tamas()
+        cmdVOIP.Visible = True
         MainTableName = "R_Tamas"
         MainCodeName = "Code_R_Tamas"
         xFind.New_List("Code_R_Tamas", "كد", Noe_Object.Num)

@@ -117,9 +117,9 @@ Partial Public Class Frm_MSH
 
             Case Z_SH.Noe_SMA.AN_Contact
                 Dim Code_TC As Long = Val(MSH.CurrentDataRow(0))
-                ' Val turns the mobile text into a number, so leading zeros are not kept and text
-                ' without leading digits gives 0.
-                Dim Mobile As Long = Val(MSH.CurrentDataRow("همراه"))
+                ' The number goes as written, with its leading zero; an empty one leaves the
+                ' contact's stored mobile.
+                Dim Mobile As Object = MSH.CurrentDataRow("همراه")
                 MDL_SMS_Send_Save(Me, 0, Noe_form, Code_TC, Mobile, False, False)
 
             Case Z_SH.Noe_SMA.S_Tahsildar
