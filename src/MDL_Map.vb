@@ -75,6 +75,7 @@ Module MDL_Map
                     & " Drop Table #TMP1_GPS" _
                     & "" _
             , True) Then
+            E_Public.Mdl_Wait_Remove(MeForm)
             Return False
         End If
 

@@ -5,8 +5,9 @@ Imports Xunit
 
 ''' <summary>
 ''' The forms of accounts, calls and settings (issue 14), behind the licence check: each saves what it
-''' is for and the test reads the rows back. The rows they look up (accounts, a cash box, a bank with a
-''' cheque book, a donor, list items, areas, a conference) have codes of their own (9141...).
+''' is for and the test reads the rows back; a form that a main-menu item (or its list) opens is opened
+''' so. The rows they look up (accounts, a cash box, a bank with a cheque book, a donor, list items,
+''' areas, a conference) have codes of their own (9141...).
 ''' </summary>
 <Collection("Database")>
 Public Class AccountFormsTests
@@ -59,32 +60,33 @@ Public Class AccountFormsTests
 
     <Fact>
     Public Sub Pardakht_ChequeFromBank_TakesItsLeaf_CopyIsANewDocument()
-        Dim Code As Long
-        With_Form(Function() New Frm_S_Pardakht(0, False),
-                  Sub(F)
-                      Code = CLng(F.txtCode.Z_Val)
-                      F.CMB_Noe.SelectedIndex = 1
-                      F.CMB_Type_Bed.SelectedIndex = 4
-                      F.Z_Bed.ID = Code_Bank
-                      F.CMB_Type_Bes.SelectedIndex = 0
-                      F.Z_Bes.ID = Code_HS
-                      F.Z_Price.z_Price = 500000
-                      F.Z_Check.ID = Code_Leaf
-                      Assert.Equal("5001", F.txtFish.Text)
-                      F.CmdSave_Click(Nothing, Nothing)
-                      Assert.Equal(DialogResult.Yes, F.DialogResult)
-                  End Sub)
+        Dim Code, Copy As Long
+        Menu_List(Function(M) M.TS_S_Pardakht,
+                   Sub(L)
+                       On_Dialog(Of Frm_S_Pardakht)(Sub(F)
+                                                        Code = CLng(F.txtCode.Z_Val)
+                                                        F.CMB_Noe.SelectedIndex = 1
+                                                        F.CMB_Type_Bed.SelectedIndex = 4
+                                                        F.Z_Bed.ID = Code_Bank
+                                                        F.CMB_Type_Bes.SelectedIndex = 0
+                                                        F.Z_Bes.ID = Code_HS
+                                                        F.Z_Price.z_Price = 500000
+                                                        F.Z_Check.ID = Code_Leaf
+                                                        Assert.Equal("5001", F.txtFish.Text)
+                                                        F.CmdSave_Click(Nothing, Nothing)
+                                                        Assert.Equal(DialogResult.Yes, F.DialogResult)
+                                                    End Sub, Sub() L.CmdNew_Click(Nothing, Nothing))
+                       ' The list's copy opens the document as a new one.
+                       L.MSH.CurrentRowIndex = Array.FindIndex(L.MSH.Rows, Function(R) CLng(R(0)) = Code)
+                       On_Dialog(Of Frm_S_Pardakht)(Sub(F)
+                                                        Copy = CLng(F.txtCode.Z_Val)
+                                                        Assert.NotEqual(Code, Copy)
+                                                        F.CmdSave_Click(Nothing, Nothing)
+                                                        Assert.Equal(DialogResult.Yes, F.DialogResult)
+                                                    End Sub, Sub() L.TMI_Copy.PerformClick())
+                   End Sub)
         Assert.Equal(1L, Count("Select Count(*) From S_Pardakht Where Code_S_Pardakht = " & Code & " AND Noe_S_Pardakht = 1 AND Type_Bed = 4 AND Code_Bank = " & Code_Bank &
                                " AND Type_Bes = 0 AND Code_HS_Bes = " & Code_HS & " AND Code_HS IS NULL AND Price_S_Pardakht = 500000 AND Code_Fish = '5001'"))
-        Assert.Equal(Code, Count("Select Code_S_Pardakht From S_Check Where Code_S_Check = " & Code_Leaf))
-        Dim Copy As Long
-        With_Form(Function() New Frm_S_Pardakht(Code, True),
-                  Sub(F)
-                      Copy = CLng(F.txtCode.Z_Val)
-                      Assert.NotEqual(Code, Copy)
-                      F.CmdSave_Click(Nothing, Nothing)
-                      Assert.Equal(DialogResult.Yes, F.DialogResult)
-                  End Sub)
         Assert.Equal(500000L, Count("Select Price_S_Pardakht From S_Pardakht Where Code_S_Pardakht = " & Copy))
         Assert.Equal(Code, Count("Select Code_S_Pardakht From S_Check Where Code_S_Check = " & Code_Leaf))
     End Sub
@@ -138,7 +140,7 @@ Public Class AccountFormsTests
             Exec("INSERT INTO S_Pardakht (Code_S_Pardakht, Date_S_Pardakht, Noe_S_Pardakht, Type_Bed, Type_Bes, Code_HS, Code_HS_Bes, Price_S_Pardakht, ACC_BGN, BGN, Code_User, Code_Shobe, Level_U) VALUES (" &
                  R(0) & ", '" & R(1) & "', 0, 0, 0, " & Code_HS & ", " & Code_HS2 & ", 1000, 1, 1, 1, " & MdlUser.Code_Shobe & ", 0)")
         Next
-        With_Form(Function() New Frm_S_Sanad_Maly(False),
+        Menu_Dialog(Of Frm_S_Sanad_Maly)(Function(M) M.TS_S_Send_Sanad,
                   Sub(F)
                       F.CHB_D1.Checked = True
                       F.Z_Date_Az_D1.Text = "1390/04/01"
@@ -155,38 +157,40 @@ Public Class AccountFormsTests
     <Fact>
     Public Sub Maly_Check_SavesItsFaultKind()
         Dim Code As Long
-        With_Form(Function() New Frm_S_Maly_Check(0),
-                  Sub(F)
-                      Code = CLng(F.txtCode.Z_Val)
-                      F.txtName.Text = "کنترل مبلغ"
-                      F.CMB_Type.SelectedIndex = 0
-                      F.CmdSave_Click(Nothing, Nothing)
-                      Assert.Equal(DialogResult.Yes, F.DialogResult)
-                  End Sub)
+        Menu_List(Function(M) M.TS_S_Maly_Check,
+                   Sub(L) On_Dialog(Of Frm_S_Maly_Check)(Sub(F)
+                                                            Code = CLng(F.txtCode.Z_Val)
+                                                            F.txtName.Text = "کنترل مبلغ"
+                                                            F.CMB_Type.SelectedIndex = 0
+                                                            F.CmdSave_Click(Nothing, Nothing)
+                                                            Assert.Equal(DialogResult.Yes, F.DialogResult)
+                                                        End Sub, Sub() L.CmdNew_Click(Nothing, Nothing)))
         Assert.Equal(1L, Count("Select Type_Check From S_Maly_Check Where Code_Check = " & Code))
     End Sub
 
     <Fact>
     Public Sub Check_Daste_MakesItsLeaves_KeepsAUsedOne()
         Dim Code As Long
-        With_Form(Function() New Frm_S_Check_Daste(0),
-                  Sub(F)
-                      Code = CLng(F.txtCode.Z_Val)
-                      F.txtName.Text = "دسته دوم"
-                      F.Z_Bank.ID = Code_Bank
-                      F.txtFirst.Text = "7001"
-                      F.txtEnd.Text = "7010"
-                      F.CmdSave_Click(Nothing, Nothing)
-                      Assert.Equal(DialogResult.Yes, F.DialogResult)
-                  End Sub)
-        Assert.Equal(10L, Count("Select Count(*) From S_Check Where Code_S_Daste = " & Code))
-        Exec("UPDATE S_Check SET Code_M_Naghd = 1 WHERE Code_S_Daste = " & Code & " AND SN_S_Check = '7008'")
-        With_Form(Function() New Frm_S_Check_Daste(Code),
-                  Sub(F)
-                      F.txtEnd.Text = "7004"
-                      F.CmdSave_Click(Nothing, Nothing)
-                      Assert.Equal(DialogResult.Yes, F.DialogResult)
-                  End Sub)
+        Menu_List(Function(M) M.TS_S_Check_Daste,
+                   Sub(L)
+                       On_Dialog(Of Frm_S_Check_Daste)(Sub(F)
+                                                           Code = CLng(F.txtCode.Z_Val)
+                                                           F.txtName.Text = "دسته دوم"
+                                                           F.Z_Bank.ID = Code_Bank
+                                                           F.txtFirst.Text = "7001"
+                                                           F.txtEnd.Text = "7010"
+                                                           F.CmdSave_Click(Nothing, Nothing)
+                                                           Assert.Equal(DialogResult.Yes, F.DialogResult)
+                                                       End Sub, Sub() L.CmdNew_Click(Nothing, Nothing))
+                       Assert.Equal(10L, Count("Select Count(*) From S_Check Where Code_S_Daste = " & Code))
+                       Exec("UPDATE S_Check SET Code_M_Naghd = 1 WHERE Code_S_Daste = " & Code & " AND SN_S_Check = '7008'")
+                       L.MSH.CurrentRowIndex = Array.FindIndex(L.MSH.Rows, Function(R) CLng(R(0)) = Code)
+                       On_Dialog(Of Frm_S_Check_Daste)(Sub(F)
+                                                           F.txtEnd.Text = "7004"
+                                                           F.CmdSave_Click(Nothing, Nothing)
+                                                           Assert.Equal(DialogResult.Yes, F.DialogResult)
+                                                       End Sub, Sub() L.CmdEdit_Click(Nothing, Nothing))
+                   End Sub)
         Assert.Equal(5L, Count("Select Count(*) From S_Check Where Code_S_Daste = " & Code))
         Assert.Equal(1L, Count("Select Count(*) From S_Check Where Code_S_Daste = " & Code & " AND SN_S_Check = '7008'"))
     End Sub
@@ -194,7 +198,7 @@ Public Class AccountFormsTests
     <Fact>
     Public Sub ADD_Convert_MovesTheAreasRecords()
         Exec("UPDATE K_Khayer SET ADD_Code = " & ADD_Az & " WHERE Code_KH = " & Code_KH)
-        With_Form(Function() New Frm_S_ADD_Convert(),
+        Menu_Dialog(Of Frm_S_ADD_Convert)(Function(M) M.Mt_S_ADD_Convert,
                   Sub(F)
                       F.CMB_Az.SelectedIndex = F.CMB_Az.FindStringExact("محله آزمون الف")
                       F.CMB_Ta.SelectedIndex = F.CMB_Ta.FindStringExact("محله آزمون ب")
@@ -285,10 +289,10 @@ Public Class AccountFormsTests
 
     <Fact>
     Public Sub About_ShowsTitleAndCompany()
-        With_Form(Function() New frm_About("عنوان آزمون"),
-                  Sub(F)
-                      Assert.Equal("عنوان آزمون", F.lblTitle.Text)
-                      Assert.Contains(MdlsPoblic.E_Public.Company_Name, F.lblCompany.Text)
-                  End Sub)
+        Menu_Window(Of frm_About)(Function(M) M.Mt_ST_About,
+                                  Sub(F)
+                                      Assert.Equal(Renbeno.My.MyProject.Forms.MdiMainForm.Text, F.lblTitle.Text)
+                                      Assert.Contains(MdlsPoblic.E_Public.Company_Name, F.lblCompany.Text)
+                                  End Sub)
     End Sub
 End Class

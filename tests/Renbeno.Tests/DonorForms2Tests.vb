@@ -6,7 +6,8 @@ Imports Xunit
 ''' <summary>
 ''' The box-emptying, participation-receipt, printed-receipt and warehouse-slip forms of the donors
 ''' (issue 12), each on records the test makes, checked by the rows the form wrote. The program runs
-''' behind its licence check (ProgramHarness); the forms are driven on its UI thread.
+''' behind its licence check (ProgramHarness); the forms are driven on its UI thread, opened from their
+''' main-menu item where they have one.
 ''' </summary>
 <Collection("Database")>
 Public Class DonorForms2Tests
@@ -156,15 +157,13 @@ Public Class DonorForms2Tests
     Public Sub Barcode_RecordsThePaymentOfTheReceipt()
         Exec("DELETE FROM K_Ghabz WHERE Code_K_Ghabz = 991001")
         Exec("INSERT INTO K_Ghabz (Code_K_Ghabz, Date_K_Ghabz, Price, Babat, Noe_Ghabz, BGN, Code_User, Level_U, ACC_BGN) VALUES (991001, '1402/01/01', 30000, N'قبض آزمون', 25, 1, 1, 4, 1)")
-        OnUI(Sub()
-                 Dim F As New Frm_K_Barcode()
-                 F.Show()
-                 F.txtBarcode.Text = "991001"
-                 F.L_Data()
-                 F.Z_Date1.Text = "1402/05/05"
-                 F.CmdSave_Click(Nothing, Nothing)
-                 F.Dispose()
-             End Sub)
+        Menu_Dialog(Of Frm_K_Barcode)(Function(M) M.MT_K_Barcode,
+                                      Sub(F)
+                                          F.txtBarcode.Text = "991001"
+                                          F.L_Data()
+                                          F.Z_Date1.Text = "1402/05/05"
+                                          F.CmdSave_Click(Nothing, Nothing)
+                                      End Sub)
         Assert.Equal(1L, Count("FROM K_Ghabz WHERE Code_K_Ghabz = 991001 AND BGN = 9 AND Date_K_Ghabz_V = '1402/05/05' AND Code_User_V = " & E_User.z_User.Code_User))
     End Sub
 
@@ -198,14 +197,13 @@ Public Class DonorForms2Tests
     <Fact>
     Public Sub KD_Tahvil_HandsTheBookToTheCollector()
         Book()
-        OnUI(Sub()
-                 Dim F As New Frm_KD_Tahvil(8801)
-                 F.Show()
-                 F.Z_Tahsildar.ID = 902
-                 F.Z_Date1.Text = "1402/06/06"
-                 F.CmdSave_Click(Nothing, Nothing)
-                 F.Dispose()
-             End Sub)
+        Menu_Dialog(Of Frm_KD_Tahvil)(Function(M) M.Mt_KD_Tahvil,
+                                      Sub(F)
+                                          F.Z_Daste.ID = 8801
+                                          F.Z_Tahsildar.ID = 902
+                                          F.Z_Date1.Text = "1402/06/06"
+                                          F.CmdSave_Click(Nothing, Nothing)
+                                      End Sub)
         Assert.Equal(5L, Count("FROM KD_Ghabz WHERE Code_KD_Daste = 8801 AND BGN = 2 AND Code_KT = 902 AND Date_KD_Tahvil = '1402/06/06'"))
     End Sub
 
@@ -225,19 +223,23 @@ Public Class DonorForms2Tests
     End Sub
 
     <Fact>
-    Public Sub Faktor_IssuesTheDonorsSlipsToTheWarehouse()
+    Public Sub Faktor_IssuesTheDonorsAndTheNeedysSlipsToTheWarehouse()
         Exec("DELETE FROM K_Havale WHERE Code_KA IN (99001, 99002)")
         Exec("INSERT INTO K_Havale (Code_KA, Date_KA, Price_Kol, BGN, ACC_BGN, Code_User, Level_U) VALUES (99001, '1390/01/01', 1000, 1, 1, 1, 4), (99002, '1390/01/02', 2000, 1, 1, 1, 4)")
-        OnUI(Sub()
-                 Dim F As New Frm_K_Faktor(11)
-                 F.Show()
-                 F.CHB_Code.Checked = True
-                 F.txtCode1.Text = "99001"
-                 F.txtCode2.Text = "99001"
-                 F.CmdSave_Click(Nothing, Nothing)
-                 F.Dispose()
-             End Sub)
+        Exec("DELETE FROM M_Havale WHERE Code_MAH IN (99001, 99002)")
+        Exec("INSERT INTO M_Havale (Code_MAH, Date_MAH, Price_Kol, BGN, ACC_BGN, Code_User, Level_U) VALUES (99001, '1390/01/01', 1000, 1, 1, 1, 4), (99002, '1390/01/02', 2000, 1, 1, 1, 4)")
+        ' The donors' item (11) issues K_Havale's slips, the needy's (21) M_Havale's.
+        For Each Item As Func(Of MdiMainForm, ToolStripItem) In {Function(M As MdiMainForm) M.Mt_K_Faktor, Function(M As MdiMainForm) M.Mt_M_Faktor}
+            Menu_Dialog(Of Frm_K_Faktor)(Item, Sub(F)
+                                                   F.CHB_Code.Checked = True
+                                                   F.txtCode1.Text = "99001"
+                                                   F.txtCode2.Text = "99001"
+                                                   F.CmdSave_Click(Nothing, Nothing)
+                                               End Sub)
+        Next
         Assert.Equal(1L, Count("FROM K_Havale WHERE Code_KA = 99001 AND ACC_BGN = 2"))
         Assert.Equal(1L, Count("FROM K_Havale WHERE Code_KA = 99002 AND ACC_BGN = 1"))
+        Assert.Equal(1L, Count("FROM M_Havale WHERE Code_MAH = 99001 AND ACC_BGN = 2"))
+        Assert.Equal(1L, Count("FROM M_Havale WHERE Code_MAH = 99002 AND ACC_BGN = 1"))
     End Sub
 End Class

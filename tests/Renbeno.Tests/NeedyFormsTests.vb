@@ -342,7 +342,7 @@ Public Class NeedyFormsTests
     Public Sub Sanad_IssuesToAccounting_NoKindRefused()
         Dim Code As Long = Count("Select ISNULL(Max(Code_M_Naghd),0) + 1 From M_Naghd")
         Exec("INSERT INTO M_Naghd (Code_M_Naghd, Date_M_Naghd, Code_MA, Price_M_Naghd, Code_HS, BGN, ACC_BGN) VALUES (" & Code & ", '1389/12/29', " & Code_MA & ", 1000, " & Code_HS & ", 1, 1)")
-        With_Form(Function() New Frm_M_Sanad(),
+        Menu_Dialog(Of Frm_M_Sanad)(Function(M) M.Mt_M_Sanad,
                   Sub(F)
                       F.CHB_D1.Checked = True
                       F.Z_Date_Az_D1.Text = "1389/12/29"

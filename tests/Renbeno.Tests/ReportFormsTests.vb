@@ -3,10 +3,10 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The report forms (issues 10 and 14), behind the licence check: each, with a filter checked, builds
-''' its view from records the test makes, and the rows Frm_Prv shows are counted. The donor and family
-''' forms also return their filter as the receipts', boxes' and pensions' forms read it. The records
-''' have codes of their own (9151...).
+''' The report forms (issues 10 and 14), behind the licence check: each (from its main-menu item where it
+''' has one), with a filter checked, builds its view from records the test makes, and the rows Frm_Prv
+''' shows are counted. The donor and family forms also return their filter as the receipts', boxes' and
+''' pensions' forms read it. The records have codes of their own (9151...).
 ''' </summary>
 <Collection("Database")>
 Public Class ReportFormsTests
@@ -95,6 +95,20 @@ Public Class ReportFormsTests
         Return N
     End Function
 
+    ''' <summary>Clicks the report form's menu item and, once it shows, its report button; returns the rows of the Frm_Prv it opens.</summary>
+    Private Shared Function Menu_Rows(Of T As Form)(ByVal Item As Func(Of MdiMainForm, ToolStripItem), ByVal Steps As Action(Of T), ByVal Button As Func(Of T, System.Windows.Forms.Button)) As Integer
+        Dim N As Integer = -1
+        WhenShown(Of Frm_Prv)(Sub(P)
+                                  N = P.MSH.RowCount
+                                  P.Close()
+                              End Sub)
+        Menu_Dialog(Of T)(Item, Sub(F)
+                                    Steps(F)
+                                    CallByName(F, "CmdReport_Click", CallType.Method, Button(F), EventArgs.Empty)
+                                End Sub)
+        Return N
+    End Function
+
     <Fact>
     Public Sub Khayer_CodeRange_ReportsTheActiveDonors()
         Dim Rows As Integer = Rows_Of(Function() New Frm_G_Khayer(False, Z_SH.Noe_SMA.K_Khayer),
@@ -135,9 +149,9 @@ Public Class ReportFormsTests
                                                   F.CHB_Jensiat.Checked = True
                                                   F.ZC_Jensiat.SelectedIndex = 1
                                               End Sub
-        Assert.Equal(1, Rows_Of(Function() New Frm_G_Madad(False), Setup, Function(F) F.CmdReport))
+        Assert.Equal(1, Menu_Rows(Function(M) M.MT_M_Reprot, Setup, Function(F) F.CmdReport))
         ' Of the family's two members, the man.
-        Assert.Equal(1, Rows_Of(Function() New Frm_G_Madad(False), Setup, Function(F) F.CmdReport_A))
+        Assert.Equal(1, Menu_Rows(Function(M) M.MT_M_Reprot, Setup, Function(F) F.CmdReport_A))
     End Sub
 
     <Fact>
@@ -168,11 +182,13 @@ Public Class ReportFormsTests
     End Sub
 
     <Fact>
-    Public Sub Tamas_ReportsTheCallsOfTheDonors()
-        Assert.Equal(1, Rows_Of(Function() New Frm_G_Tamas(Z_SH.Noe_SMA.K_Khayer, " AND K_Khayer.Code_KH = 915102"), Sub(F)
-                                                                                                                 F.CHB_Tel.Checked = True
-                                                                                                                 F.txt_Tel.Text = "0912000000"
-                                                                                                             End Sub, Function(F) F.CmdReport))
+    Public Sub Tamas_ReportsTheCallOfItsNameAndNumber()
+        Assert.Equal(1, Menu_Rows(Of Frm_G_Tamas)(Function(M) M.Mt_AN_Report, Sub(F)
+                                                                                F.CHB_Name.Checked = True
+                                                                                F.txt_Name.Text = "تماس دو"
+                                                                                F.CHB_Tel.Checked = True
+                                                                                F.txt_Tel.Text = "0912000000"
+                                                                            End Sub, Function(F) F.CmdReport))
     End Sub
 
     <Fact>
@@ -206,7 +222,7 @@ Public Class ReportFormsTests
 
     <Fact>
     Public Sub Mali_Text_ReportsBothSidesOfThePayments()
-        Assert.Equal(4, Rows_Of(Function() New frm_G_Mali(),
+        Assert.Equal(4, Menu_Rows(Of frm_G_Mali)(Function(M) M.TS_S_Report_Maly,
                                 Sub(F)
                                     F.CHB_Matn.Checked = True
                                     F.txt_Matn.Text = "پرداخت آزمون گزارش"
@@ -215,7 +231,7 @@ Public Class ReportFormsTests
 
     <Fact>
     Public Sub Paziresh_Name_ReportsTheAdmission()
-        Assert.Equal(1, Rows_Of(Function() New Frm_G_Paziresh(),
+        Assert.Equal(1, Menu_Rows(Of Frm_G_Paziresh)(Function(M) M.MT_M_Reprot_Paziresh,
                                 Sub(F)
                                     F.CHB_Name.Checked = True
                                     F.txt_Name.Text = "آزمون گزارش"
@@ -224,7 +240,7 @@ Public Class ReportFormsTests
 
     <Fact>
     Public Sub Class_Name_ReportsTheClass()
-        Assert.Equal(1, Rows_Of(Function() New Frm_G_Class(Z_SH.Noe_SMA.M_Class),
+        Assert.Equal(1, Menu_Rows(Of Frm_G_Class)(Function(M) M.MT_M_Reprot_Class,
                                 Sub(F)
                                     F.CHB_Name.Checked = True
                                     F.txt_Name.Text = "آزمون گزارش"

@@ -152,16 +152,13 @@ Public Class WebServicesTests
         Assert.Equal(1L, WS.Get_Renbeno_Info(7001, "pw", U2.Code_Renbeno).Count_Madad)
     End Sub
 
-    Private Sub Sync_Form(ByVal IS_Send As Boolean, ByVal Shobe As String, ByVal Pass As String)
-        With_Form(Function() New Frm_ST_Sync(IS_Send),
-                  Sub(F)
-                      F.txtUrl.Text = Srv.Sync_Url
-                      F.txtUser.Text = Shobe
-                      F.txtPass.Text = Pass
-                      F.CHB_Recive.Checked = Not IS_Send
-                      F.CmdSave_Click(Nothing, Nothing)
-                      Assert.Contains("همگام سازی پایان یافت", F.txtLog.Text)
-                  End Sub)
+    Private Sub Sync(ByVal F As Frm_ST_Sync, ByVal Shobe As String, ByVal Pass As String)
+        F.txtUrl.Text = Srv.Sync_Url
+        F.txtUser.Text = Shobe
+        F.txtPass.Text = Pass
+        F.CHB_Recive.Checked = Not F.CHB_Send.Checked
+        F.CmdSave_Click(Nothing, Nothing)
+        Assert.Contains("همگام سازی پایان یافت", F.txtLog.Text)
     End Sub
 
     <Fact>
@@ -182,9 +179,12 @@ Public Class WebServicesTests
         Exec("Insert Into M_Transfer (Code_Transfer, Date_Transfer, Code_M, Code_SL_Transfer, Code_Shobe_List, Matn_Transfer, BGN, Code_User, Code_Shobe, Level_U) " &
              "Values (9151, '1403/02/02', 9151, 0, 9152, N'انتقال آزمون'" & U)
 
-        Sync_Form(True, "9151", "s1")
+        ' The sending branch's sync (the main window's test button); the other branch receives from the menu.
+        With_Form(Function() New Frm_ST_Sync(True), Sub(F) Sync(F, "9151", "s1"))
         Exec("Delete From S_Pardakht Where Code_S_Pardakht = 915101")      ' the other branch's database has not the row
-        Sync_Form(False, "9152", "s2")
+        ' The receiving branch's menu item shows only where Setting.UIS4 holds the server's key, which no test writes.
+        Assert.False(OnUI(Function() Renbeno.My.MyProject.Forms.MdiMainForm.Mt_ST_Server.Available))
+        With_Form(Function() New Frm_ST_Sync(False), Sub(F) Sync(F, "9152", "s2"))
 
         Assert.Equal("واریز به شعبه دوم", Find("Select Matn_S_Pardakht From S_Pardakht Where Code_S_Pardakht = 915101 AND Code_Shobe = 9151"))
         Assert.Equal(1L, CLng(Find("Select Count(*) From S_Sync_Maly Where Code_S_Pardakht = 915101")))
@@ -203,7 +203,7 @@ Public Class WebServicesTests
         Exec("Insert Into M_Madad (Code_M, Mobile_M, BGN, Code_User, Code_Shobe, Level_U) Values (9152, '09121111111'" & U)
         Exec("Insert Into M_Afrad (Code_MA, Code_M, Code_MAM, Name_M, Fame_M, Code_Meli, IS_Sarparast, BGN, Code_User, Code_Shobe, Level_U) Values " &
              "(915201, 9152, 1, N'رضا', N'آزمون', '0099887766', 1, 1, 1, " & MdlUser.Code_Shobe & ", 0), (915202, 9152, 2, N'علی', N'آزمون', '0099887767', 0" & U)
-        With_Form(Function() New Frm_Web_Send(),
+        Menu_Dialog(Of Frm_Web_Send)(Function(M) M.Mt_ST_WebSend,
                   Sub(F)
                       F.txtUrl.Text = Srv.Madad_Url
                       F.txtCode.Text = "8001"
