@@ -2,7 +2,7 @@
 Imports Npgsql
 
 Friend Module Compat
-    Private Const Version As Integer = 6
+    Private Const Version As Integer = 7
 
     Private Const Script As String = "
 CREATE SCHEMA IF NOT EXISTS tsql;
@@ -99,6 +99,18 @@ CREATE OR REPLACE FUNCTION tsql.t_db_id(text) RETURNS integer LANGUAGE sql STABL
   SELECT CASE WHEN lower($1) = 'tempdb' THEN 2 ELSE (SELECT oid::int FROM pg_namespace WHERE nspname = lower($1)) END $$;
 CREATE OR REPLACE FUNCTION tsql.scope_identity() RETURNS numeric LANGUAGE plpgsql VOLATILE AS $$
 BEGIN RETURN lastval(); EXCEPTION WHEN object_not_in_prerequisite_state THEN RETURN NULL; END $$;
+
+-- geography: a column keeps the WKT text the program stores ('POINT(<long> <lat>)'); .Lat, .Long and .STDistance read it
+CREATE OR REPLACE FUNCTION tsql.geo_coord(text, integer) RETURNS double precision LANGUAGE sql IMMUTABLE AS $$
+  SELECT (regexp_match($1, '^\s*POINT\s*\(\s*([-+0-9.eE]+)\s+([-+0-9.eE]+)', 'i'))[$2]::float8 $$;
+CREATE OR REPLACE FUNCTION tsql.geo_lat(text) RETURNS double precision LANGUAGE sql IMMUTABLE AS $$ SELECT tsql.geo_coord($1, 2) $$;
+CREATE OR REPLACE FUNCTION tsql.geo_long(text) RETURNS double precision LANGUAGE sql IMMUTABLE AS $$ SELECT tsql.geo_coord($1, 1) $$;
+-- STDistance in metres. SQL Server measures on the WGS 84 ellipsoid; this is the great circle on a sphere of the
+-- earth's mean radius (6371008.8 m), within about 0.5 % of it
+CREATE OR REPLACE FUNCTION tsql.geo_distance(text, text) RETURNS double precision LANGUAGE sql IMMUTABLE AS $$
+  SELECT 2 * 6371008.8 * asin(least(1, sqrt(power(sin(radians(lat2 - lat1) / 2), 2)
+    + cos(radians(lat1)) * cos(radians(lat2)) * power(sin(radians(long2 - long1) / 2), 2))))
+  FROM (SELECT tsql.geo_lat($1) AS lat1, tsql.geo_long($1) AS long1, tsql.geo_lat($2) AS lat2, tsql.geo_long($2) AS long2) p $$;
 
 -- the same for text literals (polymorphic arguments do not take them)
 CREATE OR REPLACE FUNCTION tsql.t_len(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT length(rtrim($1)) $$;

@@ -267,6 +267,8 @@ Friend Class Xl
         End If
         If t.Kind = TokKind.Word AndAlso t.Text.StartsWith("$") Then i += 1 : Return t.Text
         Dim p = ReadName(i)
+        Dim geo = Geography(p, i)
+        If geo IsNot Nothing Then Return geo
         If At(i).Is_("(") Then
             Dim c = Close(i)
             ' FROM t (NOLOCK)
@@ -282,6 +284,22 @@ Friend Class Xl
             Return r
         End If
         Return Name(p)
+    End Function
+
+    ''' <summary>The geography members the program reads, for the name p read up to i: x.Lat, x.Long and
+    ''' x.STDistance(y), x a geography column (text holding WKT; Compat's tsql.geo_ functions read it). No table of the
+    ''' program has a column named Lat or Long, so a name that ends in one of them is a member. Nothing when p is none.</summary>
+    Private Function Geography(ByVal p As List(Of String), ByRef i As Integer) As String
+        If p.Count < 2 OrElse p(p.Count - 2) = "" Then Return Nothing
+        Dim m = p(p.Count - 1).ToUpperInvariant()
+        If (m = "LAT" OrElse m = "LONG") AndAlso Not At(i).Is_("(") Then Return "tsql.geo_" & m.ToLowerInvariant() & "(" & Name(p.GetRange(0, p.Count - 1)) & ")"
+        If m = "STDISTANCE" AndAlso At(i).Is_("(") Then
+            Dim c = Close(i)
+            Dim r = "tsql.geo_distance(" & Name(p.GetRange(0, p.Count - 1)) & ", " & Tr(i + 1, c) & ")"
+            i = c + 1
+            Return r
+        End If
+        Return Nothing
     End Function
 
     Private Function Args(ByVal a As Integer, ByVal b As Integer) As List(Of String)
@@ -522,6 +540,12 @@ Friend Class Xl
             Return Tr(a, b - 1) & " AS " & Q(Toks(b - 1).Text)
         End If
         Dim s = Tr(a, b)
+        ' x.Lat and x.Long keep the member's name, as the program's map reads them
+        Dim k = a, gp = ReadName(k)
+        If k = b AndAlso gp.Count >= 2 AndAlso (gp(gp.Count - 1).Equals("Lat", StringComparison.OrdinalIgnoreCase) OrElse gp(gp.Count - 1).Equals("Long", StringComparison.OrdinalIgnoreCase)) Then
+            Note(gp(gp.Count - 1))
+            Return s & " AS " & Q(gp(gp.Count - 1))
+        End If
         If top Then
             ' a plain column name or an alias keeps its name; other expressions have none, as in SQL Server
             Dim plain = True

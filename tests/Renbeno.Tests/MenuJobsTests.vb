@@ -244,4 +244,25 @@ Public Class MenuJobsTests
             Menu_List(L.Key, Sub(F) Assert.True(F.MSH.Rows.Any(Function(R) CLng(R(0)) = L.Value), F.Text & ": " & L.Value & " is not in the list"))
         Next
     End Sub
+
+    <Fact>
+    Public Sub R02_Android_GPS_ShowsTheCollectorsLastPlace()
+        Exec("DELETE FROM Android_Users WHERE Code_U_Android = 917601")
+        Exec("INSERT INTO Android_Users (Code_U_Android, Name_U_Android, BGN, Code_User, Code_Shobe, Level_U) VALUES (917601, N'تحصیلدار نقشه آزمون'" & U)
+        Exec("DELETE FROM Android_GPS WHERE Code_U_Android = 917601")
+        Exec("INSERT INTO Android_GPS (Code_U_Android, Location_GPS) VALUES (917601, 'POINT(51.38 35.68)'), (917601, 'POINT(51.40 35.70)')")
+        Exec("UPDATE S_Shobe SET Location = 'POINT(51.67 32.65)' WHERE Code_Shobe = " & MdlUser.Code_Shobe)
+        Try
+            Dim Users As Long = Count("SELECT Count(Distinct G.Code_U_Android) FROM Android_GPS G INNER JOIN Android_Users A ON G.Code_U_Android = A.Code_U_Android")
+            Menu_Window(Of ESH.GIS.frm_Map)(Function(M) M.MT_Android_GPS,
+                Sub(F) Assert.StartsWith(Users & " نقطه", F.Controls.OfType(Of Label).Single.Text))
+            ' the job's members on the collector's last place (Tehran) and its branch (Isfahan): 339.2 km on WGS 84
+            Dim Last As String = " FROM Android_GPS G INNER JOIN Android_Users A ON G.Code_U_Android = A.Code_U_Android WHERE G.ID_GPS = (SELECT Max(ID_GPS) FROM Android_GPS WHERE Code_U_Android = 917601)"
+            Assert.Equal(35.7, CDbl(Find("SELECT G.Location_GPS.Lat" & Last)))
+            Assert.Equal(51.4, CDbl(Find("SELECT G.Location_GPS.Long" & Last)))
+            Assert.InRange(CDbl(Find("SELECT (SELECT Round(S.Location.STDistance(G.Location_GPS),0) FROM S_Shobe S WHERE S.Code_Shobe = A.Code_Shobe)" & Last)), 339237 * 0.99, 339237 * 1.01)
+        Finally
+            Exec("UPDATE S_Shobe SET Location = NULL WHERE Code_Shobe = " & MdlUser.Code_Shobe)
+        End Try
+    End Sub
 End Class
