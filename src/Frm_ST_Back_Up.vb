@@ -71,7 +71,7 @@ Public Class Frm_ST_Back_Up
         ' Slashes become "_" and "-" so the name is a valid file name; hour and minute are not
         ' zero-padded, so 9:05 gives "_9-5".
         Return Replace(Back_Db_Name, "/", "_") & "(" & Replace(MeDate, "/", "-") & "_" & Now.Hour & "-" & _
-     Now.Minute & ")"
+     Now.Minute & ")" & Enc
     End Function
     Private Sub CmdSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSelect.Click
         ' Any error ends the handler quietly and leaves txtDir unchanged.
