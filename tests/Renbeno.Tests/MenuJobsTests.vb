@@ -265,4 +265,11 @@ Public Class MenuJobsTests
             Exec("UPDATE S_Shobe SET Location = NULL WHERE Code_Shobe = " & MdlUser.Code_Shobe)
         End Try
     End Sub
+    <Fact>
+    Public Sub Q02_Map_TheShortcutIsRefusedWithoutTheGISLicence()
+        ESH_Error.Last_Message = ""
+        OnUI(Sub() MDL_Short_Run("Frm_Map"))
+        Assert.Contains("مجوز", ESH_Error.Last_Message)
+        Assert.Null(MDL_Map.Z_Form_Map)
+    End Sub
 End Class
