@@ -70,10 +70,6 @@ Public Class ListButtonsTests
         Return {C}.Concat(C.Controls.Cast(Of Control).SelectMany(Function(x) All(x)))
     End Function
 
-    Private Shared Sub Click(ByVal C As Control, ByVal Text As String)
-        All(C).OfType(Of System.Windows.Forms.Button).First(Function(B) B.Text = Text).PerformClick()
-    End Sub
-
     ''' <summary>Once a window the program builds as a plain Form (a report, a chart) shows, runs the action on it and closes it.</summary>
     Private Shared Sub When_Form(ByVal Which As Func(Of Form, Boolean), ByVal Action As Action(Of Form))
         ProgramHarness.OnUI(Sub()
@@ -96,7 +92,7 @@ Public Class ListButtonsTests
     Private Shared Sub Send_SMS(ByVal Matn As String)
         ProgramHarness.WhenShown(Of ESH.SMS.frm_SMS_All)(Sub(S)
                                                             All(S).OfType(Of TextBox).First(Function(T) T.Multiline).Text = Matn
-                                                            Click(S, "ارسال به انتخاب شده ها")
+                                                            Button_Of(S, "ارسال به انتخاب شده ها").PerformClick()
                                                             S.Close()
                                                         End Sub)
     End Sub
@@ -128,7 +124,7 @@ Public Class ListButtonsTests
     Private Shared Sub Hang_Up(ByVal L As ESH.VOIP.CallLine, ByVal Matn As String)
         If ProgramHarness.OnUI(Function() L.Status) < ESH.VOIP.Z_Asterisk.Status_Line.Ringing Then Return
         Fill_And_Save(Of Frm_R_Tamas)(Sub(F) F.txtMatn.Text = Matn)
-        ProgramHarness.OnUI(Sub() Click(L, "پایان"))
+        ProgramHarness.OnUI(Sub() Button_Of(L, "پایان").PerformClick())
     End Sub
 
     ''' <summary>The donors' list from the main menu, on the test's donor.</summary>
@@ -187,7 +183,7 @@ Public Class ListButtonsTests
         Dim Before As String() = Directory.GetFiles(Pickup, "*.eml")
         ProgramHarness.WhenShown(Of ESH.Email.Frm_Email_Send)(Sub(F)
                                                                  All(F).OfType(Of TextBox).First(Function(T) T.Multiline).Text = "ایمیل فهرست آزمون"
-                                                                 Click(F, "ارسال")
+                                                                 Button_Of(F, "ارسال").PerformClick()
                                                                  If F.Visible Then F.Close()
                                                              End Sub)
         List(Function(M) M.Mt_ST_U_Tarif, Code_Rec, Sub(L) L.cmdEmail.PerformClick())

@@ -140,20 +140,6 @@ Public Class MainWindowTests
         OnUI(Sub() MDL_Back_UP_Setting())
     End Sub
 
-    ''' <summary>Answers the next file dialog (under Mono a form of a type of its own) with the file named, as the user types it.
-    ''' The dialog should open in the file's own small folder (the restore opens it in Back_Dir): Mono's dialog refuses a
-    ''' name while it shows a folder that is missing, and reads a large folder on a thread that fails once it has closed.</summary>
-    Private Shared Sub Answer_File_Dialog(ByVal File_Name As String)
-        Dim Dlg As Type = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
-        Dim Answer As Action(Of Form) = Sub(F)
-                                            Dim D As Object = Dlg.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
-                                            Dim Part As Func(Of String, Object) = Function(N) GetType(FileDialog).GetField(N, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(D)
-                                            CType(Part("fileNameComboBox"), ComboBox).Text = File_Name
-                                            CType(Part("openSaveButton"), System.Windows.Forms.Button).PerformClick()
-                                        End Sub
-        GetType(ProgramHarness).GetMethod("WhenShown").MakeGenericMethod(Dlg).Invoke(Nothing, {Answer})
-    End Sub
-
     <Fact>
     Public Sub S07_Restore_BringsTheBackUpBack_EndsTheProgram_LaterSavesWork()
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "Renbeno_917404") & Path.DirectorySeparatorChar

@@ -82,6 +82,38 @@ Public Module MenuWindows
                             End Sub)
     End Sub
 
+    ''' <summary>Answers the next file dialog (under Mono a form of a type of its own) with the file named, as the user
+    ''' types it: first its folder (the dialog opens in the folder it last showed, which may be missing, and then refuses
+    ''' any name), which should be small (it is read on a thread that fails once the dialog has closed), then its name. A
+    ''' refusal (Mono's message box) closes the dialog, so that the test fails instead of hanging.</summary>
+    Public Sub Answer_File_Dialog(ByVal File_Name As String)
+        Dim Dlg As Type = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
+        Dim Refused As Action(Of Form) = Sub(B)
+                                             B.Close()
+                                             Application.OpenForms.Cast(Of Form).Where(Function(D) Dlg.IsInstanceOfType(D)).ToList().ForEach(Sub(D) D.Close())
+                                         End Sub
+        GetType(ProgramHarness).GetMethod("WhenShown").MakeGenericMethod(GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)).Invoke(Nothing, {Refused})
+        Dim Answer As Action(Of Form) = Sub(F)
+                                            Dim D As Object = Dlg.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
+                                            Dim Part As Func(Of String, Object) = Function(N) GetType(FileDialog).GetField(N, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(D)
+                                            Dim Box As ComboBox = CType(Part("fileNameComboBox"), ComboBox)
+                                            Dim Open As WinButton = CType(Part("openSaveButton"), WinButton)
+                                            Box.Text = Path.GetDirectoryName(File_Name)
+                                            Open.PerformClick()
+                                            ' The dialog reads the folder on a thread of its own, which fails if the dialog closes first.
+                                            Dim View As ListView = CType(Part("mwfFileView"), ListView)
+                                            For i As Integer = 1 To 300
+                                                If View.Items.Count > 0 Then Exit For
+                                                Application.DoEvents()
+                                                Threading.Thread.Sleep(10)
+                                            Next
+                                            Box.Text = File_Name
+                                            Open.PerformClick()
+                                            If F.Visible Then F.Close()
+                                        End Sub
+        GetType(ProgramHarness).GetMethod("WhenShown").MakeGenericMethod(Dlg).Invoke(Nothing, {Answer})
+    End Sub
+
     ''' <summary>The button of a library window that has this text.</summary>
     Public Function Button_Of(ByVal F As Control, ByVal Text As String) As WinButton
         Dim All As New List(Of Control)({F})

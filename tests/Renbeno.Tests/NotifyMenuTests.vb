@@ -45,10 +45,6 @@ Public Class NotifyMenuTests
         Return CType(If(Type, F.GetType()).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), T)
     End Function
 
-    Private Shared Sub Click(ByVal F As Form, ByVal Text As String)
-        F.Controls.OfType(Of FlowLayoutPanel).SelectMany(Function(P) P.Controls.OfType(Of System.Windows.Forms.Button)).First(Function(B) B.Text = Text).PerformClick()
-    End Sub
-
     ''' <summary>The rows a library screen's grid shows.</summary>
     Private Shared Function Shown(ByVal F As Form) As DataRow()
         Return CType(Fld(Of DataGridView)(F, "Grid").DataSource, DataTable).Rows.Cast(Of DataRow).ToArray
@@ -97,36 +93,6 @@ Public Class NotifyMenuTests
         Return ESH_Error.Last_Message & " | " & String.Join(" / ", ProgramHarness.UI_Errors.Select(Function(E) E.Message))
     End Function
 
-    ''' <summary>Mono's own file dialog is given a file: first its folder, where the user goes (the dialog opens in the folder it
-    ''' last showed, which may be missing, and then refuses any name), a small one of its own, then its name. A refusal (Mono's message box)
-    ''' closes the dialog, so that the test fails instead of hanging.</summary>
-    Private Shared Sub Answer_File_Dialog(ByVal File_Name As String)
-        Dim Dlg As Type = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
-        Dim Refused As Action(Of Form) = Sub(B)
-                                             B.Close()
-                                             Application.OpenForms.Cast(Of Form).Where(Function(D) Dlg.IsInstanceOfType(D)).ToList().ForEach(Sub(D) D.Close())
-                                         End Sub
-        GetType(ProgramHarness).GetMethod("WhenShown").MakeGenericMethod(GetType(MessageBox).GetNestedType("MessageBoxForm", BindingFlags.NonPublic)).Invoke(Nothing, {Refused})
-        Dim Answer As Action(Of Form) = Sub(F)
-                                            Dim D As Object = Dlg.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
-                                            Dim Box As ComboBox = Fld(Of ComboBox)(D, "fileNameComboBox", GetType(FileDialog))
-                                            Dim Open As System.Windows.Forms.Button = Fld(Of System.Windows.Forms.Button)(D, "openSaveButton", GetType(FileDialog))
-                                            Box.Text = Path.GetDirectoryName(File_Name)
-                                            Open.PerformClick()
-                                            ' The dialog reads the folder on a thread of its own, which fails if the dialog closes first.
-                                            Dim View As ListView = Fld(Of ListView)(D, "mwfFileView", GetType(FileDialog))
-                                            For i As Integer = 1 To 300
-                                                If View.Items.Count > 0 Then Exit For
-                                                Application.DoEvents()
-                                                Threading.Thread.Sleep(10)
-                                            Next
-                                            Box.Text = File_Name
-                                            Open.PerformClick()
-                                            If F.Visible Then F.Close()
-                                        End Sub
-        GetType(ProgramHarness).GetMethod("WhenShown").MakeGenericMethod(Dlg).Invoke(Nothing, {Answer})
-    End Sub
-
     <Fact>
     Public Sub N01_N02_N13_Settings_AreSavedFromTheirMenuItems()
         File.Delete(ESH.SMS.Z_SMS.Setting_File)
@@ -135,7 +101,7 @@ Public Class NotifyMenuTests
         Answer(Of ESH.SMS.frm_SMS_Setting)(Sub(F)
                                                Fld(Of TextBox)(F, "txt_Line").Text = "09129177001"
                                                Fld(Of TextBox)(F, "txt_Interval").Text = "0"
-                                               Click(F, "ذخیره")
+                                               Button_Of(F, "ذخیره").PerformClick()
                                            End Sub)
         Menu_Click(Function(M) M.Mt_SMS_Modem_Setting)
         Assert.True(ESH.SMS.Z_SMS.Setting("Modem_Line") = "09129177001", Why())
@@ -144,7 +110,7 @@ Public Class NotifyMenuTests
         Exec("INSERT INTO SMS_I_Panel (Code_IPn, Name_IPn, BGN, Code_User) VALUES (917701, N'پنل پیام آزمون', 1, 1)")
         Answer(Of ESH.SMS.frm_SMS_Panel)(Sub(F)
                                              Fld(Of TextBox)(F, "txt_Line").Text = "09129177002"
-                                             Click(F, "ذخیره")
+                                             Button_Of(F, "ذخیره").PerformClick()
                                          End Sub)
         Answer(Of Frm_MSH)(Sub(L)
                                L.MSH.CurrentRowIndex = Array.FindIndex(L.MSH.Rows, Function(R) CLng(R(0)) = 917701)
@@ -153,8 +119,8 @@ Public Class NotifyMenuTests
                            End Sub)
         Answer(Of ESH.SMS.frm_SMS_Internet)(Sub(F)
                                                 Fld(Of TextBox)(F, "txt_Interval").Text = "0"
-                                                Click(F, "انتخاب پنل")
-                                                Click(F, "ذخیره")
+                                                Button_Of(F, "انتخاب پنل").PerformClick()
+                                                Button_Of(F, "ذخیره").PerformClick()
                                             End Sub)
         Menu_Click(Function(M) M.Mt_SMS_Setting)
         Assert.True(ESH.SMS.Z_SMS.Setting("Code_IPn") = "917701", Why())
@@ -163,7 +129,7 @@ Public Class NotifyMenuTests
         ' N13: the general sender.
         Answer(Of ESH.Email.frm_Email_Setting)(Sub(F)
                                                    Fld(Of TextBox)(F, "txt_From").Text = "office917701@test.example"
-                                                   Click(F, "ذخیره")
+                                                   Button_Of(F, "ذخیره").PerformClick()
                                                End Sub)
         Menu_Click(Function(M) M.Mt_Email_Setting)
         Assert.True(ESH.Email.Z_Email.Setting("From") = "office917701@test.example", Why())
@@ -174,7 +140,7 @@ Public Class NotifyMenuTests
         Answer(Of ESH.SMS.Frm_SMS_One)(Sub(F)
                                            Fld(Of TextBox)(F, "txt_Mobile").Text = "09129177011"
                                            Fld(Of TextBox)(F, "txt_Matn").Text = "پیام آزمون فوری"
-                                           Click(F, "ارسال")
+                                           Button_Of(F, "ارسال").PerformClick()
                                        End Sub)
         Menu_Click(Function(M) M.Mt_SMS_SendOne)
         Assert.True(Sent("09129177011", "پیام آزمون فوری"), Why())
@@ -203,12 +169,12 @@ Public Class NotifyMenuTests
         Dim Listed As Boolean
         Answer(Of ESH.SMS.frm_SMS_Send_List)(Sub(F)
                                                  Listed = Shown(F).Any(Function(R) R("شماره").ToString = "09129177021")
-                                                 Click(F, "ارسال همه")
+                                                 Button_Of(F, "ارسال همه").PerformClick()
                                              End Sub)
         Menu_Click(Function(M) M.Mt_SMS_SendList)
         Assert.True(Listed, Why())
         Assert.True(Sent("09129177021", "پیام آزمون صندوق"), Why())
-        In_Main(Of ESH.SMS.frm_SMS_Status)(Function(M) M.Mt_SMS_SendBGN, Sub(F) Click(F, "بررسی وضعیت"))
+        In_Main(Of ESH.SMS.frm_SMS_Status)(Function(M) M.Mt_SMS_SendBGN, Sub(F) Button_Of(F, "بررسی وضعیت").PerformClick())
         Assert.Equal(1L, Count("Select Count(*) From SMS_Send Where Mobile = '09129177021' AND BGN = 3"))
     End Sub
 
@@ -235,7 +201,7 @@ Public Class NotifyMenuTests
                                              End Sub)
         Answer(Of ESH.SMS.frm_SMS_G_Send)(Sub(F)
                                               Fld(Of TextBox)(F, "txt_Mobile").Text = "09129177041"
-                                              Click(F, "گزارش")
+                                              Button_Of(F, "گزارش").PerformClick()
                                           End Sub)
         Menu_Click(Function(M) M.Mt_SMS_G_Send)
         Assert.True(Rows = 1, Rows & " | " & Why())
@@ -248,9 +214,9 @@ Public Class NotifyMenuTests
         File.WriteAllText(Csv, "Mobile,Name" & vbLf & "09129177051,علی" & vbLf & "09129177052,مریم" & vbLf)
         Answer_File_Dialog(Csv)
         Answer(Of ESH.SMS.frm_SMS_Send_Excell)(Sub(F)
-                                                   Click(F, "انتخاب فایل")
+                                                   Button_Of(F, "انتخاب فایل").PerformClick()
                                                    Fld(Of TextBox)(F, "txt_Matn").Text = "[Name] گرامی، پیام آزمون اکسل"
-                                                   Click(F, "ارسال")
+                                                   Button_Of(F, "ارسال").PerformClick()
                                                End Sub)
         Menu_Click(Function(M) M.Mt_SMS_Send_All)
         Assert.True(Sent("09129177051", "علی گرامی، پیام آزمون اکسل"), Why())
@@ -263,7 +229,7 @@ Public Class NotifyMenuTests
         Answer(Of ESH.Email.frm_Email_User)(Sub(F)
                                                 Fld(Of TextBox)(F, "txt_Email").Text = "user917761@test.example"
                                                 Fld(Of TextBox)(F, "txt_Sign").Text = "امضای پیام آزمون"
-                                                Click(F, "ذخیره")
+                                                Button_Of(F, "ذخیره").PerformClick()
                                             End Sub)
         Menu_Click(Function(M) M.Mt_Email_User)
         Dim Before As String() = Directory.GetFiles(ESH.Email.Z_Email.Pickup_Folder, "*.eml")
@@ -271,7 +237,7 @@ Public Class NotifyMenuTests
                                                 Fld(Of TextBox)(F, "txt_To").Text = "donor917761@test.example"
                                                 Fld(Of TextBox)(F, "txt_Subject").Text = "پیام آزمون ایمیل"
                                                 Fld(Of TextBox)(F, "txt_Body").Text = "متن پیام آزمون"
-                                                Click(F, "ارسال")
+                                                Button_Of(F, "ارسال").PerformClick()
                                             End Sub)
         Menu_Click(Function(M) M.Mt_Email_Send)
         Dim Eml As String = Directory.GetFiles(ESH.Email.Z_Email.Pickup_Folder, "*.eml").Except(Before).SingleOrDefault()
