@@ -178,6 +178,7 @@ Public Class ListButtonsTests
 
     <Fact>
     Public Sub List_Email_MailsTheUser()
+        File.Delete(ESH.Email.Z_Email.Setting_File)         ' no signature or sender left by another class
         ESH.Services.Host.Z_Ini_Save(ESH.Email.Z_Email.Setting_File, "From", "charity@list.example")
         Dim Pickup As String = ESH.Email.Z_Email.Pickup_Folder
         Dim Before As String() = Directory.GetFiles(Pickup, "*.eml")
