@@ -21,8 +21,9 @@ if [ $# -gt 0 ]; then
 else
   for c in $(grep -l "<Fact" tests/Renbeno.Tests/*.vb | xargs grep -h "^Public Class " | awk '{print $3}'); do
     run "-$c" -class "Renbeno.Tests.$c"
-    # A class whose run failed runs once more (a window's timing under Xvfb); its second run counts.
-    grep -q 'failed="[1-9]' "$out/results-$c.xml" 2>/dev/null && run "-$c" -class "Renbeno.Tests.$c"
+    # A class whose run failed or left no results runs once more (a window's timing, or a display that
+    # could not open, under Xvfb); its second run counts.
+    { [ ! -f "$out/results-$c.xml" ] || grep -q 'failed="[1-9]' "$out/results-$c.xml"; } && run "-$c" -class "Renbeno.Tests.$c"
     [ -f "$out/results-$c.xml" ] || echo "$c: no results (stopped after ${RENBENO_CLASS_TIMEOUT:-300} s)" | tee -a "$out/missing.txt"
   done
 fi

@@ -20,9 +20,17 @@ Public Module ProgramHarness
     Public Sub OnUI(ByVal action As Action)
         If ui Is Nothing Then
             Dim ready As New ManualResetEvent(False)
+            Dim start_Error As Exception = Nothing
             ui = New Thread(Sub()
-                                host = New Control()
-                                Dim h As IntPtr = host.Handle
+                                Try
+                                    host = New Control()
+                                    Dim h As IntPtr = host.Handle
+                                Catch ex As Exception
+                                    ' No display, say: the class fails at once instead of waiting for a loop that never runs.
+                                    start_Error = ex
+                                    ready.Set()
+                                    Return
+                                End Try
                                 ' An error in one of the program's own timers or handlers is kept for the tests and
                                 ' the loop goes on, as the program's error dialog would let it.
                                 Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
@@ -42,6 +50,7 @@ Public Module ProgramHarness
             ui.IsBackground = True
             ui.Start()
             ready.WaitOne()
+            If start_Error IsNot Nothing Then Throw New InvalidOperationException("The program's UI thread could not start", start_Error)
         End If
         Dim err As Exception = Nothing
         host.Invoke(New MethodInvoker(Sub()
