@@ -134,7 +134,7 @@ Public Class Frm_G_Aytam
         "  inner Join M_Afrad On K_Aytam.Code_MA=M_Afrad.Code_MA" & _
         " inner Join M_Madad On M_Afrad.Code_M=M_Madad.Code_M" & _
      " Where Code_K_Aytam > 0 " & Sql & _
-     Filter_Shobe("K_Sandogh")) Then Exit Sub
+     Filter_Shobe("K_Aytam")) Then Exit Sub
 
         ' All four buttons share this handler. The sender's name picks the output, and every
         ' output uses the same filtered view.

@@ -219,9 +219,8 @@ Public Class Frm_G_Sandogh
         Dim SQL_View As String = "Select Code_S as Code_SMS,dbo.Get_Child(Code_SL_Onvan) as Onvan " & _
         ",  Name_S + ' ' + Fame_S as Name_SMS, Mobile" & _
         ",Code_S as Code_SMS2,12 as Noe_Form From K_Sandogh Where len(Mobile) > 3 "
-        ' This uses SQL, not SQL_Base, so the donor subquery does not narrow the SMS list. Only
-        ' rows whose Mobile is longer than 3 characters are listed.
-        If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Table & " AS " & SQL_View & SQL) Then Exit Sub
+        ' Only rows whose Mobile is longer than 3 characters are listed.
+        If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Table & " AS " & SQL_View & SQL_Base) Then Exit Sub
         Dim SMS As Magic_SMS() = MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Sandogh)
         Dim frm As New ESH.SMS.frm_SMS_All(TMP_Table, My.Forms.MdiMainForm.Z_SMS1, SMS)
         MDL_Form_Load(Me, frm, True)

@@ -107,6 +107,7 @@ Public Class Frm_M_Darkhast
 
                 Z_List_Darkhast.L_data(.Rows(0).Item("Z_List_Darkhast"))
                 txtMatn.Text = .Rows(0).Item("Matn_M_Darkhast").ToString
+                Checkbox2.Checked = .Rows(0).Item("BGN")
 
                 Z_Costume1.L_Data(Data)
                 Z_User_Combo1.L_Data(Data)

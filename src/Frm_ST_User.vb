@@ -252,7 +252,7 @@ Public Class Frm_ST_User
             .Add("@IS_M", SqlDbType.TinyInt, 1, False, 0)
             Z_User_Combo1.Save_Data(Pr, "Code_User_S")
             If E_Data.ExecuteNonquery(Me, STR, CommandType.Text, Pr.Params, True, 0) = True Then
-                E_Public.User_Log(ESH.[Public].User.ZS_User_Log.Delete, txtCode.Z_Val, Me.Text)
+                E_Public.User_Log(ESH.[Public].User.ZS_User_Log.New_Edit, txtCode.Z_Val, Me.Text)
                 Save_Data = True
             Else
                 Save_Data = False
