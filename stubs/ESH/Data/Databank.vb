@@ -83,7 +83,6 @@ Namespace ESH.Data
         Private _Con As SqlConnection
         Private _db_Name, _db_ServerName, _db_UserName, _db_Password As String
         Private _IS_Server As Boolean
-        Private Tran As SqlTransaction
         Private ReadOnly Tran_Names As New List(Of String)
 
         Public Sub New(ByVal db_Name As String, ByVal db_UserName As String, ByVal db_Password As String, ByVal E_Public As ESH.Public.Poblic,
@@ -255,7 +254,7 @@ Namespace ESH.Data
         Private Function Z_Command(ByVal Sql As String, ByVal CmdType As CommandType, ByVal Params As SqlParameter()) As SqlCommand
             If _Con Is Nothing Then Throw New InvalidOperationException("اتصال به سرور برقرار نیست")
             If _Con.State <> ConnectionState.Open Then _Con.Open()
-            Dim Cmd As New SqlCommand(Sql, _Con, Tran) With {.CommandType = CmdType, .CommandTimeout = Time_Out}
+            Dim Cmd As New SqlCommand(Sql, _Con) With {.CommandType = CmdType, .CommandTimeout = Time_Out}
             If Params IsNot Nothing Then Cmd.Parameters.AddRange(Params)
             Return Cmd
         End Function
@@ -436,14 +435,15 @@ Namespace ESH.Data
         End Function
 
 #Region "Transaction"
-        ''' <summary>Begins a transaction on Con (a save point when one is already open).</summary>
+        ''' <summary>Begins a transaction on Con (a save point when one is already open). It is begun by a statement on
+        ''' the connection, so that every command on Con takes part in it, the program's own too (Atach_Save_SQL).</summary>
         Public Function Begin_Transaction(ByVal Name As String) As Boolean
             Try
                 If _Con Is Nothing Then Throw New InvalidOperationException("اتصال به سرور برقرار نیست")
-                If Tran Is Nothing Then
-                    Tran = _Con.BeginTransaction()
+                If Tran_Names.Count = 0 Then
+                    Z_Tran("BEGIN TRANSACTION")
                 Else
-                    Tran.Save(Name)
+                    Z_Tran("SAVE TRANSACTION @Name", Name)
                 End If
                 Tran_Names.Add(Name)
                 Return True
@@ -453,15 +453,21 @@ Namespace ESH.Data
             End Try
         End Function
 
+        ''' <summary>Runs a transaction statement on Con, as a batch of its own (@Name is the save point's name).</summary>
+        Private Sub Z_Tran(ByVal Sql As String, Optional ByVal Name As String = Nothing)
+            Dim Cmd As SqlCommand = Z_Command(Sql, CommandType.Text, If(Name Is Nothing, Nothing, {New SqlParameter("@Name", Name)}))
+            Try
+                Cmd.ExecuteNonQuery()
+            Finally
+                Z_Free(Cmd)
+            End Try
+        End Sub
+
         Public Function Commit_Transaction(ByVal Name As String) As Boolean
             Try
-                If Tran Is Nothing Then Throw New InvalidOperationException("تراکنش " & Name & " باز نیست")
+                If Tran_Names.Count = 0 Then Throw New InvalidOperationException("تراکنش " & Name & " باز نیست")
                 Tran_Names.RemoveAt(Tran_Names.Count - 1)
-                If Tran_Names.Count = 0 Then
-                    Dim T As SqlTransaction = Tran
-                    Tran = Nothing
-                    T.Commit()
-                End If
+                If Tran_Names.Count = 0 Then Z_Tran("COMMIT TRANSACTION")
                 Return True
             Catch ex As Exception
                 Z_Err(ex, Nothing, True, "Commit_Transaction", Name)
@@ -470,15 +476,13 @@ Namespace ESH.Data
         End Function
 
         Public Function RollBack_Transaction(ByVal Meform As Object, ByVal Name As String) As Boolean
-            If Tran Is Nothing Then Return False
-            Dim T As SqlTransaction = Tran
+            If Tran_Names.Count = 0 Then Return False
             Try
                 Tran_Names.RemoveAt(Tran_Names.Count - 1)
                 If Tran_Names.Count = 0 Then
-                    Tran = Nothing
-                    T.Rollback()
+                    Z_Tran("ROLLBACK TRANSACTION")
                 Else
-                    T.Rollback(Name)
+                    Z_Tran("ROLLBACK TRANSACTION @Name", Name)
                 End If
                 Return True
             Catch ex As Exception
