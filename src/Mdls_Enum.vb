@@ -11,10 +11,10 @@ Public Enum Noe_Komak
     Other = 20
     S_Gol = 21
     Hamian_Eitam = 22
-    Tah_MS = 23
+    Tah_Non_Cash = 23
     Qorbani = 24
     Qabz_M = 25
-    Tah_Non_Cash = 26
+    Tah_MS = 26
     MT_Cash = 110
     MT_Non = 111
     MT_Other = 114

@@ -11,7 +11,7 @@ Public Class Z_SH
     ''' <summary>
     ''' The kinds of list the program knows. The numbers are stored (SMS_Setting_Send.Noe_Form,
     ''' K_Naghd.Noe_Naghd, the Noe_Form of the SMS lists, V_Tel.Noe_CRM), so they stay as they are:
-    ''' K_Sandogh to M_Doctor carry the codes of Noe_Layer_CRM, the donor kinds K_Naghd to K_Tahod_H
+    ''' K_Sandogh to M_Doctor carry the codes of Noe_Layer_CRM, the donor kinds K_Naghd to K_Tahod_M
     ''' those of Noe_Komak, and M_Naghd to M_Darman those of the aid to the needy.
     ''' </summary>
     Public Enum Noe_SMA
@@ -37,10 +37,10 @@ Public Class Z_SH
         K_Other = 20
         K_Taj = 21
         K_Aytam = 22
-        K_Tahod_M = 23
+        K_Tahod_H = 23
         K_Zebh = 24
         K_Ghabz = 25
-        K_Tahod_H = 26
+        K_Tahod_M = 26
         AN_Send = 31
         AN_Recive = 32
         S_Note = 33
