@@ -151,11 +151,14 @@ Public Class Frm_R_Tamas
             Case Is > 0
                 SQL = "UPDATE R_Tamas SET Code_R_Tamas=@Code_R_Tamas ,Date_R_Tamas=@Date_R_Tamas ,Time_R_Tamas=@Time_R_Tamas ,Name_R_Tamas=@Name_R_Tamas ,Tel_R_Tamas=@Tel_R_Tamas" & _
                       " ,Code_SL_Noe=@Code_SL_Noe ,Code_SL_Elat=@Code_SL_Elat ,Code_SL_Natije=@Code_SL_Natije ,Code_KH=@Code_KH ,Code_MA=@Code_MA ,Code_TC=@Code_TC ,Matn_R_Tamas=@Matn_R_Tamas ,BGN=@BGN" & _
+                      " ,Code_IT=@Code_R_Tamas ,Date_IT=@Date_R_Tamas ,Time_IT=@Time_R_Tamas ,Tel_IT=@Tel_R_Tamas ,Matn=@Matn_R_Tamas ,Code_C_Elat=@Code_C_Elat ,Code_C_Natije=@Code_C_Natije" & _
                       " ,Code_User=@Code_User ,Date_Update=Getdate() ,Save_Setting=@Save_Setting ,Code_Shobe=@Code_Shobe ,Level_U=@Level_U WHERE Code_R_Tamas = @STID "
             Case 0
                 SQL = "INSERT INTO R_Tamas(Code_R_Tamas ,Date_R_Tamas ,Time_R_Tamas ,Name_R_Tamas ,Tel_R_Tamas ,Code_SL_Noe ,Code_SL_Elat ,Code_SL_Natije ,Code_KH ,Code_MA ,Code_TC ,Matn_R_Tamas ,BGN" & _
+                      " ,Code_IT ,Date_IT ,Time_IT ,Tel_IT ,Matn ,Code_C_Elat ,Code_C_Natije ,Code_C_Proje ,Noe_IT ,Fori ,Security" & _
                       " ,Code_User ,Date_Update ,Save_Setting ,Code_Shobe ,Level_U) Values (" & _
                       "@Code_R_Tamas ,@Date_R_Tamas ,@Time_R_Tamas ,@Name_R_Tamas ,@Tel_R_Tamas ,@Code_SL_Noe ,@Code_SL_Elat ,@Code_SL_Natije ,@Code_KH ,@Code_MA ,@Code_TC ,@Matn_R_Tamas ,@BGN" & _
+                      " ,@Code_R_Tamas ,@Date_R_Tamas ,@Time_R_Tamas ,@Tel_R_Tamas ,@Matn_R_Tamas ,@Code_C_Elat ,@Code_C_Natije ,0 ,@Noe_IT ,0 ,0" & _
                       " ,@Code_User ,GetDate() ,@Save_Setting ,@Code_Shobe ,@Level_U)"
         End Select
 
@@ -175,6 +178,11 @@ Public Class Frm_R_Tamas
         [ParamArray].Add("@Code_MA", SqlDbType.BigInt, If(Noe = Z_SH.Noe_SMA.M_Afrad, Z_CRM.ID_Null, Nothing), True)
         [ParamArray].Add("@Code_TC", SqlDbType.Int, If(Noe = Z_SH.Noe_SMA.AN_Contact, Z_CRM.ID_Null, Nothing), True)
         [ParamArray].Add("@Matn_R_Tamas", SqlDbType.VarChar, txtMatn.Text)
+        ' The call's card (Frm_E_Tamas) reads the *_IT columns: a call of the phone line is incoming (0), one recorded by hand outgoing (1);
+        ' its reason and result are the base lists' entries (C_Elat, C_Natije), 0 for none.
+        [ParamArray].Add("@Noe_IT", SqlDbType.Int, If(txtTel.ReadOnly, 0, 1))
+        [ParamArray].Add("@Code_C_Elat", SqlDbType.Int, Z_SL_Elat.ID)
+        [ParamArray].Add("@Code_C_Natije", SqlDbType.Int, Z_SL_Natije.ID)
         [ParamArray].Add("@BGN", SqlDbType.TinyInt, 1)
         Z_User_Combo1.Save_Data([ParamArray], "@Code_User")
 

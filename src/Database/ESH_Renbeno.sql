@@ -194,7 +194,8 @@ CREATE TABLE C_Company (Code_Co int NOT NULL PRIMARY KEY, Name_Co nvarchar(100),
 GO
 CREATE TABLE C_City (Code_C_City int NOT NULL PRIMARY KEY, Name_C_City nvarchar(100))
 GO
-CREATE TABLE C_Elat (Code_C_Elat int NOT NULL PRIMARY KEY, Name_C_Elat nvarchar(100))
+-- the call card (Frm_E_Tamas) reads a call's reason, result and project by these names: the base lists' entries, 0 for none
+CREATE VIEW C_Elat AS SELECT Code_ST_Child AS Code_C_Elat, Name_ST_Child AS Name_C_Elat FROM ST_Child UNION ALL SELECT 0, N''
 GO
 CREATE TABLE C_First (Code_C_First int NOT NULL PRIMARY KEY, Name_C_First nvarchar(100))
 GO
@@ -202,11 +203,11 @@ CREATE TABLE C_Groh (Code_C_Groh int NOT NULL PRIMARY KEY, Name_C_Groh nvarchar(
 GO
 CREATE TABLE C_Madrak (Code_C_Madrak int NOT NULL PRIMARY KEY, Name_C_Madrak nvarchar(100))
 GO
-CREATE TABLE C_Natije (Code_C_Natije int NOT NULL PRIMARY KEY, Name_C_Natije nvarchar(100))
+CREATE VIEW C_Natije AS SELECT Code_ST_Child AS Code_C_Natije, Name_ST_Child AS Name_C_Natije FROM ST_Child UNION ALL SELECT 0, N''
 GO
 CREATE TABLE C_Noe (Code_C_Noe int NOT NULL PRIMARY KEY, Name_C_Noe nvarchar(100))
 GO
-CREATE TABLE C_Proje (Code_C_Proje int NOT NULL PRIMARY KEY, Name_C_Proje nvarchar(100))
+CREATE VIEW C_Proje AS SELECT Code_ST_Child AS Code_C_Proje, Name_ST_Child AS Name_C_Proje FROM ST_Child UNION ALL SELECT 0, N''
 GO
 CREATE TABLE C_Semat (Code_C_Semat int NOT NULL PRIMARY KEY, Name_C_Semat nvarchar(100))
 GO

@@ -82,10 +82,6 @@ Public Class EventScreensTests
         Exec("DELETE FROM R_Erja WHERE Matn_R_Erja = N'ارجاع رویداد آزمون'")
         Exec("DELETE FROM ST_Child WHERE Code_ST_Child = " & Code)
         Exec("INSERT INTO ST_Child (Code_ST_Child, Name_ST_Child, Code_ST_GH, BGN) VALUES (" & Code & ", N'موضوع رویداد آزمون', 0, 1)")
-        For Each T As String In {"C_Elat", "C_Natije", "C_Proje"}
-            Exec("DELETE FROM " & T & " WHERE Code_" & T & " = " & Code)
-            Exec("INSERT INTO " & T & " (Code_" & T & ", Name_" & T & ") VALUES (" & Code & ", N'" & T & " رویداد آزمون')")
-        Next
         Exec("DELETE FROM R_Tamas WHERE Code_R_Tamas = " & Code)
         Exec("INSERT INTO R_Tamas (Code_R_Tamas, Code_IT, Date_IT, Time_IT, Tel_IT, Noe_IT, Fori, Security, Matn, Code_C_Elat, Code_C_Natije, Code_C_Proje, Code_User) VALUES (" &
              Code & ", " & Code & ", '" & MeDate & "', GETDATE(), '02100917150', 0, 0, 0, N'تماس رویداد آزمون', " & Code & ", " & Code & ", " & Code & ", 1)")
@@ -117,7 +113,7 @@ Public Class EventScreensTests
                                 GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.DGW_Erja, New Object() {New DataGridViewCellEventArgs(1, Row)})
                             End Sub)
         Assert.Equal("موضوع رویداد آزمون", Mozo)
-        Assert.Equal("تماس رویداد آزمون|C_Elat رویداد آزمون", Tamas)
+        Assert.Equal("تماس رویداد آزمون|موضوع رویداد آزمون", Tamas)
         Assert.Equal(1L, Count("Select Count(*) From R_Paraf Where Code_Erja = " & Erja & " AND Code_User = 1 AND Matn_R_Paraf = N'انجام شد رویداد آزمون'"))
         Assert.Equal("3|2", Find("Select Cast(BGN As varchar(3)) + '|' + Cast(BGS As varchar(3)) From R_Erja Where Code_R_Erja = " & Erja))
         Assert.False(ProgramHarness.OnUI(On_Desktop), "the archived referral is still on the desktop")

@@ -145,14 +145,15 @@ Namespace ESH.SMS
         End Function
 
         ''' <summary>A template with each magic caption replaced by the row's value of its field (a column of the
-        ''' row, or the column M_i that the list's query computed for magic i).</summary>
+        ''' row, or the column M_i that the list's query computed for magic i). Z_Magic_SMS puts a field as a word of its
+        ''' own, so a caption inside a word (نام in نامه) is the user's text and stays.</summary>
         Friend Shared Function Replace_Row(ByVal Matn As String, ByVal Magic As ESH.Public.Magic_SMS(), ByVal Row As DataRow) As String
             If Magic Is Nothing OrElse Matn Is Nothing Then Return Matn
             For i As Integer = 0 To Magic.Length - 1
                 Dim M As ESH.Public.Magic_SMS = Magic(i)
                 If M Is Nothing OrElse String.IsNullOrEmpty(M.Z_Caption) Then Continue For
                 Dim Col As String = If(M.Z_Filde IsNot Nothing AndAlso Row.Table.Columns.Contains(M.Z_Filde), M.Z_Filde, "M_" & i)
-                If Row.Table.Columns.Contains(Col) Then Matn = Matn.Replace(M.Z_Caption, Convert.ToString(Row(Col)).Trim)
+                If Row.Table.Columns.Contains(Col) Then Matn = System.Text.RegularExpressions.Regex.Replace(Matn, "(?<![\w\u200C])" & System.Text.RegularExpressions.Regex.Escape(M.Z_Caption) & "(?![\w\u200C])", Function(X) Convert.ToString(Row(Col)).Trim)
             Next
             Return Matn
         End Function
