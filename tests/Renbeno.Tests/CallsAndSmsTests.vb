@@ -67,7 +67,7 @@ Public Class CallsAndSmsTests
                                 Dim Row As Integer = Main.DGW_Erja.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(0).Value) = Erja).Index
                                 GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.DGW_Erja, New Object() {New DataGridViewCellEventArgs(1, Row)})
                             End Sub)
-        Assert.Equal(Find("Select Date_R_Tamas From R_Tamas Where Code_R_Tamas = " & Code) & "|" & Format(Find("Select Time_R_Tamas From R_Tamas Where Code_R_Tamas = " & Code), "hh:MM") &
+        Assert.Equal(Find("Select Date_R_Tamas From R_Tamas Where Code_R_Tamas = " & Code) & "|" & Format(Find("Select Time_R_Tamas From R_Tamas Where Code_R_Tamas = " & Code), "hh:mm") &
                      "|علت تماس آزمون|نتیجه تماس آزمون|متن تماس آزمون", Card)
         Exec("DELETE FROM R_Erja WHERE Code_R_Erja = " & Erja)
         Exec("DELETE FROM R_Tamas WHERE Code_R_Tamas = " & Code)
