@@ -7,7 +7,7 @@ CREATE TABLE User_Opr (ID_SU int IDENTITY(1,1) PRIMARY KEY, Code_User int, DTF v
 GO
 CREATE TABLE User_Desktop (ID_UD int IDENTITY(1,1) PRIMARY KEY, Code_User int, xTag varchar(100), xTop smallint, xLeft smallint, xWidth smallint, xHeight smallint, xVisible bit, xParent tinyint)
 GO
-CREATE TABLE User_ShortCut (ID_USH int IDENTITY(1,1) PRIMARY KEY, Code_User int, USH_Name varchar(100), Caption nvarchar(200), Operation nvarchar(200), HotKey int, Pic varbinary(max), cColor int, cWidth smallint, cHeight smallint, cTop smallint, cLeft smallint)
+CREATE TABLE User_ShortCut (ID_USH int IDENTITY(1,1) PRIMARY KEY, Code_User int, USH_Name varchar(100), Caption nvarchar(200), Operation nvarchar(200), HotKey nvarchar(10), Pic varbinary(max), cColor int, cWidth smallint, cHeight smallint, cTop smallint, cLeft smallint)
 GO
 CREATE TABLE User_Save_Report (ID_SR int IDENTITY(1,1) PRIMARY KEY, Code_User int, Name_SR nvarchar(100), Description_SR nvarchar(max), IS_Public bit, IS_Main bit, Noe_Report int, SQL_Del nvarchar(max), SQL_Create nvarchar(max), SQL_Create2 nvarchar(max), Parametr nvarchar(max), BGN tinyint DEFAULT 1)
 GO

@@ -46,10 +46,11 @@ Partial Friend Class Session
         If x.At(i).U = "INTO" Then i += 1
         Dim target = x.Name(x.ReadName(i))
         If x.At(i).U = "WITH" AndAlso x.At(i + 1).Is_("(") Then i = x.Close(i + 1) + 1
-        Dim cols = ""
+        Dim cols = "", names As New List(Of String)
         If x.At(i).Is_("(") AndAlso Not x.IsQueryStart(i + 1) Then
             Dim c = x.Close(i)
             cols = " (" & x.Tr(i + 1, c) & ")"
+            names = x.SplitCommas(i + 1, c).ConvertAll(Function(s) x.Toks(s(0)).Text)
             i = c + 1
         End If
         Dim ret = ""
@@ -67,7 +68,16 @@ Partial Friend Class Session
         End If
         Dim rest As String
         Select Case x.At(i).U
-            Case "VALUES" : rest = "VALUES " & x.Tr(i + 1, b)
+            Case "VALUES"
+                Dim rows As New List(Of String)
+                For Each r In x.SplitCommas(i + 1, b)
+                    Dim vals As New List(Of String)
+                    For Each v In x.SplitCommas(r(0) + 1, r(1) - 1)
+                        vals.Add(Blank0(target, If(vals.Count < names.Count, names(vals.Count), ""), x.Tr(v(0), v(1))))
+                    Next
+                    rows.Add("(" & String.Join(", ", vals) & ")")
+                Next
+                rest = "VALUES " & String.Join(", ", rows)
             Case "DEFAULT" : rest = "DEFAULT VALUES"
             Case "SELECT", "WITH", "(" : rest = x.Query(i, b, False)
             Case Else : Throw Fail(x, i)
@@ -78,6 +88,13 @@ Partial Friend Class Session
             If r.Count > 0 AndAlso TypeOf r(0)(1) Is Boolean AndAlso CBool(r(0)(1)) Then cols = " (" & CStr(r(0)(0)) & ")"
         End If
         Return "INSERT INTO " & target & cols & " " & rest & ret
+    End Function
+
+    ''' <summary>SQL Server stores '' as 0 in a whole-number column, where PostgreSQL refuses it: v, or 0 for '' into such a column of table t.</summary>
+    Private Function Blank0(ByVal t As String, ByVal col As String, ByVal v As String) As String
+        If v <> "''" Then Return v
+        Dim r = PgRows("SELECT 1 FROM pg_attribute WHERE attrelid = to_regclass(" & Xl.Lit(t) & ") AND attname = " & Xl.Lit(col.ToLowerInvariant()) & " AND atttypid IN ('smallint'::regtype, 'integer'::regtype, 'bigint'::regtype)")
+        Return If(r.Count > 0, "0", v)
     End Function
 
     ''' <summary>UPDATE/DELETE target ... FROM ...: PostgreSQL names the target once, so the FROM clause is rewritten.
@@ -145,7 +162,7 @@ Partial Friend Class Session
             Dim j = seg(0)
             Dim lhs = x.ReadName(j)
             If Not x.At(j).Is_("=") Then Throw Fail(x, j)
-            sets.Add(Xl.Q(lhs(lhs.Count - 1)) & " = " & x.Tr(j + 1, seg(1)))
+            sets.Add(Xl.Q(lhs(lhs.Count - 1)) & " = " & Blank0(x.Name(p), lhs(lhs.Count - 1), x.Tr(j + 1, seg(1))))
         Next
         Dim setPart = " SET " & String.Join(", ", sets)
         Dim whereAt = x.FindTop(setEnd, b, "WHERE")

@@ -208,7 +208,9 @@ Friend Class Xl
                 Case TokKind.Bin : piece = "'\x" & t.Text & "'::bytea" : i += 1
                 Case TokKind.Var : piece = VarFn(t) : i += 1
                 Case TokKind.Op
-                    If t.Text = "(" Then
+                    If t.Text = "." AndAlso At(i + 1).IsName AndAlso At(i - 1).Kind = TokKind.Word AndAlso Keywords.Contains(At(i - 1).U) Then
+                        piece = Word(i, b)   ' FROM .table: an empty schema part names the current database
+                    ElseIf t.Text = "(" Then
                         Dim c = Close(i)
                         If c > b Then Throw New TSqlError(102, "Incorrect syntax near '('.")
                         If IsQueryStart(i + 1) Then
@@ -423,7 +425,7 @@ Friend Class Xl
                 ' ORDER BY after the last member orders the whole union
                 Dim ob = FindTop(st, b, "ORDER")
                 If ob >= 0 Then tail = " " & UnionOrder(a, firstB, ob, b) : b = ob
-                sbq.Append(SelectCore(st, b, top AndAlso first, If(first, intoName, Nothing), True))
+                sbq.Append(SelectCore(st, b, top AndAlso first, intoName, True))
                 sbq.Append(tail)
                 Exit For
             End If
@@ -431,7 +433,7 @@ Friend Class Xl
                 sbq.Append(SelectCore(st, b, top, intoName, False))
                 Exit For
             End If
-            sbq.Append(SelectCore(st, i, top AndAlso first, If(first, intoName, Nothing), True))
+            sbq.Append(SelectCore(st, i, top AndAlso first, intoName, True))   ' the first SELECT's INTO takes the whole union
             If first Then firstB = i
             first = False
             sbq.Append(" " & Toks(i).U & " ")
@@ -488,8 +490,8 @@ Friend Class Xl
         If fromAt >= 0 AndAlso Toks(fromAt).U = "INTO" Then top = False   ' a new table's columns all need names
         Dim items As New List(Of String)
         For Each seg In SplitCommas(i, listEnd)
-            ' SELECT NULL ... INTO makes an int column in SQL Server (PostgreSQL would make it text)
-            If fromAt >= 0 AndAlso Toks(fromAt).U = "INTO" AndAlso Toks(seg(0)).U = "NULL" AndAlso (seg(1) = seg(0) + 1 OrElse Toks(seg(0) + 1).U = "AS") Then
+            ' SELECT NULL ... INTO makes an int column in SQL Server (PostgreSQL would make it text); in a union the other branches type it
+            If fromAt >= 0 AndAlso Not inUnion AndAlso Toks(fromAt).U = "INTO" AndAlso Toks(seg(0)).U = "NULL" AndAlso (seg(1) = seg(0) + 1 OrElse Toks(seg(0) + 1).U = "AS") Then
                 items.Add("CAST(NULL AS integer)" & SelectItem(seg(0), seg(1), top).Substring(4))
             Else
                 items.Add(SelectItem(seg(0), seg(1), top))

@@ -71,7 +71,7 @@ Public Class ListButtonsTests
     End Function
 
     ''' <summary>Once a window the program builds as a plain Form (a report, a chart) shows, runs the action on it and closes it.</summary>
-    Private Shared Sub When_Form(ByVal Which As Func(Of Form, Boolean), ByVal Action As Action(Of Form))
+    Friend Shared Sub When_Form(ByVal Which As Func(Of Form, Boolean), ByVal Action As Action(Of Form))
         ProgramHarness.OnUI(Sub()
                                 Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
                                 AddHandler tm.Tick, Sub()
