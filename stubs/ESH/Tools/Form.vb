@@ -19,6 +19,25 @@ Namespace ESH.Tools
             BackColor = Form_BackColor
         End Sub
 
+        ' Under Mono a dialog whose form is disposed while shown never gives back the forms its ShowDialog disabled. As on
+        ' .NET, disposing a modal form ends its dialog (Cancel, unless it has a DialogResult); it is disposed when ShowDialog
+        ' then destroys its handle.
+        Private Z_Dispose As Boolean
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso Modal AndAlso IsHandleCreated Then
+                Z_Dispose = True
+                If DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
+                Return
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Protected Overrides Sub DestroyHandle()
+            MyBase.DestroyHandle()
+            If Z_Dispose AndAlso Not Modal Then Z_Dispose = False : Dispose()
+        End Sub
+
     End Class
 
 End Namespace

@@ -89,12 +89,13 @@ Namespace ESH.Tools
             End Set
         End Property
 
-        ''' <summary>The value to save: a Long for whole numbers (0 when empty), a Decimal for Ashar, else the trimmed text.</summary>
+        ''' <summary>The value to save: a Long for whole numbers (0 when empty), a Decimal for Ashar, else the trimmed text;
+        ''' Nothing when that is empty, which compares as 0 with a number and is saved as the empty text.</summary>
         Public Function Z_Val() As Object
             Select Case IS_Number
                 Case Noe_Text.Number : Return CLng(Decimal.Truncate(Z_Number()))
                 Case Noe_Text.Ashar : Return Z_Number()
-                Case Else : Return Text.Trim
+                Case Else : Return If(Text.Trim = "", Nothing, Text.Trim)
             End Select
         End Function
 
