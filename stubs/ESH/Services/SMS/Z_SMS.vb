@@ -153,9 +153,14 @@ Namespace ESH.SMS
                 Dim M As ESH.Public.Magic_SMS = Magic(i)
                 If M Is Nothing OrElse String.IsNullOrEmpty(M.Z_Caption) Then Continue For
                 Dim Col As String = If(M.Z_Filde IsNot Nothing AndAlso Row.Table.Columns.Contains(M.Z_Filde), M.Z_Filde, "M_" & i)
-                If Row.Table.Columns.Contains(Col) Then Matn = System.Text.RegularExpressions.Regex.Replace(Matn, "(?<![\w\u200C])" & System.Text.RegularExpressions.Regex.Escape(M.Z_Caption) & "(?![\w\u200C])", Function(X) Convert.ToString(Row(Col)).Trim)
+                If Row.Table.Columns.Contains(Col) Then Matn = Field_Of(M).Replace(Matn, Function(X) Convert.ToString(Row(Col)).Trim)
             Next
             Return Matn
+        End Function
+
+        ''' <summary>A field's caption where it stands as a word of its own (no letter or zero-width non-joiner touches it).</summary>
+        Private Shared Function Field_Of(ByVal M As ESH.Public.Magic_SMS) As System.Text.RegularExpressions.Regex
+            Return New System.Text.RegularExpressions.Regex("(?<![\w\u200C])" & System.Text.RegularExpressions.Regex.Escape(M.Z_Caption) & "(?![\w\u200C])")
         End Function
 
         ''' <summary>Sends the template to every row of a list: the number from Col_Mobile, the text with the row's
@@ -242,7 +247,7 @@ Namespace ESH.SMS
             Dim Used As New List(Of String)
             If Magic IsNot Nothing Then
                 For Each M In Magic
-                    If M IsNot Nothing AndAlso Not String.IsNullOrEmpty(M.Z_Caption) AndAlso Matn.Contains(M.Z_Caption) Then Used.Add(M.Z_Caption)
+                    If M IsNot Nothing AndAlso Not String.IsNullOrEmpty(M.Z_Caption) AndAlso Field_Of(M).IsMatch(Matn) Then Used.Add(M.Z_Caption)
                 Next
             End If
             Return Matn & vbCrLf & "----------------------------------------" & vbCrLf &
