@@ -37,7 +37,8 @@ Public Class GoodsScreensTests
         Exec("DELETE FROM A_T_Kala WHERE Code_K = " & Code_K)
         Exec("INSERT INTO A_T_Kala (Code_K, Name_K, SN_K, Name_KE, Matn, Min_K, Max_K, Had_K, Code_VH, Code_A_KNoe, Code_A_T_Groh, Price_Pish, BGN, Code_User, Code_Shobe, Level_U) VALUES (" &
              Code_K & ", N'کالای آزمون در حواله', '917301', 'Test rice', N'انبار شمالی', 2, 50, 5, " & SL_Vahed & ", " & SL_Noe & ", 0, 3000" & U)
-        Exec("DELETE FROM K_Havale_DTL WHERE Code_KA = 917301")
+        Exec("DELETE FROM K_Havale WHERE Code_KA = 917301")
+        Exec("INSERT INTO K_Havale (Code_KA, BGN) VALUES (917301, 1)")
         Exec("INSERT INTO K_Havale_DTL (Code_KA, Code_Dore, Code_AN, Code_K, Code_VH, Num_F, Zarib, Price) VALUES (917301, 0, 1, " & Code_K & ", " & SL_Vahed & ", 4, 1, 3000)")
         ' A box with two emptyings, as Frm_K_Sandogh and Frm_K_Takhlie keep them.
         Exec("DELETE FROM K_Khayer WHERE Code_KH = 917301")
