@@ -15,7 +15,13 @@ rm -f "$out"/results*.xml
 # Each test class runs in a process of its own (the program starts anew behind its lock in each), with a
 # time limit, so that one class's stuck window can't hold up the others; the results files decide.
 # The results file's full path names this run's processes alone (another checkout may be running its own).
-run() { (cd "$out" && MONO_IOMAP=all timeout -k 10 "${RENBENO_CLASS_TIMEOUT:-300}" xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Renbeno.Tests.dll -noappdomain -xml "$PWD/results$1.xml" "${@:2}") || true; pkill -f "xml $PWD/$out/results$1.xml" || true; }
+# Mono may hang or crash in WinForms finalizers after the results are written: the class's processes are then stopped.
+run() {
+  rm -f "$out/results$1.xml"
+  (cd "$out" && MONO_IOMAP=all timeout -k 10 "${RENBENO_CLASS_TIMEOUT:-300}" xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe Renbeno.Tests.dll -noappdomain -xml "$PWD/results$1.xml" "${@:2}") &
+  while kill -0 $! 2>/dev/null && [ ! -f "$out/results$1.xml" ]; do sleep 1; done
+  sleep 2; pkill -f "xml $PWD/$out/results$1.xml" || true; wait $! || true
+}
 if [ $# -gt 0 ]; then
   run "" "$@"
 else
