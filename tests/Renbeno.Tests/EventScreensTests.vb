@@ -133,6 +133,11 @@ Public Class EventScreensTests
         Dim Err As String = Nothing
         Dim Mail As New ESH.Email.EmailClass.ZE_Mail With {.Mail_From = "rooydad917150@test.example", .Mail_Add = "office@charity.example", .Mail_Subject = Subject,
                                                            .Mail_Body = "متن ایمیل رویداد آزمون", .Pickup_Dir = ESH.Email.Z_Email.Inbox_Folder}
+        ' With an attachment, which the letter keeps (saved inside the letter's transaction).
+        Dim File_Name As String = IO.Path.Combine(IO.Path.GetTempPath(), "Mail_917150.txt")
+        IO.File.WriteAllText(File_Name, "پیوست ایمیل رویداد آزمون")
+        Mail.Mail_Files.Add(File_Name)
+        Exec("DELETE FROM E_Atachment.dbo.E_Atach WHERE FileName = 'Mail_917150.txt'")
         Assert.True(Mail.Send(Err), Err)
         ' The mail server's mails are taken from the menu.
         Menu_Click(Function(M) M.Mt_Email_Recive)
@@ -159,6 +164,7 @@ Public Class EventScreensTests
                             End Sub)
         Assert.Equal("ایمیل در دبیرخانه ثبت شد", ESH_Error.Last_Message)
         Assert.Equal(1L, Count("Select Count(*) From AN_Recive Where Code_ANR = " & Code_ANR & " AND Code_TC = " & Code_TC & " AND KeyMatn = N'" & Subject & "'"))
+        Assert.Equal(1L, Count("Select Count(*) From E_Atachment.dbo.E_Atach Where Table_Name = 'AN_Recive' AND ID_Data = " & Code_ANR & " AND FileName = 'Mail_917150.txt'"))
         Assert.Equal(1L, Count("Select Count(*) From R_Event Where Code_Mail = " & Code_Mail & " AND Code_User = 1 AND Noe_Event = " & CInt(Event_Class.Event_Type.Email_Recive) & " AND Status_Event = 2"))
         Exec("DELETE FROM R_Event WHERE Code_Mail = " & Code_Mail & " OR Code_ANR = " & Code_ANR)
         Exec("DELETE FROM AN_Recive WHERE Code_ANR = " & Code_ANR)
