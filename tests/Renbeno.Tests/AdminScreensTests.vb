@@ -22,12 +22,6 @@ Public Class AdminScreensTests
         ESH_Error.AutoAnswer = Nothing
     End Sub
 
-    Private Shared ReadOnly Property Main As MdiMainForm
-        Get
-            Return Renbeno.My.MyProject.Forms.MdiMainForm
-        End Get
-    End Property
-
     <Fact>
     Public Sub Start_SplashLogin_RightUserOpensTheMainWindow_WrongOneRefused()
         Dim Logins As Long = Count("Select Count(*) From User_Opr Where Code_User = 1")

@@ -27,12 +27,6 @@ Public Class EventScreensTests
         ESH_Error.AutoAnswer = Nothing
     End Sub
 
-    Private Shared ReadOnly Property Main As MdiMainForm
-        Get
-            Return Renbeno.My.MyProject.Forms.MdiMainForm
-        End Get
-    End Property
-
     ''' <summary>The main window's event timer ticks; returns the pop-up open (now or before) with this title and item code.</summary>
     Private Shared Function Tick_Event(ByVal Titr As String, ByVal Code_Asl As Long) As Frm_Event_Show
         Return ProgramHarness.OnUI(Function()

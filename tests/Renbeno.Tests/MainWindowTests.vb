@@ -27,12 +27,6 @@ Public Class MainWindowTests
         ESH_Error.AutoAnswer = Nothing
     End Sub
 
-    Private Shared ReadOnly Property Main As MdiMainForm
-        Get
-            Return Renbeno.My.MyProject.Forms.MdiMainForm
-        End Get
-    End Property
-
     ''' <summary>Runs Test of this class in a test process of its own (with Arg on its command line) and returns what
     ''' that process wrote, then "exit=" and its exit code ("killed" when it had to be stopped).</summary>
     Private Shared Function Run_Child(ByVal Test As String, Optional ByVal Arg As String = "") As String

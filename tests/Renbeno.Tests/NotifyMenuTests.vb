@@ -34,12 +34,6 @@ Public Class NotifyMenuTests
         Exec("DELETE FROM SMS_Send WHERE Mobile LIKE '09129177%'")
     End Sub
 
-    Private Shared ReadOnly Property Main As MdiMainForm
-        Get
-            Return Renbeno.My.MyProject.Forms.MdiMainForm
-        End Get
-    End Property
-
     ''' <summary>A private field of a library screen (its text boxes, its grid) or of its base class.</summary>
     Private Shared Function Fld(Of T)(ByVal F As Object, ByVal Name As String, Optional ByVal Type As Type = Nothing) As T
         Return CType(If(Type, F.GetType()).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), T)

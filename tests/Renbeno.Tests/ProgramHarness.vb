@@ -124,6 +124,13 @@ End Module
 ''' entry form filled and saved.
 ''' </summary>
 Public Module ProgramData
+    ''' <summary>The program's main window.</summary>
+    Public ReadOnly Property Main As MdiMainForm
+        Get
+            Return Renbeno.My.MyProject.Forms.MdiMainForm
+        End Get
+    End Property
+
     Public Function Find(ByVal Sql As String) As Object
         Return ProgramHarness.OnUI(Function() MdlsPoblic.E_Data.Find_Data(Nothing, Sql))
     End Function

@@ -25,12 +25,6 @@ Public Class SqlJobsTests
         ESH_Error.AutoAnswer = Nothing
     End Sub
 
-    Private Shared ReadOnly Property Main As MdiMainForm
-        Get
-            Return Renbeno.My.MyProject.Forms.MdiMainForm
-        End Get
-    End Property
-
     <Fact>
     Public Sub Taraz_SelectedAccount_ShowsItsLedger()
         Dim U As String = ", 1, 1, " & MdlUser.Code_Shobe & ", 0)"
