@@ -92,7 +92,7 @@ Partial Friend Class Session
 
     ''' <summary>SQL Server stores '' as 0 in a whole-number column, where PostgreSQL refuses it: v, or 0 for '' into such a column of table t.</summary>
     Private Function Blank0(ByVal t As String, ByVal col As String, ByVal v As String) As String
-        If v <> "''" Then Return v
+        If v <> "''" OrElse col = "" Then Return v
         Dim r = PgRows("SELECT 1 FROM pg_attribute WHERE attrelid = to_regclass(" & Xl.Lit(t) & ") AND attname = " & Xl.Lit(col.ToLowerInvariant()) & " AND atttypid IN ('smallint'::regtype, 'integer'::regtype, 'bigint'::regtype)")
         Return If(r.Count > 0, "0", v)
     End Function
