@@ -144,7 +144,7 @@ CREATE TABLE M_HG_DTL (ID_M_HG int IDENTITY(1,1) PRIMARY KEY, Code_M_HG bigint R
 GO
 CREATE TABLE M_Vam (Code_M_Vam int NOT NULL PRIMARY KEY, Date_M_Vam char(10), Code_MA bigint, Code_HS int, Code_M_Mosavabe int, Price_M_Vam money, Price_M_Baz money, Num_Gest int, Date_M_Gest char(10), Code_SL_Shive int, Matn_M_Vam nvarchar(max), BGN tinyint DEFAULT 1, Code_User int, Date_Update datetime DEFAULT getdate(), Save_Setting nvarchar(100), Code_Shobe int, Level_U tinyint DEFAULT 4, ACC_BGN tinyint DEFAULT 1)
 GO
-CREATE TABLE M_Vam_G (ID_G_Vam int IDENTITY(1,1) PRIMARY KEY, Code_G_Vam int, Code_M_VAM int, Price_G_Vam money, Date_G_Vam char(10), Date_G_Pardakht char(10), Code_SN int, Matn_G_Vam nvarchar(max), BGN tinyint DEFAULT 1, Code_User int, Date_Update datetime DEFAULT getdate(), Save_Setting nvarchar(100), Code_Shobe int, Level_U tinyint DEFAULT 4, ACC_BGN tinyint DEFAULT 1)
+CREATE TABLE M_Vam_G (ID_G_Vam int IDENTITY(1,1) PRIMARY KEY, Code_G_Vam int, Code_M_VAM int REFERENCES M_Vam (Code_M_Vam) ON DELETE CASCADE ON UPDATE CASCADE, Price_G_Vam money, Date_G_Vam char(10), Date_G_Pardakht char(10), Code_SN int, Matn_G_Vam nvarchar(max), BGN tinyint DEFAULT 1, Code_User int, Date_Update datetime DEFAULT getdate(), Save_Setting nvarchar(100), Code_Shobe int, Level_U tinyint DEFAULT 4, ACC_BGN tinyint DEFAULT 1)
 GO
 CREATE TABLE M_Vam_Kasr (Code_M_Vam_Kasr int NOT NULL PRIMARY KEY, Date_M_Vam_Kasr char(10), Code_MA bigint, Price_M_Vam_Kasr money, Code_HS int, Code_SN int, Noe_Kasr tinyint, Matn_M_Vam_Kasr nvarchar(max), BGN tinyint DEFAULT 1, Code_User int, Date_Update datetime DEFAULT getdate(), Save_Setting nvarchar(100), Code_Shobe int, Level_U tinyint DEFAULT 4)
 GO

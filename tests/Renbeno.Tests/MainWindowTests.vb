@@ -78,6 +78,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub Desktop_SavedLayout_LoadsEachPanelInItsOwnPlace()
+        OnUI(Sub()
+                 Main.TL_SMA_Short_Edit.PerformClick()
+                 Main.GR_Note.Left += 40                 ' the notes panel dragged to a new place
+                 Dim Note As Drawing.Rectangle = Main.GR_Note.Bounds, Other As Drawing.Rectangle = Main.GR_Other.Bounds
+                 Main.TL_SMA_Short_Save.PerformClick()
+                 Main.Desktop_Load()
+                 Assert.Equal(Note, Main.GR_Note.Bounds)
+                 Assert.Equal(Other, Main.GR_Other.Bounds)
+                 Main.TL_SMA_Short_Reset.PerformClick()
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub S14_Update_TheCheckShowsTheServersNewVersion_TheUpdateWindowOffersIt()
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "Renbeno_917402")
         Directory.CreateDirectory(Dir)

@@ -81,7 +81,8 @@ Public Class NeedyScreensTests
         Exec("INSERT INTO M_Madarek (Code_SMD, Date_SMD, Code_MA, BGN) VALUES (" & Count("Select ISNULL(Max(Code_SMD),0) + 1 From M_Madarek") & ", '1390/02/01', " & Code_MA & ", 1)")
         Exec("INSERT INTO M_Tahghigh (Code_Tahghigh, Date_Tahghigh, Code_MA, BGN) VALUES (" & Count("Select ISNULL(Max(Code_Tahghigh),0) + 1 From M_Tahghigh") & ", '1390/02/01', " & Code_MA & ", 1)")
         Exec("INSERT INTO M_Kasr (Code_M_Kasr, Date_M_Kasr, Code_MA, Price_M_Kasr, Noe_Kasr, Code_HS, BGN) VALUES (" & Count("Select ISNULL(Max(Code_M_Kasr),0) + 1 From M_Kasr") & ", '1390/02/01', " & Code_MA & ", 1000, 0, " & Code_HS & ", 1)")
-        Exec("DELETE FROM M_Vam_G WHERE Code_M_VAM = " & Code_Vam)
+        Exec("DELETE FROM M_Vam WHERE Code_M_Vam = " & Code_Vam)
+        Exec("INSERT INTO M_Vam (Code_M_Vam, Code_MA, BGN) VALUES (" & Code_Vam & ", " & Code_MA & ", 1)")
         Exec("INSERT INTO M_Vam_G (Code_M_VAM, Code_G_Vam, Price_G_Vam, Date_G_Vam, Code_SN, BGN) VALUES (" & Code_Vam & ", 1, 200000, '1402/05/10', " & Code_SN & ", 1)")
         ' An earlier cash aid, which the aid totals (Z_SUM_Madad) of the entry forms show.
         Exec("INSERT INTO M_Naghd (Code_M_Naghd, Date_M_Naghd, Code_MA, Price_M_Naghd, Code_HS, BGN, ACC_BGN) VALUES (" &

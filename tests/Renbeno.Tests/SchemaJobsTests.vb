@@ -92,4 +92,35 @@ Public Class SchemaJobsTests
         Deleted_With_Detail(Function(M) M.TS_S_Check_Daste, "S_Check_Daste", "Code_S_Daste, Code_Bank", "S_Check", "Code_S_Daste, Code_S_Check")
         Deleted_With_Detail(Function(M) M.Mt_KD_Daste_List, "KD_Daste", "Code_KD_Daste", "KD_Ghabz", "Code_KD_Daste, Code_KD_Ghabz")
     End Sub
+
+    <Fact>
+    Public Sub Vam_DeletedFromItsList_TakesItsInstalments_TheNextLoanDrawsItsOwn()
+        Exec("DELETE FROM M_Madad WHERE Code_M = 9195")
+        Exec("INSERT INTO M_Madad (Code_M, BGN, Code_User, Code_Shobe) VALUES (9195, 1, 1, " & MdlUser.Code_Shobe & ")")
+        Exec("INSERT INTO M_Afrad (Code_MA, Code_M, Code_MAM, Name_M, Fame_M, IS_Sarparast, BGN) VALUES (919501, 9195, 1, N'مریم', N'وامی', 1, 1), (919502, 9195, 2, N'سارا', N'وامی', 0, 1)")
+        Exec("DELETE FROM S_Hesab WHERE Code_HS = 9195")
+        Exec("INSERT INTO S_Hesab (Code_HS, Name_HS, Noe_HS, BGN, Code_User, Code_Shobe) VALUES (9195, N'وام آزمون', 2, 1, 1, " & MdlUser.Code_Shobe & ")")
+        Dim Code As Long
+        Dim Loan As Func(Of Long, Long, Integer, Action(Of Frm_M_Vam)) = Function(MA, Price, Num) Sub(F)
+                                                                                                   Code = CLng(F.txtCode.Z_Val)
+                                                                                                   F.Z_Afrad.ID = MA
+                                                                                                   F.Z_Price.z_Price = Price
+                                                                                                   F.Z_Price_Baz.z_Price = Price
+                                                                                                   F.Z_Hesab.ID = 9195
+                                                                                                   F.txtNum_Gest.Text = CStr(Num)
+                                                                                                   F.CmdSave_Click(Nothing, Nothing)
+                                                                                                   Assert.True(F.DialogResult = DialogResult.Yes, ESH_Error.Last_Message)
+                                                                                               End Sub
+        Menu_Dialog(Of Frm_M_Vam)(Function(M) M.Mt_MV_Vam, Loan(919501, 900000, 3))
+        Dim First As Long = Code
+        ' Its first instalment paid (as Frm_M_Vam_G saves a payment), the loan is deleted from its list.
+        Exec("UPDATE M_Vam_G SET BGN = 10 WHERE Code_G_Vam = 1 AND Code_M_VAM = " & First)
+        Menu_List(Function(M) M.Mt_MV_Vam_List, Sub(L) Delete_In_List(L, First))
+        Assert.Equal(0L, Count("Select Count(*) From M_Vam_G Where Code_M_VAM = " & First))
+        Menu_Dialog(Of Frm_M_Vam)(Function(M) M.Mt_MV_Vam, Loan(919502, 600000, 6))
+        Assert.Equal(First, Code)
+        Assert.Equal(6L, Count("Select Count(*) From M_Vam_G Where BGN = 1 AND Price_G_Vam = 100000 AND Code_M_VAM = " & Code))
+        Delete_Row("M_Vam", "Code_M_Vam", Code)
+        Exec("DELETE FROM M_Madad WHERE Code_M = 9195")
+    End Sub
 End Class
