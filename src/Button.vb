@@ -25,7 +25,9 @@ Public Class Button : Inherits System.Windows.Forms.Button
             M1.Write(Bt, 0, Bt.Length)
             ' A Bitmap made from a stream needs that stream open, so it is copied into a second
             ' Bitmap before the stream is closed.
-            Me.BackgroundImage = New Bitmap(New Bitmap(M1))
+            Using Tmp As New Bitmap(M1)
+                Me.BackgroundImage = New Bitmap(Tmp)
+            End Using
             M1.Close()
             M1 = Nothing
         End If
