@@ -76,6 +76,8 @@ Public Class Frm_AN_Jalase
                 txt_name.Text = .Rows(0)("Name_AN_Jalase")
                 Z_SL_Davat.ID_Full = .Rows(0)("List_Davat")
                 txt_Matn.Text = .Rows(0)("Matn_AN_Jalase")
+                txt_Mozo.Text = .Rows(0)("Mozo_AN_Jalase").ToString()
+                txt_Makan.Text = .Rows(0)("Makan_AN_Jalase").ToString()
                 Z_Users_Rais.ID = Val(.Rows(0)("Code_User_Rais"))
                 Z_Costume1.L_Data(DT)
                 Z_User_Combo1.L_Data(DT)
