@@ -12,6 +12,7 @@ Public Class Frm_AN_Recive
     Public TableName As String
     Dim EditMode As Boolean = False
     Private TMP_Ronevesht As String
+    Private From_Mail As Boolean = False
 #Region "Proc Form"
 
 #Region "Open Form"
@@ -39,6 +40,7 @@ Public Class Frm_AN_Recive
         Z_Atach1.Is_No_Byte = False
 
         Z_Date2.Text = E_Date.Mdl_Date_Load(xMail.Date)
+        From_Mail = True
 
 
         ' Mid is 1-based; the body is cut to the box's 1000-character limit.
@@ -67,7 +69,7 @@ Public Class Frm_AN_Recive
 
 
         Z_Date1.Reset()
-        Z_Date2.Reset()
+        If Not From_Mail Then Z_Date2.Reset()
         ' This must run after the receive date and the security index are set, since both are
         ' passed to Get_Dabir_Recive.
         cmdDaftar_Click(cmdDaftar, Nothing)
@@ -180,6 +182,7 @@ Public Class Frm_AN_Recive
         Call E_Public.Mdl_Wait_Remove(Me)
         Exit Sub
 Err_:
+        Call E_Public.Mdl_Wait_Remove(Me)
         E_Error.Error_Box(Err, Me, "L_Data_" & _
                        Me.Text, True, "")
     End Sub
@@ -280,6 +283,7 @@ Err_:
 
         Dim Ronevesht As New Frm_AN_Copy(TMP_Ronevesht)
         Ronevesht.ShowDialog(Me)
+        Ronevesht.Dispose()
 
         Cmd_Ronevesht.Text = "رونوشتها (" & E_Data.Find_Data(Me, "Select Count(*) From " & TMP_Ronevesht) & ")"
     End Sub
