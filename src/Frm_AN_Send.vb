@@ -137,9 +137,9 @@ Public Class Frm_AN_Send
         Cmd_Ronevesht.Text = "رونوشتها (" & E_Data.Find_Data(Me, "Select Count(*) From " & TMP_Ronevesht) & ")"
 
         Dim Tbl_Doc As New Data.DataTable
-        If E_Data.Open_Data(Me, Tbl_Doc, "Select Data,G_ID from AN_Docs Where Code_ANS = " & Val(TableCode), True) = False Then Exit Sub
+        If E_Data.Open_Data(Me, Tbl_Doc, "Select Data,G_ID from AN_Docs Where Code_ANS = " & Val(TableCode), True) = False Then E_Public.Mdl_Wait_Remove(Me) : Exit Sub
         If Tbl_Doc.Rows.Count > 0 Then
-            ' From here on, errors are skipped instead of jumping to L0. A G_ID that cannot be
+            ' While the passwords are read, errors are skipped instead of jumping to L0. A G_ID that cannot be
             ' split into two parts still lets the rest of the load run.
             On Error Resume Next
             ' G_ID holds the read and write passwords joined by vbNewLine and encrypted with
@@ -147,6 +147,7 @@ Public Class Frm_AN_Send
             Dim xSplit() As String = Split(E_Public.Mdl_DecryptStr(Tbl_Doc.Rows(0).Item("G_ID"), Encrypt_Word), vbNewLine)
             Z_Office1.Read_Pass = xSplit(0)
             Z_Office1.Write_Pass = xSplit(1)
+            On Error GoTo L0
             Z_Office1.Load_From_Byte(Tbl_Doc.Rows(0).Item(0))
         End If
 
@@ -158,6 +159,8 @@ Public Class Frm_AN_Send
         Exit Sub
 
 L0:
+        E_Public.Mdl_Wait_Remove(Me)
+        CmdSave.Visible = False
         Call E_Error.Error_Box(Err, Me, "L_Data_" & Me.Text, True, "")
     End Sub
 
@@ -362,6 +365,7 @@ L1:
     Private Sub Cmd_Ronevesht_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Ronevesht.Click
         Dim frm As New Frm_AN_Copy(TMP_Ronevesht)
         frm.ShowDialog(Me)
+        frm.Dispose()
         Cmd_Ronevesht.Text = "رونوشتها (" & E_Data.Find_Data(Me, "Select Count(*) From " & TMP_Ronevesht) & ")"
     End Sub
 
