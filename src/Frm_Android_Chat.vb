@@ -10,6 +10,8 @@ Public Class Frm_Android_Chat
             RadChat1.ChatElement.MessagesViewElement.TimeSeparatorInterval = TimeSpan.FromDays(1)
             Localization.LocalizationProvider(Of Telerik.WinControls.Localization.ChatLocalizationProvider).CurrentProvider = New MyEnglishChatLocalizationProvider()
             Dim toolbarItem As ToolbarActionDataItem = New ToolbarActionDataItem(My.Resources.Atach, "تصاویر")
+            toolbarItem.UserData = "image"
+            RadChat1.ChatElement.ToolbarElement.AddToolbarAction(toolbarItem)
             RadChat1.ChatElement.ToolbarElement.MaxSize = New System.Drawing.Size(30, 30)
             ' This must come before SelectedIndex is set, so that the change event exits early.
             TS_CM_Date.Enabled = False
@@ -142,6 +144,8 @@ Public Class Frm_Android_Chat
 
 
     Private Sub RadChat1_SendMessage(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.SendMessageEventArgs) Handles RadChat1.SendMessage
+        ' TS_CM_Date is enabled only once a user has been chosen in the list.
+        If TS_CM_Date.Enabled = False Then : Exit Sub : End If
         Dim message As ChatTextMessage = TryCast(e.Message, ChatTextMessage)
         Call Save_Data(message.Message)
     End Sub

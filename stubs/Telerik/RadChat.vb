@@ -1,6 +1,6 @@
 ' Stand-in for Telerik.WinControls.UI.RadChat and its message types: a Windows Forms chat that lists
 ' the messages added to it (author, time, text or picture, with time separators) and raises
-' SendMessage with what the user types in its message box.
+' SendMessage with what the user types in its message box, and ToolbarActionClicked from its toolbar's buttons.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports Telerik.WinControls.Localization
@@ -136,17 +136,27 @@ Namespace Telerik.WinControls.UI
         End Sub
     End Class
 
-    ''' <summary>The toolbar's size limit; the program adds no toolbar actions, so no strip is drawn.</summary>
+    ''' <summary>The toolbar: each action added shows as a small button beside the message box.</summary>
     Public Class ChatToolbar
         Public Property MaxSize As Size
+        Private ReadOnly Owner As RadChat
+
+        Friend Sub New(ByVal Owner As RadChat)
+            Me.Owner = Owner
+        End Sub
+
+        Public Sub AddToolbarAction(ByVal Item As ToolbarActionDataItem)
+            Owner.Add_Action(Item)
+        End Sub
     End Class
 
     Public Class ChatView
         Public ReadOnly Property MessagesViewElement As ChatMessagesView
-        Public ReadOnly Property ToolbarElement As New ChatToolbar
+        Public ReadOnly Property ToolbarElement As ChatToolbar
 
         Friend Sub New(ByVal Owner As RadChat)
             MessagesViewElement = New ChatMessagesView(Owner)
+            ToolbarElement = New ChatToolbar(Owner)
         End Sub
     End Class
 
@@ -162,12 +172,12 @@ Namespace Telerik.WinControls.UI
         ''' <summary>The user of this side of the chat: the author of what is sent from the message box.</summary>
         Public Property Author As Author
         Private ReadOnly List As New FlowLayoutPanel, Input As New TextBox, Send As New Button, Hint As New Label
+        Private ReadOnly Bar As New Panel With {.Dock = DockStyle.Bottom, .Height = 46}
 
         Public Sub New()
             ChatElement = New ChatView(Me)
             List.Name = "Messages" : List.Dock = DockStyle.Fill : List.AutoScroll = True
             List.FlowDirection = FlowDirection.TopDown : List.WrapContents = False : List.BackColor = Color.White
-            Dim Bar As New Panel With {.Dock = DockStyle.Bottom, .Height = 46}
             Input.Name = "Message_Text" : Input.Dock = DockStyle.Fill
             Send.Name = "Send" : Send.Dock = DockStyle.Right : Send.Width = 70
             Hint.Dock = DockStyle.Top : Hint.Height = 18 : Hint.ForeColor = Color.Gray
@@ -190,6 +200,13 @@ Namespace Telerik.WinControls.UI
 
         Public Sub AddMessage(ByVal Message As ChatMessage)
             ChatElement.MessagesViewElement.Items.Add(New ChatItem(Message))
+        End Sub
+
+        ''' <summary>A toolbar action: a button with its image left of the message box; a click raises ToolbarActionClicked with the item.</summary>
+        Friend Sub Add_Action(ByVal Item As ToolbarActionDataItem)
+            Dim B As New Button With {.Name = "Action", .Dock = DockStyle.Left, .Width = 30, .BackgroundImage = Item.Image, .BackgroundImageLayout = ImageLayout.Zoom, .Tag = Item}
+            AddHandler B.Click, Sub() RaiseEvent ToolbarActionClicked(Me, New ToolbarActionEventArgs(Item))
+            Bar.Controls.Add(B)
         End Sub
 
         Friend Sub On_TimeSeparatorAdding(ByVal e As TimeSeparatorEventArgs)
