@@ -32,7 +32,7 @@ Public Class Frm_E_Erja
             lblUser.Text = .Rows(0).Item("Name_User")
             lblMozo.Text = .Rows(0).Item("Mozo")
             lblDate.Text = .Rows(0).Item("Date_R_Erja")
-            lblTime.Text = Format(.Rows(0).Item("Date_Update"), "hh:mm")
+            lblTime.Text = Format(.Rows(0).Item("Date_Update"), "HH:mm")
 
             ' The stored value is shown plus one, so a stored 0 displays as 1.
             lblFori.Text = .Rows(0).Item("Fori_R_Erja") + 1
