@@ -107,7 +107,7 @@ Public Class Frm_G_K_Taj
         If CHB_Marhom.Checked Then Qry += " AND K_Taj.Code_K_Taj_Marhom = " & Val(Z_Marhom.ID)
         If CHB_Ehda.Checked Then Qry += " AND K_Taj.Name_Taj Like '%" & txt_Ehda.Text.Replace("'", "''") & "%'"
         If CHB_Matn.Checked Then Qry += " AND K_Taj.Matn_K_Taj Like '%" & txt_Matn.Text.Replace("'", "''") & "%'"
-        If CHB_ADD.Checked Then Qry += "AND K_Taj.ADD_Code in " & Z_Select_Tree_ADD.ID()
+        If CHB_ADD.Checked Then Qry += " AND K_Taj.ADD_Code in " & Z_Select_Tree_ADD.ID()
         If CHB_SefareshD.Checked Then Qry += " AND K_Taj.Name_Sefaresh Like '%" & txt_Sefaresh.Text.Replace("'", "''") & "%'"
         If CHB_Pardakht.Checked Then
             ' The case numbers follow the order of the COM_Noe items set in the designer.
@@ -154,11 +154,11 @@ Public Class Frm_G_K_Taj
                 Qry_Create_Table_Chart += ",dbo.Get_Child(Code_SL_Shive) as [شیوه پرداخت] "
                 Qry_Create_Table_Chart += ",dbo.Get_Name_KT(Code_KT) as [تحصیلدار] "
                 Qry_Create_Table_Chart += " From " & RptName & " AS T Left Join K_Taj_Marhom KT On T.Code_K_Taj_Marhom = KT.Code_K_Taj_Marhom "
-                If E_Data.ExecuteNonquery(Me, Qry_Create_Table_Chart) = False Then Exit Sub
+                If E_Data.ExecuteNonquery(Me, Qry_Create_Table_Chart) = False Then Exit Select
                 MDL_Chart_Load(Me, RptChart, True, "ریال")
                 ' The chart view selects from RptName, so it is removed before RptName is removed
                 ' at the end.
-                If E_Data.ExecuteNonquery(Me, " Del_Filde " & RptChart) = False Then Exit Sub
+                If E_Data.ExecuteNonquery(Me, " Del_Filde " & RptChart) = False Then Exit Select
             Case cmdSMS.Name
                 Dim RptCustomer As String
                 RptCustomer = E_Public.Get_TMP_Name("C_SMS_", False)
@@ -168,10 +168,10 @@ Public Class Frm_G_K_Taj
                 " ,  K.Name_KH + ' ' + K.Fame_KH as Name_SMS" & _
                 ", K.Mobile,Code_K_Taj as Code_SMS2," & 21 & " as Noe_Form" & _
                 " From " & RptName & " K_Taj Inner Join K_Khayer K On K.Code_KH = K_Taj.Code_KH Where len(K.Mobile) > 3 "
-                If E_Data.ExecuteNonquery(Me, " Create View " & RptCustomer & " AS " & Temp) = False Then Exit Sub
+                If E_Data.ExecuteNonquery(Me, " Create View " & RptCustomer & " AS " & Temp) = False Then Exit Select
                 Dim SMS_Magic() As ESH.Public.Magic_SMS = MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Taj)
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(RptCustomer, My.Forms.MdiMainForm.Z_SMS1, SMS_Magic, Nothing, Nothing), True, True)
-                If E_Data.ExecuteNonquery(Me, " Del_Filde " & RptCustomer) = False Then Exit Sub
+                If E_Data.ExecuteNonquery(Me, " Del_Filde " & RptCustomer) = False Then Exit Select
         End Select
         If E_Data.ExecuteNonquery(Me, " Del_Filde " & RptName) = False Then
         End If
