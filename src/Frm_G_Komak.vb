@@ -151,13 +151,13 @@ Public Class Frm_G_Komak
                 Query2 &= " From " & V_Rpt_Name & " AS T inner Join S_Hesab H On T.Code_HS = H.Code_HS" & _
                 " Inner Join K_Khayer ON T.Code_KH = K_Khayer.Code_KH"
 
-                If Not E_Data.ExecuteNonquery(Me, Query2) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, Query2) Then Exit Select
 
                 Mdls_Report.MDL_Chart_Load(Me, V_Rpt_Name2, True, "ریال")
 
                 ' This view is built on V_Rpt_Name, so it is passed to Del_Filde before V_Rpt_Name
                 ' is.
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & V_Rpt_Name2) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & V_Rpt_Name2) Then Exit Select
 
             Case cmdSMS.Name
                 Dim V_Rpt_Name2 As String = E_Public.Get_TMP_Name("C_SMS_", False)
@@ -168,12 +168,12 @@ Public Class Frm_G_Komak
                                        " From " & V_Rpt_Name & " V_K_Komak Inner Join K_Khayer K On K.Code_KH = V_K_Komak.Code_KH" & _
                                        " Where len(K.Mobile) > 3 "
 
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & V_Rpt_Name2 & " AS " & Query2) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & V_Rpt_Name2 & " AS " & Query2) Then Exit Select
 
                 Dim List As Magic_SMS() = Mdls_SMS.MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Kol) 'ارسال پیام به خیرین
                 Call subMain.MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(V_Rpt_Name2, My.Forms.MdiMainForm.Z_SMS1, List, Nothing, Nothing), True, True)
 
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & V_Rpt_Name2) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & V_Rpt_Name2) Then Exit Select
         End Select
 
         If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & V_Rpt_Name) Then Exit Sub
