@@ -106,9 +106,9 @@ Public Class Frm_G_M_Darman
 
                 Qr_Str += " From " & RPT_Name & " AS T "
 
-                If Not E_Data.ExecuteNonquery(Me, Qr_Str) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, Qr_Str) Then Exit Select
                 MDL_Chart_Load(Me, Rpt_Name1, True, "ریال")
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Rpt_Name1) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Rpt_Name1) Then Exit Select
             Case cmdSMS.Name
                 Dim Rpt_Name1 As String = E_Public.Get_TMP_Name("C_SMS_", False)
                 ' Only donors whose mobile field is longer than 3 characters are listed. Referrals
@@ -117,9 +117,9 @@ Public Class Frm_G_M_Darman
                     " From " & RPT_Name & " M_Darman " & _
                     "Inner Join K_Khayer K On K.Code_KH = M_Darman.Code_KH" & _
                     " Where len(K.Mobile) > 3 "
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & Rpt_Name1 & " AS " + Qr_Str_Rpt) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & Rpt_Name1 & " AS " + Qr_Str_Rpt) Then Exit Select
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(Rpt_Name1, MdiMainForm.Z_SMS1, MDL_SMS_Set_List(Z_SH.Noe_SMA.M_Darman), Nothing, Nothing), True, True)
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Rpt_Name1) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Rpt_Name1) Then Exit Select
         End Select
         If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & RPT_Name) Then
         End If
