@@ -690,7 +690,7 @@ Partial Class Frm_G_M_HG_Kasr
         Me.Z_Darman_2.Location = New System.Drawing.Point(12, 26)
         Me.Z_Darman_2.Name = "Z_Darman_2"
         Me.Z_Darman_2.Name_Code = "Code_M_Kasr"
-        Me.Z_Darman_2.Name_Name = "فرم + ltrim(Code_M_Kasr)"
+        Me.Z_Darman_2.Name_Name = "'فرم ' + ltrim(Code_M_Kasr)"
         Me.Z_Darman_2.Name_Table = "M_Kasr"
         Me.Z_Darman_2.Noe_Form = Renbeno.Z_SH.Noe_SMA.M_HG_Kasr
         Me.Z_Darman_2.NoeCode = 0
@@ -722,7 +722,7 @@ Partial Class Frm_G_M_HG_Kasr
         Me.Z_Darman_1.Location = New System.Drawing.Point(223, 26)
         Me.Z_Darman_1.Name = "Z_Darman_1"
         Me.Z_Darman_1.Name_Code = "Code_M_Kasr"
-        Me.Z_Darman_1.Name_Name = "فرم + ltrim(Code_M_Kasr)"
+        Me.Z_Darman_1.Name_Name = "'فرم ' + ltrim(Code_M_Kasr)"
         Me.Z_Darman_1.Name_Table = "M_Kasr"
         Me.Z_Darman_1.Noe_Form = Renbeno.Z_SH.Noe_SMA.M_HG_Kasr
         Me.Z_Darman_1.NoeCode = 0
