@@ -103,7 +103,7 @@ Public Class Frm_G_M_Havale
         ' BGM is compared with the list position, so the order of COM_Noe items is the stored
         ' status value, with 0 for the first item.
         If CHB_Noe.Checked Then SQLSEL &= " AND BGM = " & COM_Noe.SelectedIndex
-        If CHB_Groh.Checked Then SQLSEL &= "AND V_T_Kala.Code_A_T_Groh in " & Z_Select_Tree_Groh.ID()
+        If CHB_Groh.Checked Then SQLSEL &= " AND V_T_Kala.Code_A_T_Groh in " & Z_Select_Tree_Groh.ID()
         If CHB_BABAT.Checked Then SQLSEL &= " AND M_Havale_DTL.Sharh_K Like '%" & Replace(CStr(txt_BABAT.Value), "'", "''") & "%' "
 
         ' The report, chart and SMS paths all read this view, so it has to exist before the branch
@@ -141,26 +141,26 @@ Public Class Frm_G_M_Havale
                 ' The chart reads the filtered view, so it shows the same rows as the report.
                 SQLCR &= " From " & TableName_DET & " AS T "
                 SQLCR &= " Inner Join V_T_Kala AK On T.Code_K= AK.Code_K"
-                If Not E_Data.ExecuteNonquery(Me, SQLCR) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQLCR) Then Exit Select
                 MDL_Chart_Load(Me, T1, True, "ریال")
                 ' This view is dropped once MDL_Chart_Load returns.
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & T1) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & T1) Then Exit Select
 
             Case cmdSMS.Name
                 Dim T1 As String = E_Public.Get_TMP_Name("C_SMS_", False)
                 ' len() of a NULL mobile is NULL, so rows with no mobile are left out along with
                 ' those of three characters or fewer.
-                Dim SQLSEL1 As String = "Select MA.Code_MA as Code_SMS," & _
+                Dim SQLSEL1 As String = "Select Distinct MA.Code_MA as Code_SMS," & _
                         "Case IS_Man When 0 then 'سرکار خانم' else 'جناب آقای' end as Onvan , " & _
                         " MA.Name_M + ' ' + MA.Fame_M as Name_SMS, M.Mobile_M  as Mobile,Code_MAH as Code_SMS2," & 110 & "  as Noe_Form " & _
                         "From " & TableName_DET & "  M_Havale " & _
                         "Inner Join M_Afrad MA On MA.Code_MA = M_Havale.Code_MA " & _
                         "Inner Join M_Madad M On MA.Code_M = M.Code_M " & _
                         "Where len(M.Mobile_M) > 3 "
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & T1 & " AS " & SQLSEL1) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & T1 & " AS " & SQLSEL1) Then Exit Select
                 Dim MyList As ESH.Public.Magic_SMS() = MDL_SMS_Set_List(Z_SH.Noe_SMA.M_Havale)
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(T1, MdiMainForm.Z_SMS1, MyList, Nothing, Nothing), True, True)
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & T1) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & T1) Then Exit Select
 
         End Select
 
