@@ -111,11 +111,12 @@ Public Class Frm_G_M_Komak
                 Str_Sel2 &= ",Noe_Komak as [نوع کمک]"
 
                 Str_Sel2 &= " From " & Re_TblAdi & " AS T inner Join S_Hesab H On T.Code_HS = H.Code_HS "
-                If Not E_Data.ExecuteNonquery(Me, Str_Sel2) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, Str_Sel2) Then Exit Select
                 Mdls_Report.MDL_Chart_Load(Me, Re_TblAdi_C, True, "ریال")
-                ' Exiting here when the chart view's Del_Filde fails also skips the Del_Filde call
+                ' A failed Del_Filde on the chart view does not skip the Del_Filde call
                 ' for Re_TblAdi below.
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Re_TblAdi_C) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Re_TblAdi_C) Then
+                End If
             Case cmdSMS.Name
 
         End Select
