@@ -89,6 +89,7 @@ Public Class Frm_G_M_Madarek
             " Where Code_SMD > 0 " & Tmp_SQL) = False Then Exit Sub
 
 
+        Try
         Select Case sender.name
             Case CmdReport.Name
                 subMain.MDL_Form_Load(Me, New Renbeno.Frm_Prv(TMP_New_Table, Renbeno.Frm_Prv.Enum_Noe_Prv.M_Madarek, Me.Text, Nothing, Nothing), False, True)
@@ -126,7 +127,9 @@ Public Class Frm_G_M_Madarek
 
         End Select
 
-        If E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_New_Table) = False Then Exit Sub
+        Finally
+            E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_New_Table)
+        End Try
 
     End Sub
 
