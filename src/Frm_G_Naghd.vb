@@ -179,12 +179,12 @@ Public Class Frm_G_Naghd
 
                 SQL_Qn &= " From " & TMP_TABLE & " AS T "
 
-                If Not E_Data.ExecuteNonquery(Me, SQL_Qn) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQL_Qn) Then Exit Select
 
                 Mdls_Report.MDL_Chart_Load(Me, Tmp_Rpt, True, "ریال")
 
 
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Tmp_Rpt) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Tmp_Rpt) Then Exit Select
 
             Case cmdSMS.Name
                 Dim TMP_TABLE_SMS = E_Public.Get_TMP_Name("C_SMS_", False)
@@ -194,11 +194,11 @@ Public Class Frm_G_Naghd
                 "Inner Join K_Khayer K On K.Code_KH = K_Naghd.Code_KH " & _
                 "Where len(K.Mobile) > 3 "
 
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_TABLE_SMS & " AS " & SQL_Qn) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_TABLE_SMS & " AS " & SQL_Qn) Then Exit Select
                 Dim SMS_Kasr As Magic_SMS() = Mdls_SMS.MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Naghd)
 
                 subMain.MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(TMP_TABLE_SMS, My.Forms.MdiMainForm.Z_SMS1, SMS_Kasr, Nothing, Nothing), True, True)
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_TABLE_SMS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_TABLE_SMS) Then Exit Select
         End Select
 
         If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_TABLE) Then
