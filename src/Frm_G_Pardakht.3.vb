@@ -223,8 +223,10 @@ Partial Public Class Frm_G_Pardakht
             Case Me.CmdReport_Bed.Name
 
                 ' The ledger views read BedBes, which exists only when a Mande account was chosen.
-                If Me.CHB_Mande.Check_Validate(Nothing) = False Then Exit Sub
-                If Z_SH_Mande.Check_Validate() = False Then Exit Sub
+                If Me.CHB_Mande.Check_Validate(Nothing) = False OrElse Z_SH_Mande.Check_Validate() = False Then
+                    E_Data.ExecuteNonquery(Me, " Del_Filde " & V_S_Pardakht)
+                    Exit Sub
+                End If
 
                 Dim SubSelect As String = ""
                 Dim SubGroupBy As String = Nothing
@@ -309,11 +311,11 @@ Partial Public Class Frm_G_Pardakht
                 End If
 
 
-                If E_Data.ExecuteNonquery(Me, strCreateV) = False Then Exit Sub
+                If E_Data.ExecuteNonquery(Me, strCreateV) = False Then Exit Select
 
                 ' Radif orders rows by date, then by Price_Bes ascending. On the same date, rows
                 ' with Price_Bes 0 (debits) are numbered before credits.
-                If E_Data.ExecuteNonquery(Me, "Select ROW_NUMBER() OVER(ORDER BY Date_S,Price_Bes Asc) as Radif,* into #" & V_S_Pardakht_Bed & "_Radif from " & V_S_Pardakht_Bed) = False Then Exit Sub
+                If E_Data.ExecuteNonquery(Me, "Select ROW_NUMBER() OVER(ORDER BY Date_S,Price_Bes Asc) as Radif,* into #" & V_S_Pardakht_Bed & "_Radif from " & V_S_Pardakht_Bed) = False Then Exit Select
                 MDL_Form_Load(Me, New Frm_Prv("#" & V_S_Pardakht_Bed & "_Radif", Frm_Prv.Enum_Noe_Prv.S_Pardakht_Bed, Me.Text, Nothing, Nothing), False, True)
 
             Case cmdReport_D.Name
@@ -329,15 +331,15 @@ Partial Public Class Frm_G_Pardakht
                 strCreateV_Chart &= ",dbo.Get_Name_Shobe(Code_Shobe) as [شعبه] "
                 strCreateV_Chart &= ",dbo.Get_Name_SN(Code_SN) as [صندوق] "
                 strCreateV_Chart &= " From " & V_S_Pardakht & " AS T "
-                If E_Data.ExecuteNonquery(Me, strCreateV_Chart) = False Then Exit Sub
+                If E_Data.ExecuteNonquery(Me, strCreateV_Chart) = False Then Exit Select
                 Mdls_Report.MDL_Chart_Load(Me, V_Chart, True, "ریال")
-                If E_Data.ExecuteNonquery(Me, " Del_Filde " & V_Chart) = False Then Exit Sub
+                If E_Data.ExecuteNonquery(Me, " Del_Filde " & V_Chart) = False Then Exit Select
         End Select
 
         ' These drops run for every button, even for views that only the ledger creates. A failed
-        ' drop exits before the later ones, and the result of the last drop is not acted on.
-        If E_Data.ExecuteNonquery(Me, " Del_Filde " & V_S_Pardakht) = False Then Exit Sub
-        If E_Data.ExecuteNonquery(Me, " Del_Filde " & V_S_Pardakht_Bed) = False Then Exit Sub
+        ' drop is not acted on, so the later ones still run.
+        E_Data.ExecuteNonquery(Me, " Del_Filde " & V_S_Pardakht)
+        E_Data.ExecuteNonquery(Me, " Del_Filde " & V_S_Pardakht_Bed)
         If E_Data.ExecuteNonquery(Me, " Del_Filde " & V_S_Pardakht_Bed & "_Radif") = False Then
         End If
     End Sub
