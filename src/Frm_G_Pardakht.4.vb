@@ -3,8 +3,7 @@ Partial Public Class Frm_G_Pardakht
 
     ''' <summary>
     ''' Each balance type borrows the current branch filter of its matching lookup. The filter is
-    ''' taken at selection time, so a later branch change only reaches this lookup through the Else
-    ''' branch below or by reselecting the type.
+    ''' taken at selection time and is refreshed by Z_Shobe_Z_Change when the branch changes.
     ''' </summary>
     Private Sub CMB_Mande_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles CMB_Mande.SelectedIndexChanged
         Z_SH_Mande.Clear()
@@ -58,6 +57,14 @@ Partial Public Class Frm_G_Pardakht
 
             Z_Pesonel_Bed.SQL = String.Format(" AND Left({0},3) = {1} ", Z_Pesonel_Bed.Name_Code, Z_Shobe.Val_ID)
             Z_Pesonel_Bes.SQL = Z_Pesonel_Bed.SQL
+
+            Select Case CMB_Mande.SelectedIndex
+                Case 1 : Z_SH_Mande.SQL = Z_Contact.SQL
+                Case 2 : Z_SH_Mande.SQL = Z_Sandogh1.SQL
+                Case 3 : Z_SH_Mande.SQL = Z_Bank1.SQL
+                Case 4 : Z_SH_Mande.SQL = Z_Tahsildar.SQL
+                Case 6 : Z_SH_Mande.SQL = Z_Pesonel_Bed.SQL
+            End Select
         Else
             Z_Pardakht_CH.SQL = Nothing
 
