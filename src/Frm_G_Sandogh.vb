@@ -139,7 +139,7 @@ Public Class Frm_G_Sandogh
       If CHB_Shive.Checked = True Then SQL += " AND K_Sandogh.Code_SL_Shive In " & Z_List_Shive.ID()
       If CHB_Tahsildar.Checked = True Then SQL += " AND K_Sandogh.Code_KT = " & Z_Tahsildar.Val_ID()
 
-      If CHB_ADD.Checked = True Then SQL += "AND K_Sandogh.ADD_Code in " & Z_Select_Tree_ADD.ID()
+      If CHB_ADD.Checked = True Then SQL += " AND K_Sandogh.ADD_Code in " & Z_Select_Tree_ADD.ID()
 
       ' Dates are compared as text. This orders correctly only for zero-padded yyyy/mm/dd values
       ' like "1387/01/01". BETWEEN includes both ends, and quotes are doubled.
@@ -191,7 +191,7 @@ Public Class Frm_G_Sandogh
           SQL_Chart_View += ",dbo.Get_Child(Code_SL_Jazb) as [" & CHB_Jazb.Text.Replace(":", "") & "]"
           SQL_Chart_View += ",dbo.Get_ADD(ADD_Code,'',0,0) as [" & CHB_ADD.Text.Replace(":", "") & "]"
           SQL_Chart_View += ",dbo.Get_Name_HS(Code_HS) as [" & CHB_Hesab.Text.Replace(":", "") & "]"
-          SQL_Chart_View += ",dbo.Get_Name_Shobe(Code_Shobe)  as [" & CHB_Tahsildar.Text.Replace(":", "") & "]"
+          SQL_Chart_View += ",dbo.Get_Name_Shobe(Code_Shobe)  as [" & CHB_Shobe.Text.Replace(":", "") & "]"
           SQL_Chart_View += ",dbo.Get_Child(Code_SL_BGN) as [علت بایگانی]"
           SQL_Chart_View += ",dbo.Get_Child(Code_SL_Shive) as [شیوه پرداخت] "
           SQL_Chart_View += ",Left(Date_S,4) as [" & CHB_D1.Text.Replace(":", "") & "]"
