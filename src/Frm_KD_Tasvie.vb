@@ -14,14 +14,14 @@ Public Class Frm_KD_Tasvie
     Me.Code_KD_Ghabz = Code_KD_Ghabz
     ' This call is required by the Windows Form Designer.
     InitializeComponent()
-    ' Loads in the constructor, right after InitializeComponent, so the controls exist before they
-    ' are filled; a code of zero or less leaves the form empty.
-    If Code_KD_Ghabz > 0 Then L_Data()
   End Sub
   Private Sub Frm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
     Z_User_Combo1.z_Load()
     Z_Date1.Reset()
     Z_Date2.Reset()
+    ' Loads after the controls are reset, so the loaded values are not overwritten; a code of
+    ' zero or less leaves the form empty.
+    If Code_KD_Ghabz > 0 Then L_Data()
   End Sub
 #End Region
 
@@ -29,7 +29,7 @@ Public Class Frm_KD_Tasvie
   Public Sub CmdSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdSave.Click
     ' Any failed check exits without saving and leaves the form open.
     If Not txt_Code.Check_Validate(Nothing) Then Exit Sub
-    If Not Mdls_Amval.Chech_Date_Riali(Me, Code_KD_Ghabz, Z_Date1.Value) Then Exit Sub
+    If Not Mdls_Amval.Chech_Date_Riali(Me, Code_KD_Ghabz, Z_Date2.Value) Then Exit Sub
     ' DialogResult Yes is set only after the UPDATE succeeds, so the caller can tell that the
     ' receipt was settled.
     If Save_Data() Then Me.DialogResult = Windows.Forms.DialogResult.Yes
@@ -67,7 +67,7 @@ Public Class Frm_KD_Tasvie
 
     Dim P As New ESH.Data.Databank.ESH_ParametrCollection
     P.Add("@STID", SqlDbType.Int, Code_KD_Ghabz, False, 0)
-    P.Add("@Date_KD_Tasvie", SqlDbType.VarChar, Z_Date1.Text, False, 0)
+    P.Add("@Date_KD_Tasvie", SqlDbType.VarChar, Z_Date2.Text, False, 0)
     P.Add("@Matn_KD_Tasvie", SqlDbType.VarChar, txtMatn.Text, False, 0)
     P.Add("@Price_KD_Ghabz", SqlDbType.Int, Z_Price.z_Price, False, 0)
     P.Add("@BGN", SqlDbType.TinyInt, 3, False, 0)
