@@ -30,7 +30,7 @@ Public Class Frm_K_G_Sodor
     Sub New(ByVal Code_KH As Long, ByVal Code_K_Aytam As Long, ByVal Noe_Form As Z_SH.Noe_SMA)
         InitializeComponent()
         GroupBox4.Enabled = False
-        GroupBox2.Name = False
+        GroupBox2.Enabled = False
         CMB_List.Enabled = False
         Select Case Noe_Form
             Case Z_SH.Noe_SMA.K_Aytam
@@ -142,13 +142,20 @@ Public Class Frm_K_G_Sodor
         _Parametr.Add("@Code_KT", SqlDbType.BigInt, Z_Tahsildar.Value, False, 0)
         _Parametr.Add("@Date_Mah", SqlDbType.VarChar, Date_KH_TA, False, 0)
         _Parametr.Add("@Date_KH_AZ", SqlDbType.VarChar, Date_KH_AZ, False, 0)
-        ' The range bound gets day 30 appended, e.g. "1393/03/30". Dates are compared as strings,
+        ' The range bound gets day 31 appended, e.g. "1393/03/31". Dates are compared as strings,
         ' so the zero padding from the month above is required.
-        _Parametr.Add("@Date_KH_TA", SqlDbType.VarChar, Date_KH_TA & "/30", False, 0)
+        _Parametr.Add("@Date_KH_TA", SqlDbType.VarChar, Date_KH_TA & "/31", False, 0)
 
-        If Not E_Data.ExecuteNonquery(Me, SQL_Temp, CommandType.Text, _Parametr.Params, True, 0) Then Exit Sub
+        If Not E_Data.ExecuteNonquery(Me, SQL_Temp, CommandType.Text, _Parametr.Params, True, 0) Then
+            E_Public.Mdl_Wait_Remove(Me)
+            Exit Sub
+        End If
         ' Adds every charge column, turning Null into 0, so unchecked charges add nothing.
-        If Not E_Data.ExecuteNonquery(Me, "Update " & Table & " Set Price_Kol =isnull(Price_KM,0)+isnull(Price_Zebh,0)+isnull(Price_Tahod,0)+isnull(Price_Taj,0)+isnull(Price_Aytam,0)+isnull(Price_Tahod_M,0)+isnull(Price_Khadamat,0) ") Then Exit Sub
+        If Not E_Data.ExecuteNonquery(Me, "Update " & Table & " Set Price_Kol =isnull(Price_KM,0)+isnull(Price_Zebh,0)+isnull(Price_Tahod,0)+isnull(Price_Taj,0)+isnull(Price_Aytam,0)+isnull(Price_Tahod_M,0)+isnull(Price_Khadamat,0) ") Then
+            E_Data.ExecuteNonquery(Me, " Del_Filde " & Table)
+            E_Public.Mdl_Wait_Remove(Me)
+            Exit Sub
+        End If
         Dim Where As String = Nothing
         If SQL_Shive <> "" Then Where += SQL_Shive.Replace("@Shive", Z_List_Shive.ID(""))
         ' The print dialog receives this filter as plain text, so the collector parameter is
@@ -164,6 +171,7 @@ Public Class Frm_K_G_Sodor
             E_Data.ExecuteNonquery(Me, " Del_Filde " & Table)
             E_Public.Mdl_Wait_Remove(Me)
         End If
+        Fram.Dispose()
     End Sub
 
     Private Sub Cmd_Filter_Click(sender As System.Object, e As System.EventArgs) Handles Cmd_Filter.Click
