@@ -128,9 +128,9 @@ Public Class Frm_K_G_Sodor_Dtl
 
         P.Add("@Date_Mah", SqlDbType.VarChar, Date_Ta, False, 0)
         P.Add("@Date_KH_AZ", SqlDbType.VarChar, Date_Az, False, 0)
-        ' Date_Ta holds only year and month, so "/30" closes the range for the dated kinds.
+        ' Date_Ta holds only year and month, so "/31" closes the range for the dated kinds.
         ' @Date_Mah keeps the bare year and month for the recurring kinds.
-        P.Add("@Date_KH_TA", SqlDbType.VarChar, Date_Ta & "/30", False, 0)
+        P.Add("@Date_KH_TA", SqlDbType.VarChar, Date_Ta & "/31", False, 0)
 
         Z_User_Combo1.Save_Data(P, "@Code_User")
 
