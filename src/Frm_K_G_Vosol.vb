@@ -137,6 +137,7 @@ Public Class Frm_K_G_Vosol
                 " Where K_Ghabz.BGN in(1,2) " & SQL_Filter & SQL_Where
 
         If Not E_Data.ExecuteNonquery(Me, StrQ) Then
+            Call E_Public.Mdl_Wait_Remove(Me)
             Exit Sub
         End If
 
@@ -162,6 +163,8 @@ Public Class Frm_K_G_Vosol
                 Call E_Public.Mdl_Wait_Remove(Me)
                 '------------------------------------------
         End Select
+
+        frm.Dispose()
 
     End Sub
 
