@@ -101,6 +101,7 @@ Public Class Frm_K_Naghd
     End Sub
     Public Sub New(ByVal Code_KH As Long, ByVal Matn_Naghd As String, ByVal IS_Enabled_KH As Boolean)
         Call InitializeComponent()
+        CMB_Shive.SelectedIndex = 0
         Z_Khayer.ID = Code_KH
         Z_Khayer.Enabled = IS_Enabled_KH
         txtMatn.Text = Matn_Naghd
@@ -329,13 +330,15 @@ Public Class Frm_K_Naghd
                 ' it is narrowed back for the next new record.
                 Z_KD_Ghabz.SQL = " AND BGN in(2)"
                 Z_KD_Ghabz.Clear()
-                IS_Ghabz.Checked = 0
+                IS_Ghabz.Checked = Mdls_Amval.ST_Ghabz_K_Naghd
                 CMB_Shive.SelectedIndex = 0
                 Z_Sandogh.Clear()
                 Z_Bank.Clear()
                 txtFish.Clear()
                 txtCheck.Clear()
                 txtHesab.Clear()
+                txtBank.Text = ""
+                Z_Price_Check.Clear()
                 CB_Bedehi.SelectedIndex = 0
 
                 Z_Price1.Clear()
@@ -554,6 +557,7 @@ Public Class Frm_K_Naghd
 
                 ' The stored bill key is turned back into the serial the picker shows. A null key
                 ' is passed through Null_Load.
+                Code_KD_Ghabz_Old = 0
                 Z_KD_Ghabz.ID = E_Data.Find_Data(Me, "Select SN_KD_Ghabz From KD_Ghabz Where Code_KD_Ghabz = " & Val(E_Public.Null_Load(.Rows(0).Item("Code_KD_Ghabz"))))
                 If Z_KD_Ghabz.ID > 0 Then
                     Code_KD_Ghabz_Old = .Rows(0).Item("Code_KD_Ghabz")
@@ -1026,7 +1030,7 @@ Public Class Frm_K_Naghd
             If Percent > 0 Then
                 GRP_Check.Visible = True
                 Z_Price1.z_Price = Price_Check
-                Z_Price2.z_Price = Val(E_Data.Find_Data(Me, "Select Sum(Price_Check) From K_Naghd Where Noe_Pardakht = 3 AND Code_K_Naghd <> " & TableCode & " AND Code_Fish = '" & Code_Check & "'"))
+                Z_Price2.z_Price = Val(E_Data.Find_Data(Me, "Select Sum(Price_K_Naghd) From K_Naghd Where Noe_Pardakht = 3 AND Code_K_Naghd <> " & TableCode & " AND Code_Fish = '" & Code_Check & "'"))
                 ' Balance left on the cheque. For example, an 8,000,000 cheque already recorded
                 ' for 8,000,000 leaves 0. The current record is excluded from both figures.
                 Z_Price3.z_Price = Z_Price1.z_Price - Z_Price2.z_Price
