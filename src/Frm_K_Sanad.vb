@@ -74,11 +74,12 @@ Public Class Frm_K_Sanad
         ' Only the report button opens the preview; the archive button skips it. Archiving goes
         ' ahead only if the preview closes with Yes.
         If sender.name = CmdReport.Name Then
-            Dim frm As New Frm_S_Sanad(SQL, Frm_S_Sanad.Noe_Sanad_enum.Khayerin, Date1, Date2)
-            If frm.ShowDialog <> Windows.Forms.DialogResult.Yes Then
-                E_Public.Mdl_Wait_Remove(Me)
-                Exit Sub
-            End If
+            Using frm As New Frm_S_Sanad(SQL, Frm_S_Sanad.Noe_Sanad_enum.Khayerin, Date1, Date2)
+                If frm.ShowDialog <> Windows.Forms.DialogResult.Yes Then
+                    E_Public.Mdl_Wait_Remove(Me)
+                    Exit Sub
+                End If
+            End Using
         End If
         E_Public.Mdl_Wait_Remove(Me)
         ' Archiving gets Nothing for unfiltered dates and -1 for unfiltered accounts, not the "0"
