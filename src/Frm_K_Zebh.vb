@@ -84,9 +84,10 @@ Public Class Frm_K_Zebh
         ' Settlement opens only after a successful save, so it refers to a stored code.
         If Save_Data() Then
             If sender.name = cmdTasvie.Name Then
-                Dim fr As New Frm_K_Naghd(0, Z_Khayer.Value, txtCode.Value, Z_Price.Value, Z_SH.Noe_SMA.K_Zebh, Z_Hesab.Value)
+                Using fr As New Frm_K_Naghd(0, Z_Khayer.Value, txtCode.Value, Z_Price.Value, Z_SH.Noe_SMA.K_Zebh, Z_Hesab.Value)
 
-                fr.ShowDialog(Me.ParentForm)
+                    fr.ShowDialog(Me.ParentForm)
+                End Using
 
 
             End If
