@@ -82,7 +82,7 @@ Partial Public Class Frm_MSH
                 KMS = New Frm_S_Pardakht(MSH.CurrentDataRow(0), True)
         End Select
         ' Types not listed above leave KMS as Nothing, so nothing opens.
-        If KMS Is Nothing Then Exit Sub
+        If KMS Is Nothing Then E_Public.Mdl_Wait_Remove(Me) : Exit Sub
         If MDL_Form_Load(Me, KMS, False, True) = Windows.Forms.DialogResult.Yes Then
             KMS.Dispose()
             SMA()
@@ -103,6 +103,7 @@ Partial Public Class Frm_MSH
                 ' The grid must have columns with these two captions, or this row lookup fails.
                 KS = New Frm_K_Naghd(0, MSH.CurrentDataRow("کد خیر"), MSH.CurrentDataRow(0), MSH.CurrentDataRow("باقیمانده"), Noe_form, CS)
                 If KS.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.Yes Then SMA()
+                KS.Dispose()
             Case Noe_SMA.M_Darman
         End Select
     End Sub
