@@ -332,10 +332,10 @@ Partial Public Class Frm_MSH
         xFind.Fill_Find(MSH.CMB_Find)
         If MSH.RowCount <= 0 Then Exit Sub
 
-        ' The saved index is restored only if it lies strictly between the first and last row.
-        ' Otherwise the first row is selected. With 10 rows, a saved index of 9 falls back to row
-        ' 0, and so does any index beyond a list that has shrunk.
-        If Select_RowIndex > 0 And Select_RowIndex < MSH.RowCount - 1 Then
+        ' The saved index is restored only if it lies within the reloaded rows.
+        ' Otherwise the first row is selected. With 10 rows, a saved index of 9 is kept, but any
+        ' index beyond a list that has shrunk falls back to row 0.
+        If Select_RowIndex > 0 And Select_RowIndex < MSH.RowCount Then
             MSH.Grid.Row = Select_RowIndex
         Else
             MSH.Grid.Row = 0
