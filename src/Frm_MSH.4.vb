@@ -139,7 +139,7 @@ Partial Public Class Frm_MSH
         xFind.New_List_Custome(Custome_SMA(MainTableName))
 
         Dim QR As String = "Select " & Count_STR() & xFind.Select_SQL()
-        QR &= "  From S_Shobe_List Where Code_Shobe > 0 "
+        QR &= "  From S_Shobe_List Where Code_Shobe > 0 " & Filter_SQL(Nothing)
         Order_SQL(Nothing)
 
         MainName = MdiMainForm.Mt_S_Shobe.Name
