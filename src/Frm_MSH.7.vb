@@ -316,7 +316,7 @@ Partial Public Class Frm_MSH
         cmdDelete.Visible = False
         CmdBGN.Visible = False
 
-        MSH.Initialize(SQL, True, "5")
+        MSH.Initialize(SQL, True, "6")
     End Sub
 
 
