@@ -96,7 +96,7 @@ Partial Public Class Frm_MSH
         MSH.Format_Auto()
         ' The format is chosen by column position, so reordering the New_List calls above changes
         ' which column gets HH:mm.
-        MSH.Grid.RootTable.Columns(6).FormatString = "HH:mm"
+        MSH.Grid.RootTable.Columns(7).FormatString = "HH:mm"
 
     End Sub
     Sub SMA_S_Note()
@@ -249,7 +249,7 @@ Partial Public Class Frm_MSH
         List_Shobe_ADD()
         xFind.New_List_Custome(Mdls_Amval.Custome_SMA(MainTableName))
         Dim Str As String = "Select  " & Count_STR() & xFind.Select_SQL()
-        Str &= "  from S_Pardakht_Check Inner Join S_Pardakht On S_Pardakht_Check.Code_S_Pardakht = S_Pardakht.Code_S_Pardakht Where S_Pardakht_Check.ACC_BGN = 1 OR (S_Pardakht_Check.ACC_BGN = 1 AND S_Pardakht_Check.ACC_BGN <> 1) " & Filter_SQL()
+        Str &= "  from S_Pardakht_Check Inner Join S_Pardakht On S_Pardakht_Check.Code_S_Pardakht = S_Pardakht.Code_S_Pardakht Where (S_Pardakht_Check.ACC_BGN = 1 OR (S_Pardakht_Check.ACC_BGN = 1 AND S_Pardakht_Check.ACC_BGN <> 1)) " & Filter_SQL()
 
         Order_SQL()
         cmdPrint.Visible = False
