@@ -75,13 +75,13 @@ Public Class Frm_M_A_Taghvim
     End Sub
 
     Private Sub cmdPer_Click(sender As System.Object, e As System.EventArgs) Handles cmdPer.Click
-        MahDate = DateAdd(DateInterval.Month, -1, MahDate)
+        MahDate = MdlsPoblic.E_Date.Pdate.AddMonths(MahDate, -1)
         Dim gchDate = MdlsPoblic.E_Date.Mdl_Date_Load(MahDate)
         L_Data(gchDate)
     End Sub
 
     Private Sub cmdNext_Click(sender As System.Object, e As System.EventArgs) Handles cmdNext.Click
-        MahDate = DateAdd(DateInterval.Month, 1, MahDate)
+        MahDate = MdlsPoblic.E_Date.Pdate.AddMonths(MahDate, 1)
         Dim gchDate = MdlsPoblic.E_Date.Mdl_Date_Load(MahDate)
         L_Data(gchDate)
     End Sub
