@@ -51,9 +51,9 @@ Public Class Frm_M_Class
         On Error GoTo L0
         Dim Dt As New DataTable
         MdlsPoblic.E_Public.Mdl_Wait(Me, "لطفا چند لحظه صبر كنيد...")
-        If MdlsPoblic.E_Data.Open_Data(Me, Dt, "Select * from M_Class Where Code_Class = " & Val(TableCode), True) = False Then Exit Sub
+        If MdlsPoblic.E_Data.Open_Data(Me, Dt, "Select * from M_Class Where Code_Class = " & Val(TableCode), True) = False Then MdlsPoblic.E_Public.Mdl_Wait_Remove(Me) : Exit Sub
         With Dt
-            If .Rows.Count = 0 Then Exit Sub
+            If .Rows.Count = 0 Then MdlsPoblic.E_Public.Mdl_Wait_Remove(Me) : Exit Sub
 
             ' The save button is shown only when the current user passes the level check for this
             ' record's owner and level.
