@@ -50,8 +50,8 @@ Public Class Frm_M_Doctor
             If E_Data.Open_Data(Me, Tbl, "Select * From K_Khayer Where Code_KH = " & Z_Khayer.Val_ID, True) Then
                 If Tbl.Rows.Count > 0 Then
                     txtFame.Text = Tbl.Rows(0)("Name_KH") & " " & Tbl.Rows(0)("Fame_KH")
-                    txtTel.Text = Tbl.Rows(0)("Tel1")
-                    txtMobile.Text = Tbl.Rows(0)("Mobile")
+                    txtTel.Text = Tbl.Rows(0)("Tel1").ToString
+                    txtMobile.Text = Tbl.Rows(0)("Mobile").ToString
                     Z_ADD1.ID = Tbl.Rows(0)("ADD_Code")
                     Z_ADD1.ADD_Desc = Tbl.Rows(0)("ADD_Desc")
                     Z_ADD1.ADD_Pelak = Tbl.Rows(0)("ADD_Pelak")
