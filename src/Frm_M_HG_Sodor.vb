@@ -15,7 +15,7 @@ Public Class Frm_M_HG_Sodor
         ' This call is required by the designer.
         InitializeComponent()
         GroupBox4.Enabled = False
-        GroupBox2.Name = False
+        GroupBox2.Enabled = False
         Select Case Noe_Form
             Case Z_SH.Noe_SMA.K_Aytam
                 CHB_SUM_Aytam.Checked = True
@@ -74,29 +74,39 @@ Public Class Frm_M_HG_Sodor
             If Not E_Data.ExecuteNonquery(Me, " CREATE VIEW " & Name_View & "_M AS " _
                                           & "Select Code_M from M_Madad Where Code_M > 0 " & SQL_Filter) Then Exit Sub
             If Not E_Data.Open_Data(Me, DBL, "Select Code_M from " & Name_View & "_M", True) Then
+                E_Data.ExecuteNonquery(Me, " Del_Filde " & Name_View & "_M")
                 Exit Sub
             End If
             ' With no matching beneficiaries, no calculation runs and no report opens.
-            If DBL.Rows.Count = 0 Then Exit Sub
+            If DBL.Rows.Count = 0 Then
+                E_Data.ExecuteNonquery(Me, " Del_Filde " & Name_View & "_M")
+                Exit Sub
+            End If
             ' The four Check_Val flags are positional, so their order must match the procedure's
             ' parameters.
             If Not E_Data.ExecuteNonquery(Me, "dbo.PR_HG_Avamel '" & Replace(Sal_Mah, "'", "''") & "','" & Name_View & "'," _
                             & CHB_SUM_Hoghogh.Check_Val & "," _
                             & CHB_SUM_Kasr.Check_Val & "," _
                             & CHB_SUM_Aytam.Check_Val & "," _
-                            & CHB_SUM_Avamel.Check_Val) Then Exit Sub
+                            & CHB_SUM_Avamel.Check_Val) Then
+                E_Data.ExecuteNonquery(Me, " Del_Filde " & Name_View & "_M")
+                Exit Sub
+            End If
             Dim FFRM As New Frm_S_Pr(Me.Text, Name_View, CHB_Zero.Checked)
             ' A Yes result disposes this form, and the Del_Filde steps below run only for other
             ' results.
             If FFRM.ShowDialog = Windows.Forms.DialogResult.Yes Then
                 E_Public.Mdl_Wait_Remove(Me)
+                FFRM.Dispose()
                 Dispose()
                 Exit Sub
             End If
+            FFRM.Dispose()
             E_Data.ExecuteNonquery(Me, " Del_Filde " & Name_View)
             E_Data.ExecuteNonquery(Me, " Del_Filde " & Name_View & "_P")
             E_Data.ExecuteNonquery(Me, " Del_Filde " & Name_View & "_M")
         Catch ex As Exception
+            E_Error.Error_Box(ex, Me, True, "Report_" & Me.Text)
         Finally
             ' This runs on every early Exit Sub too, so the wait message is always removed.
             E_Public.Mdl_Wait_Remove(Me)
