@@ -66,11 +66,12 @@ Public Class Frm_M_Madarek
         Dim Rc As Integer = E_Data.Open_Data(Me, Dt_1, "Select * from M_Madarek Where Code_SMD = " & Val(TableCode), True)
 
         If Not Rc Then
+            Call E_Public.Mdl_Wait_Remove(Me)
             Exit Sub
         End If
 
         With Dt_1
-            If .Rows.Count = 0 Then Exit Sub
+            If .Rows.Count = 0 Then Call E_Public.Mdl_Wait_Remove(Me) : Exit Sub
             'Check User
             CmdSave.Visible = Mdl_User_Level(.Rows(0)("Level_U"), .Rows(0)("Code_User"))
             EditMode = True
