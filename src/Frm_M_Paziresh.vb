@@ -50,10 +50,11 @@ Public Class Frm_M_Paziresh
         Dim Dt As New DataTable
 
         E_Public.Mdl_Wait(Me, "لطفا چند لحظه صبر كنيد...")
-        If E_Data.Open_Data(Me, Dt, "Select * from M_Paziresh Where Code_Paziresh = " & Val(TableCode), True) = False Then Return
+        If E_Data.Open_Data(Me, Dt, "Select * from M_Paziresh Where Code_Paziresh = " & Val(TableCode), True) = False Then E_Public.Mdl_Wait_Remove(Me) : Return
 
         With Dt
             If .Rows.Count = 0 Then
+                E_Public.Mdl_Wait_Remove(Me)
                 Exit Sub
             End If
 
