@@ -32,7 +32,7 @@ Public Class Frm_M_Taghvim
         On Error Resume Next
         E_Public.Mdl_Wait(Me, "لطفا چند لحظه صبر كنيد...")
         Dim Sp() As String = Split(nDate, "/")
-        MahDate = E_Date.Pdate.ToDateTime(Sp(0), Sp(1), Sp(2), 1, 1, 1, 1)
+        MahDate = E_Date.Pdate.ToDateTime(Sp(0), Sp(1), 15, 1, 1, 1, 1)
         Dim maxD As Integer = E_Date.Pdate.GetDaysInMonth(Sp(0), Sp(1))
         Dim dDate As Date = E_Date.Pdate.ToDateTime(Sp(0), Sp(1), 1, 1, 1, 1, 1)
         ' Weekday counts from Saturday as 1, so the month's first day lands in cell Z{Day}. For
@@ -100,6 +100,6 @@ Public Class Frm_M_Taghvim
                 If CC.z_Date = TableName Then CC.z_IS_Select = True
             End If
         Next
-        Call L_Data(TableName)
+        Call L_Data(E_Date.Mdl_Date_Load(MahDate))
     End Sub
 End Class
