@@ -67,9 +67,9 @@ Public Class Frm_M_Tahghigh
         Dim DT As New DataTable
         E_Public.Mdl_Wait(Me, "لطفا چند لحظه صبر كنيد...")
 
-        If Not E_Data.Open_Data(Me, DT, "Select * from M_Tahghigh Where Code_Tahghigh = " & Val(TableCode), True) Then Exit Sub
+        If Not E_Data.Open_Data(Me, DT, "Select * from M_Tahghigh Where Code_Tahghigh = " & Val(TableCode), True) Then E_Public.Mdl_Wait_Remove(Me) : Exit Sub
         With DT
-            If .Rows.Count = 0 Then Exit Sub
+            If .Rows.Count = 0 Then E_Public.Mdl_Wait_Remove(Me) : Exit Sub
 
             ' A user that Mdl_User_Level rejects for this row's level and owner can view the
             ' record but gets no Save button.
