@@ -41,9 +41,9 @@ Public Class Frm_M_Tahsili
         On Error GoTo LE
         Dim t_Tabale As DataTable = New DataTable
         E_Public.Mdl_Wait(Me, "لطفا چند لحظه صبر كنيد...")
-        If Not E_Data.Open_Data(Me, t_Tabale, "Select * from M_Tahsili Where Code_Tahsili = " & Val(TableCode), True) Then Exit Sub
+        If Not E_Data.Open_Data(Me, t_Tabale, "Select * from M_Tahsili Where Code_Tahsili = " & Val(TableCode), True) Then E_Public.Mdl_Wait_Remove(Me) : Exit Sub
         With t_Tabale
-            If .Rows.Count = 0 Then Exit Sub
+            If .Rows.Count = 0 Then E_Public.Mdl_Wait_Remove(Me) : Exit Sub
             ' The save button is shown only when Mdl_User_Level allows it for the record's stored
             ' level and owner.
             CmdSave.Visible = Mdl_User_Level(.Rows(0).Item("Level_U"), .Rows(0).Item("Code_User"), False)
