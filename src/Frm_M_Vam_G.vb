@@ -41,7 +41,7 @@ Public Class Frm_M_Vam_G
             Code_G_Vam = Code_G_Vam + 1
         Else
             'Edit 
-            Z_Date2.Text = MdlsPoblic.E_Data.Find_Dual_Data(Me, "Select Date_G_Vam,Price_G_Vam,Code_SN from M_Vam_G Where Code_M_Vam =" & Me.Code_M_Vam & " AND ID_G_Vam =" & Me.ID_G_Vam, Z_Price1.z_Price, CodeSandogh)
+            Z_Date2.Text = MdlsPoblic.E_Data.Find_Dual_Data(Me, "Select Date_G_Vam,Price_G_Vam,Code_SN,Date_G_Pardakht,Matn_G_Vam from M_Vam_G Where Code_M_Vam =" & Me.Code_M_Vam & " AND ID_G_Vam =" & Me.ID_G_Vam, Z_Price1.z_Price, CodeSandogh, Z_Date_D.Text, txtMatn.Text)
         End If
 
         ' The amount received starts at the installment amount.
