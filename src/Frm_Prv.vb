@@ -130,6 +130,7 @@ Partial Public Class Frm_Prv
         ' either value skips the call. Only SMA_S_Anbar_Kartex and SMA_S_Maly_Mande set
         ' Tmp_K_G_Report.
         If Tmp_K_G_Report <> Nothing Then E_Data.ExecuteNonquery(Me, " Del_Filde " & Tmp_K_G_Report)
+        If Noe_Report = Enum_Noe_Prv.S_Report_Anbar_Kartex AndAlso Name_tmp_G_Report_afrad <> Nothing Then E_Data.ExecuteNonquery(Me, " Del_Filde " & Name_tmp_G_Report_afrad)
     End Sub
 
     Public Sub New(ByVal Name_tmp_G_Report As String, ByVal Noe_Report As Enum_Noe_Prv, ByVal zCaption As String, Optional ByVal Name_tmp_G_Report_Afrad As String = Nothing, Optional ByVal SQL_Strig_Optional As String = Nothing)
@@ -717,9 +718,9 @@ ErroeHandle:
         cmdSelect.Visible = False
         Me.Width = 1100
         Dim scmd As String
-        ' With no K_Naghd rows for a pledge, both the paid and the remaining subqueries are NULL.
+        ' With no K_Naghd rows for a pledge, the paid subquery is NULL and the remaining amount is the full pledge.
         ' For a pledge of 5000000 with 2000000 paid, the remaining amount is 3000000.
-        scmd = "Select Code_K_Tahod as [رسید],Date_K_Tahod as [تاریخ],N.Code_KH as [کد خیر],Name_KH + ' ' + Fame_KH as [نام خیر],dbo.Get_Name_KT(Code_KT) as [تحصیلدار],Price_K_Tahod as [مبلغ],(Select Sum(Price_K_Naghd) From K_Naghd Where K_Naghd.Code_K_Tahod =N.Code_K_Tahod ) as [پرداختی],Price_K_Tahod - (Select Sum(Price_K_Naghd) From K_Naghd Where K_Naghd.Code_K_Tahod =N.Code_K_Tahod ) as [مانده],dbo.Get_Name_HS(Code_HS) as [سرفصل کمک],dbo.Get_Child(Code_SL_Tahod) as [نوع تعهد] from " & Name_tmp_G_Report & " N inner Join K_Khayer KH On N.Code_KH = KH.Code_KH Where N.Code_K_Tahod > 0 " & Sql_str
+        scmd = "Select Code_K_Tahod as [رسید],Date_K_Tahod as [تاریخ],N.Code_KH as [کد خیر],Name_KH + ' ' + Fame_KH as [نام خیر],dbo.Get_Name_KT(Code_KT) as [تحصیلدار],Price_K_Tahod as [مبلغ],(Select Sum(Price_K_Naghd) From K_Naghd Where K_Naghd.Code_K_Tahod =N.Code_K_Tahod ) as [پرداختی],Price_K_Tahod - (Select isnull(Sum(Price_K_Naghd),0) From K_Naghd Where K_Naghd.Code_K_Tahod =N.Code_K_Tahod ) as [مانده],dbo.Get_Name_HS(Code_HS) as [سرفصل کمک],dbo.Get_Child(Code_SL_Tahod) as [نوع تعهد] from " & Name_tmp_G_Report & " N inner Join K_Khayer KH On N.Code_KH = KH.Code_KH Where N.Code_K_Tahod > 0 " & Sql_str
         MSH.Initialize(scmd, True, "5", "6,7", "", -1, Nothing, "")
     End Sub
     Public Sub SMA_K_Tahod_M(ByVal Sql_str As String)
@@ -728,14 +729,14 @@ ErroeHandle:
         Me.Width = 1100
         Dim scmd As String
         ' Each Price is cast to BIGINT before Sum, so the total does not overflow int. Only
-        ' receipts with BGN = 9 count as paid. With none of those, both paid and remaining are
-        ' NULL.
+        ' receipts with BGN = 9 count as paid. With none of those, paid is NULL and remaining is
+        ' the issued total.
         scmd = "Select Code_K_Tahod_M as [رسید],Date_K_Tahod_M_Az as [تاریخ],N.Code_KH as [کد خیر],Name_KH + ' ' + Fame_KH as [نام خیر],dbo.Get_Name_KT(Code_KT) as [تحصیلدار]
         ,Price_K_Tahod_M as [مبلغ]
         ,(Select COUNT(*) From K_Ghabz Where K_Ghabz.Code_K_Tahod_M =N.Code_K_Tahod_M) as [تعداد قبض]
         ,(Select Sum(Cast(Price as BIGINT)) From K_Ghabz Where K_Ghabz.Code_K_Tahod_M =N.Code_K_Tahod_M) as [صادره]
         ,(Select Sum(Cast(Price as BIGINT)) From K_Ghabz Where K_Ghabz.Code_K_Tahod_M =N.Code_K_Tahod_M AND K_Ghabz.BGN = 9) as [پرداختی]
-        ,(Select Sum(Cast(Price as BIGINT)) From K_Ghabz Where K_Ghabz.Code_K_Tahod_M =N.Code_K_Tahod_M) - (Select Sum(Cast(Price as BIGINT)) From K_Ghabz Where K_Ghabz.Code_K_Tahod_M =N.Code_K_Tahod_M AND K_Ghabz.BGN = 9) as [مانده]
+        ,(Select Sum(Cast(Price as BIGINT)) From K_Ghabz Where K_Ghabz.Code_K_Tahod_M =N.Code_K_Tahod_M) - (Select isnull(Sum(Cast(Price as BIGINT)),0) From K_Ghabz Where K_Ghabz.Code_K_Tahod_M =N.Code_K_Tahod_M AND K_Ghabz.BGN = 9) as [مانده]
         ,dbo.Get_Name_HS(Code_HS) as [سرفصل کمک],dbo.Get_Child(Code_SL_Tahod) as [نوع تعهد] from " & Name_tmp_G_Report & " N inner Join K_Khayer KH On N.Code_KH = KH.Code_KH Where N.Code_K_Tahod_M > 0 " & Sql_str
         MSH.Initialize(scmd, True, "5,6,7", "8,9", "", -1, Nothing, "")
     End Sub
@@ -878,7 +879,7 @@ ErroeHandle:
 
         ' The text from MDL_A_Kala is appended after "Inner", so it has to begin with the rest of
         ' a join.
-        scmd = "SELECT distinct Code_MAH as [كد حواله], Date_MAH as [تاريخ],Code_MA as [کد مددجو],dbo.Get_Name_MA(Code_MA) as [نام خیر],FK.Code_K as [کد کالا],K.Name_K as [نام کالا],Num_F as [تعداد],Price as [مبلغ],Num_F * Price as [جمع] FROM " & Name_tmp_G_Report & " AS FK Inner " & MDL_A_Kala("FK") & " Where Code_MAH > 0 " & Sql_str
+        scmd = "SELECT distinct Code_MAH as [كد حواله], Date_MAH as [تاريخ],Code_MA as [کد مددجو],dbo.Get_Name_MA(Code_MA) as [نام مددجو],FK.Code_K as [کد کالا],K.Name_K as [نام کالا],Num_F as [تعداد],Price as [مبلغ],Num_F * Price as [جمع] FROM " & Name_tmp_G_Report & " AS FK Inner " & MDL_A_Kala("FK") & " Where Code_MAH > 0 " & Sql_str
         MSH.Initialize(scmd, True, "7,8", "", "", -1, Nothing, "")
         MSH.Grid.RootTable.Columns(6).AggregateFunction = CType(2, Janus.Windows.GridEX.AggregateFunction)
     End Sub
@@ -1378,20 +1379,20 @@ ErroeHandle:
             MSH.Row_Style(8, Janus.Windows.GridEX.ConditionOperator.LessThan, 0, 0, 8, Color.Red, Nothing)
         Else
             ' The carried balance is taken from Name_tmp_G_Report_afrad and matched on Code_K
-            ' only. Every warehouse row of an item therefore gets the same carried figure. isnull
+            ' and Code_AN, so each warehouse row gets its own carried figure. isnull
             ' makes it 0 for items with no earlier rows. For example, carried 3 plus in 10 and out
             ' 4 gives 9.
             scmd = String.Format("Select S.Code_K as [کد کالا]
             ,Name_K as [نام کالا]
             ,Code_AN as [انبار]
-            ,(Select Isnull(Sum(Noe_FF*Num_F),0)  From {0} SD Where SD.Code_K =S.Code_K) as [مانده از قبل/تعدادی]
+            ,(Select Isnull(Sum(Noe_FF*Num_F),0)  From {0} SD Where SD.Code_K =S.Code_K AND SD.Code_AN = S.Code_AN) as [مانده از قبل/تعدادی]
             ,Sum(case Noe_FF when 1 then Num_F else 0 end) as [وارده/تعدادی]
             ,Sum(case Noe_FF when -1 then Num_F else 0 end) as [صادره/تعدادی]
-            ,Sum(Num_F * Noe_FF)+(Select Isnull(Sum(Noe_FF*Num_F),0)  From {1} SD Where SD.Code_K =S.Code_K) as [مانده/تعدادی]
-            ,(Select Isnull(Sum(Noe_FF*Num_F*Price),0)  From {2} SD Where SD.Code_K =S.Code_K) as [مانده از قبل/ریالی]
+            ,Sum(Num_F * Noe_FF)+(Select Isnull(Sum(Noe_FF*Num_F),0)  From {1} SD Where SD.Code_K =S.Code_K AND SD.Code_AN = S.Code_AN) as [مانده/تعدادی]
+            ,(Select Isnull(Sum(Noe_FF*Num_F*Price),0)  From {2} SD Where SD.Code_K =S.Code_K AND SD.Code_AN = S.Code_AN) as [مانده از قبل/ریالی]
             ,Sum(case Noe_FF when 1 then Num_F*Price else 0 end) as [وارده/ریالی]
             ,Sum(case Noe_FF when -1 then Num_F*Price else 0 end) as [صادره/ریالی]
-            ,Sum(Num_F * Price * Noe_FF) + (Select Isnull(Sum(Noe_FF*Num_F*Price),0)  From {3} SD Where SD.Code_K =S.Code_K) as [مانده/ریالی]
+            ,Sum(Num_F * Price * Noe_FF) + (Select Isnull(Sum(Noe_FF*Num_F*Price),0)  From {3} SD Where SD.Code_K =S.Code_K AND SD.Code_AN = S.Code_AN) as [مانده/ریالی]
             From  {4} S
             Inner Join V_T_Kala K On S.Code_K = K.Code_K 
             Where Code_Faktor > 0 {5}{6}
@@ -1410,7 +1411,7 @@ ErroeHandle:
         MainTableName = "V_S_Faktor"
         ' Both view names are built from Name_tmp_G_Report. This overwrites
         ' Name_tmp_G_Report_afrad, so from here on it names the opening view, not a table given to
-        ' the constructor. Closing hands only Tmp_K_G_Report to Del_Filde.
+        ' the constructor. Closing hands both views to Del_Filde.
         Name_tmp_G_Report_afrad = Name_tmp_G_Report & "_k"
         Tmp_K_G_Report = Name_tmp_G_Report & "_M"
         Dim scmd As String
@@ -1588,6 +1589,7 @@ ErroeHandle:
 
         ' Setting Tmp_K_G_Report here is what makes Frm_Prv_Closing hand this table to Del_Filde
         ' when the form closes.
+        If Tmp_K_G_Report <> Nothing Then E_Data.ExecuteNonquery(Me, " Del_Filde " & Tmp_K_G_Report)
         Tmp_K_G_Report = E_Public.Get_TMP_Name("CR_Rpt_T_", True)
 
         ' Builds a temporary table whose first row, with Radif 0, carries the balance of account
@@ -1660,7 +1662,7 @@ ErroeHandle:
         Dim scmd As String = "Select  " & xFind.Select_SQL
         scmd &= " from  " & Name_tmp_G_Report & " AS " & MainTableName & " Where Code_Komak > 0 " & Filter_SQL("", False, True) & SQL_Strig_Optional
         scmd &= " ORDER BY Code_Komak "
-        MSH.Initialize(scmd, True, "8", "", "", -1, Nothing, "")
+        MSH.Initialize(scmd, True, "7", "", "", -1, Nothing, "")
     End Sub
     Public Sub SMA_S_Eftetahie(ByVal Sql_str As String)
         MainName = "SMA_S_Eftetahie"
