@@ -79,11 +79,11 @@ Partial Public Class Frm_ST_G_Taghvim
                 If xxDate(Yek) > 0 Then
                     Dim xRow() As DataRow
                     xRow = Dt3.Select("C2 ='" & xDate & xxDate(Yek) & "'")
-                    If xRow.Length > 0 Then Ctl.Z_Data1 = xRow(0)(0)
+                    If xRow.Length > 0 Then Ctl.Z_Data1 = xRow(0)(0) Else Ctl.Z_Data1 = Nothing
                     xRow = Dt4.Select("C2 ='" & xDate & xxDate(Yek) & "'")
-                    If xRow.Length > 0 Then Ctl.Z_Data2 = xRow(0)(0)
+                    If xRow.Length > 0 Then Ctl.Z_Data2 = xRow(0)(0) Else Ctl.Z_Data2 = Nothing
                     xRow = Dt5.Select("C2 ='" & xDate & xxDate(Yek) & "'")
-                    If xRow.Length > 0 Then Ctl.Z_Data3 = xRow(0)(0)
+                    If xRow.Length > 0 Then Ctl.Z_Data3 = xRow(0)(0) Else Ctl.Z_Data3 = Nothing
 
                     Ctl.z_Date = xDate & xxDate(Yek)
 
@@ -104,13 +104,13 @@ Partial Public Class Frm_ST_G_Taghvim
     End Sub
 
     Private Sub cmdPer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPer.Click
-        MahDate = DateAdd(DateInterval.Month, -1, MahDate)
+        MahDate = MdlsPoblic.E_Date.Pdate.AddMonths(MahDate, -1)
         Dim iDate As String = MdlsPoblic.E_Date.Mdl_Date_Load(MahDate)
         Call L_Data(iDate)
     End Sub
 
     Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
-        MahDate = DateAdd(DateInterval.Month, 1, MahDate)
+        MahDate = MdlsPoblic.E_Date.Pdate.AddMonths(MahDate, 1)
         Dim iDate As String = MdlsPoblic.E_Date.Mdl_Date_Load(MahDate)
         Call L_Data(iDate)
     End Sub
