@@ -180,7 +180,7 @@ Public Class Frm_ST_User
                 Load_Check(TP_SMS, E_Public.Mdl_DecryptStr(.Rows(0).Item("EN_E").ToString, Encript_Level & Code))
 
                 Load_Check(TP_User, E_Public.Mdl_DecryptStr(.Rows(0).Item("PLW").ToString, Encript_Level & Code))
-                If Not String.IsNullOrEmpty(.Rows(0).Item("EN_X")) Then Load_Check(TP_Android, E_Public.Mdl_DecryptStr(.Rows(0).Item("EN_X").ToString, Encript_Level & Code))
+                If Not String.IsNullOrEmpty(.Rows(0).Item("EN_X").ToString) Then Load_Check(TP_Android, E_Public.Mdl_DecryptStr(.Rows(0).Item("EN_X").ToString, Encript_Level & Code))
                 Z_Pic1.Z_Load_Byte(.Rows(0).Item("Pic_User"))
                 Z_User_Combo1.L_Data(XDT)
                 If IS_Copy = True Then
