@@ -32,6 +32,7 @@ Public Class Frm_S_Daryaft
 
         ' Add any initialization after the InitializeComponent() call.
         txtMatn.Text = Matn_Naghd
+        CMB_Naghd.SelectedIndex = 0
 
         Z_Date_Check.Reset()
         Z_Date_Variz.Reset()
@@ -177,6 +178,9 @@ Public Class Frm_S_Daryaft
                     txtFish.Clear()
                     txtCheck.Clear()
                     txtHesab.Clear()
+                    txtBank.Text = ""
+                    Z_Price_Check.Clear()
+                    Z_Atach1.Load_Atach(New ESH.Tools.Z_Atach.File_Atach() {})
                     Z_Price1.Clear()
                     Z_Price2.Clear()
                     Z_Price3.Clear()
@@ -482,9 +486,9 @@ Err_Trans:  'If this code is reached, it means there has been a problem since it
             If CDbl(Value) > 0 Then
                 GRP_Check.Visible = True
                 Z_Price1.z_Price = Price_Check
-                ' This is the total Price_Check of every other cheque receipt with this number,
+                ' This is the total amount of every other cheque receipt with this number,
                 ' not only the first match.
-                Z_Price2.z_Price = Val(E_Data.Find_Data(Me, "Select Sum(Price_Check) From S_Daryaft Where Noe_S_Daryaft = 3 AND Code_S_Daryaft <> " & TableCode & " AND Code_Fish = '" & txtCheck.Z_Val & "'"))
+                Z_Price2.z_Price = Val(E_Data.Find_Data(Me, "Select Sum(Price_S_Daryaft) From S_Daryaft Where Noe_S_Daryaft = 3 AND Code_S_Daryaft <> " & TableCode & " AND Code_Fish = '" & txtCheck.Z_Val & "'"))
                 ' Remainder is the cheque amount minus the amount already registered. For example,
                 ' 5,000,000 - 3,000,000 gives 2,000,000.
                 Z_Price3.z_Price = Z_Price1.z_Price - Z_Price2.z_Price
