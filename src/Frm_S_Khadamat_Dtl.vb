@@ -43,7 +43,8 @@ Public Class Frm_S_Khadamat_Dtl
     Private Sub Price_Jame_Z_Change(ByVal Sender As Object, ByVal e As System.EventArgs) Handles Price_Jame.Z_KeyPress
         ' Back-calculates the unit price from a typed total. Example: total 1000 over quantity 3
         ' gives 333.
-        Price_Vahed.z_Price = Math.Round(Price_Jame.z_Price / Val(txtNUM.Text))
+        If Val(txtNUM.Text) = 0 Then Exit Sub
+        Price_Vahed.z_Price = Math.Round(Price_Jame.z_Price / Val(txtNUM.Text) + Price_Takhfif.z_Price)
     End Sub
 
     Private Sub Price_Vahed_Z_Change(ByVal Sender As Object, ByVal e As System.EventArgs) Handles Price_Vahed.Z_Change, Price_Takhfif.Z_Change
@@ -152,6 +153,7 @@ Err_:
     Private Sub Empty()
         With Me
             Z_KH_DTL.Clear()
+            txtSharh.Clear()
             txtNUM.Clear()
             lblHorof.Text = ""
             lblVahed.Text = ""
