@@ -43,6 +43,7 @@ Public Class Frm_S_Khadamat_List
 
     Private Function Save_Data() As Boolean
         Dim strsql As String = Nothing
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         Select Case TableCode
             Case Is > 0
                 ' The row is matched on the original code in @STID, so the code itself can be
