@@ -458,6 +458,7 @@ L0:
         Dim List_Checked_Count As Long
         Dim List_Checked As String
         List_Checked = MSH.GetCheckedInGrid("رسید", List_Checked_Count)
+        If List_Checked_Count = 0 Then Exit Sub
 
         Select Case Noe_Sodor
             Case Enum_Noe_Sodor.Vosol_Ghabz
@@ -468,6 +469,8 @@ L0:
 
                     If E_Data.ExecuteNonquery(Me, "Update K_Ghabz Set BGN = 10,Date_Mojadad=@Date_Mojadad Where Code_K_Ghabz in(" & List_Checked & ")", CommandType.Text, xParam.Params, True, 0) Then SMA()
                 End If
+            Case Enum_Noe_Sodor.Madad_HG_Vosol
+                Cmd_delete_Click(Cmd_delete, e)
         End Select
     End Sub
     Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
@@ -576,6 +579,7 @@ L0:
                     SMA()
 
                 End If
+                frm2.Dispose()
 
             Case Enum_Noe_Sodor.Madad_HG_Vosol
 
