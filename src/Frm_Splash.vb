@@ -97,6 +97,7 @@ Public NotInheritable Class Frm_Splash
                             If Mdl_UserCheck(Frm_ST_Load, ARRY(1), ARRY(2)) Then
                                 MdiMainForm.Show()
                                 Me.Close()
+                                Return True
                             End If
                         End If
 
