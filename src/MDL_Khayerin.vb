@@ -173,7 +173,7 @@ Module MDL_Khayerin
         S &= vbCrLf & " Union ALL"
         S &= vbCrLf & " Select " & Enum_Noe_Komak.Khayerin.Naghd & " as Noe_Komak,dbo.Get_Noe_Komak(" & Enum_Noe_Komak.Khayerin.Naghd & ") + '-' as [Komak], Code_K_Naghd as Code_Komak, Date_K_Naghd as Date_Komak, cast(Price_K_Naghd as bigint) as Price, Matn_K_Naghd as Matn,N.Code_Shobe, S.Code_HS,B.Code_HS as Code_HS2, ACC_BGN,N.Code_User,N.Date_Update " & vbCrLf &
             "            ,dbo.Get_ACC_Code(N.Code_HS,0) as ACC_1,dbo.Get_ACC_Code(S.Code_SN,3) as ACC_2 " & vbCrLf &
-            "            ,Code_Ghabz as Ghabz_Komak  from K_Naghd N Inner Join S_Sandogh S On N.Code_SN = S.Code_SN Inner Join S_Bank B On N.Code_Bank = B.Code_Bank Where N.Code_SN IS Null AND  Noe_Pardakht = 1 "
+            "            ,Code_Ghabz as Ghabz_Komak  from K_Naghd N Left Join S_Sandogh S On N.Code_SN = S.Code_SN Inner Join S_Bank B On N.Code_Bank = B.Code_Bank Where N.Code_SN IS Null AND  Noe_Pardakht = 1 "
         S &= vbCrLf & " Union ALL"
         S &= vbCrLf & " Select " & Enum_Noe_Komak.Khayerin.Naghd & " as Noe_Komak,dbo.Get_Noe_Komak(" & Enum_Noe_Komak.Khayerin.Naghd & ") + '-واریز به بانک' as [Komak], Code_K_Naghd as Code_Komak, Date_K_Naghd as Date_Komak, cast(Price_K_Naghd as bigint) as Price, Matn_K_Naghd as Matn, N.Code_Shobe, N.Code_HS,B.Code_HS as Code_HS2, ACC_BGN,N.Code_User,N.Date_Update " & vbCrLf &
             "            ,dbo.Get_ACC_Code(N.Code_HS,0) as ACC_1,dbo.Get_ACC_Code(B.Code_Bank,4) as ACC_2 " & vbCrLf &
