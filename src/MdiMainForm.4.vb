@@ -95,7 +95,6 @@ Partial Public Class MdiMainForm
         Else
             Me.TSL_Update.Visible = True
         End If
-        Me.TSL_Update.Visible = True
     End Sub
 
     Private Sub Timer_Update_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Update.Tick
@@ -296,9 +295,9 @@ Partial Public Class MdiMainForm
 
     Private Sub TimTime_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimTime.Tick
         TssTime.Text = TimeOfDay
-        ' The date label is refreshed only on a tick that lands exactly on 00:00:00.
-        If TimeOfDay = #12:00:00 AM# Then
-            TslDate.Text = MdlsPoblic.E_Date.Mdl_Date_sale(MeDate, "")
+        ' The date label is refreshed whenever the shown date no longer matches the current date.
+        If TslDate.Text <> MdlsPoblic.E_Date.Mdl_Date_sale(Now, "") Then
+            TslDate.Text = MdlsPoblic.E_Date.Mdl_Date_sale(Now, "")
         End If
         TS_Time.Text = Format(Date.Now, "HH:mm:ss")
     End Sub
