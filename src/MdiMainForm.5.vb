@@ -31,7 +31,7 @@ Partial Public Class MdiMainForm
         GR_Note.Height = Panel1.Height / 4
         GR_Other.Height = Panel1.Height / 2
 
-        GR_Note.Left = 3
+        GR_Erja.Left = 3
         GR_Note.Left = 3
         GR_Other.Left = 3
 
@@ -61,6 +61,7 @@ Partial Public Class MdiMainForm
         For Each X As Object In Me.Controls.OfType(Of Control)().ToList()
             If Mid(X.Name, 1, 4) = "BTN_" Then
                 Controls.Remove(X)
+                X.Dispose()
             End If
         Next
 
