@@ -158,8 +158,8 @@ Partial Module Mdls_Amval
     End Sub
     Public Function Filter_User_Vahed(ByVal Name_Table As String) As String
         If Filter_User_Vahed_Check() = True Then Return " "
-        ' Limits rows to users of the current unit or of any unit whose NG contains the unit code.
-        Dim MyRet As String = " AND " & Name_Table & ".Code_User in(Select Code_User From User_Setting Where Code_S_Vahed in (Select Code_S_Vahed From S_Vahed Where Code_S_Vahed = " & E_User.z_User.Vahed & " OR NG like '%" & E_User.z_User.Vahed & "%') )"
+        ' Limits rows to users of the current unit or of any unit whose NG path (e.g. "0-3-7") holds the unit code.
+        Dim MyRet As String = " AND " & Name_Table & ".Code_User in(Select Code_User From User_Setting Where Code_S_Vahed in (Select Code_S_Vahed From S_Vahed Where Code_S_Vahed = " & E_User.z_User.Vahed & " OR '-' + NG + '-' like '%-" & E_User.z_User.Vahed & "-%') )"
         Return MyRet
     End Function
     Public Function Filter_User_Vahed_Check() As Boolean
@@ -178,10 +178,11 @@ Partial Module Mdls_Amval
 
         Dim A_Path As String = My.Application.Info.DirectoryPath & "\" & Filename & ".PDF"
 
-        ' Errors are ignored from here to the end of the sub, so a missing old PDF does not stop
+        ' Errors from deleting the old PDF are ignored, so a missing old PDF does not stop
         ' the export.
         On Error Resume Next
         Kill(A_Path)
+        On Error GoTo 0
 
         ' The file was just deleted, so appending writes only the new report. WriteTo copies the
         ' whole stream whatever its Position.
