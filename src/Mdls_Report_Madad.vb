@@ -20,21 +20,24 @@ Module Mdls_Report_Madad
             Da.Fill(DS, "اقلام فیش")
             Strsql = "SELECT ID_G_Vam as [کد قسط],Code_G_Vam as [شماره قسط],Code_M_VAM as [کد وام],Price_G_Vam as [مبلغ قسط],Date_G_Vam as [تاریخ سررسید],Date_G_Pardakht as [تاریخ پرداخت],Matn_G_Vam as [توضیحات]
             ,Code_Shobe as [کد شعبه],BGN as [وضعیت],Code_User as [کد کاربر],Date_Update as [تاریخ آخرین تغییرات],Save_Setting ,ACC_BGN as [وضعیت حسابداری] 
-            FROM M_Vam_G Where Code_M_VAM in(Select Code_M_Vam FROM M_HG M Where Code_M_Vam > 0  AND Left(Date_G_Vam,7) = Left(Date_M_HG,7) " & HG_Filter & " )"
+            FROM M_Vam_G Where Code_M_VAM in(Select Code_M_Vam FROM " & Name_Table & " M Where Code_M_Vam > 0  AND Left(Date_G_Vam,7) = Left(Date_M_HG,7) " & HG_Filter & " )"
             Da.SelectCommand = New SqlCommand(Strsql, E_Data.Con)
             Da.Fill(DS, "اقساط")
             Dim T_Name As String = E_Public.Get_TMP_Name(Name_Table_DTL, False)
             If Version_SQL > 12 Then
 
-                If E_Data.ExecuteNonquery(Meform, " CREATE VIEW " & T_Name & " AS SELECT Code_M_HG FROM M_HG_DTL M WHERE M.Code_M_HG > 1 " & HG_Filter) = False Then Return Nothing
-                Strsql = "DECLARE @cols AS NVARCHAR(MAX), @query  AS NVARCHAR(MAX)
-                select @cols = STUFF((SELECT distinct ',' + QUOTENAME(Title_HG) from (Select Title_HG from M_HG_DTL) d FOR XML PATH(''), TYPE).value('.', 'NVARCHAR(MAX)') ,1,1,'')
+                If E_Data.ExecuteNonquery(Meform, " CREATE VIEW " & T_Name & " AS SELECT Code_M_HG FROM " & Name_Table_DTL & " M WHERE M.Code_M_HG > 0 " & HG_Filter) = False Then Return Nothing
+                Try
+                    Strsql = "DECLARE @cols AS NVARCHAR(MAX), @query  AS NVARCHAR(MAX)
+                select @cols = STUFF((SELECT distinct ',' + QUOTENAME(Title_HG) from (Select Title_HG from " & Name_Table_DTL & ") d FOR XML PATH(''), TYPE).value('.', 'NVARCHAR(MAX)') ,1,1,'')
                 Set @query = 'SELECT * FROM (Select M_HG.Code_M_HG,Code_M,Title_HG,Price from M_HG_DTL M inner Join M_HG ON M_HG.Code_M_HG = M.Code_M_HG WHERE M.Code_M_HG IN(SELECT * FROM " & T_Name & " ) ) as s PIVOT (SUM(Price) FOR Title_HG IN ('+ @cols +'))AS p'
                 exec (@query)"
-                Da.SelectCommand = New SqlCommand(Strsql, E_Data.Con)
-                Da.SelectCommand.CommandTimeout = 200
-                Da.Fill(DS, "لیست ستونی مستمری")
-                E_Data.ExecuteNonquery(Meform, " Del_Filde " & T_Name)
+                    Da.SelectCommand = New SqlCommand(Strsql, E_Data.Con)
+                    Da.SelectCommand.CommandTimeout = 200
+                    Da.Fill(DS, "لیست ستونی مستمری")
+                Finally
+                    E_Data.ExecuteNonquery(Meform, " Del_Filde " & T_Name)
+                End Try
             End If
             Call Mdl_Reprot_Load(Meform, DS, "M_HG", "چاپ فیش مستمری", "", True, "-1", "-1", "-1", CStr(0), CStr(0), "K_Khayer", "M_Madad", "M_Afrad", "K_Sandogh")
         End If
