@@ -66,6 +66,8 @@ Module Mdls_Andikator
                 E_Public.Mdl_Wait_Remove(MeForm)
                 Return ATC
         Catch ex As Exception
+            E_Public.Mdl_Wait_Remove(MeForm)
+            E_Error.Error_Box(ex, Nothing, True, "", Nothing)
             Return Nothing
         End Try
     End Function
@@ -226,7 +228,9 @@ Module Mdls_Andikator
                 Stm.Write(BPic, 0, BPic.Length)
                 ' The outer Bitmap copies the image, so the returned image does not rely on the
                 ' stream staying open.
-                Return New Bitmap(New Bitmap(Stm))
+                Using BmpTmp As New Bitmap(Stm)
+                    Return New Bitmap(BmpTmp)
+                End Using
             Else
                 Return Nothing
             End If
