@@ -8,6 +8,7 @@ Public Class Z_SUM_Madad
     Public Sub L_Data(ByVal Code_MA As Long, ByVal Noe_Form As Z_SH.Noe_SMA, Optional ByVal IS_M As Boolean = False)
         ' Reset on each call; recomputed only when Code_M is above zero.
         Price_Kol = 0
+        Code_M = 0
         Me.Code_MA = Code_MA
         Dim Add_K As String = Nothing
         Dim Po_K As Double
