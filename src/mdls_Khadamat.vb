@@ -60,7 +60,7 @@ Module mdls_Khadamat
         dap.SelectCommand = New SqlClient.SqlCommand("Select Darsad_Mal as [درصد مالیات],Darsad_Avarez as [درصد عوارض],Cast(Darsad_Mal + Darsad_Avarez as Money) as [مجموع مالیات و عوارض],Dore as [دوره] From KH_Setting Where Dore = " & Dore, E_Data.Con)
         dap.Fill(DS, "تنظیمات مالیات بر ارزش افزوده")
 
-        Dim m_email As String = DS.Tables("مخاطب").Rows(0).Item("ایمیل")
+        Dim m_email As String = DS.Tables("مخاطب").Rows(0).Item("ایمیل").ToString()
 
         Return True
     End Function
