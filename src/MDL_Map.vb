@@ -29,6 +29,7 @@ Module MDL_Map
                  & Mdls_Amval.Filter_Shobe("V_Map") _
                  & SQL_Filter) _
         , True) Then
+            E_Public.Mdl_Wait_Remove(MeForm)
             Return False
         End If
 
