@@ -49,12 +49,11 @@ Public Class Frm_E_Note
             ' box.
             lblUser.Text = .Rows(0).Item("Name_User")
             lblDate.Text = .Rows(0).Item("Date_R_Note")
-            ' The record time comes from Date_Update; "hh" gives a 12-hour clock, so 14:30 shows
-            ' as 02:30.
-            lblTime.Text = Format(.Rows(0).Item("Date_Update"), "hh:mm")
+            ' The record time comes from Date_Update.
+            lblTime.Text = Format(.Rows(0).Item("Date_Update"), "HH:mm")
 
             lblDate2.Text = .Rows(0).Item("Date_R_Note")
-            lblTime2.Text = Format(.Rows(0).Item("Time_R_Note"), "hh:mm")
+            lblTime2.Text = Format(.Rows(0).Item("Time_R_Note"), "HH:mm")
 
             ' Stored values start at zero and are shown plus one, so a stored 0 reads as 1.
             lblFori.Text = .Rows(0).Item("Fori_R_Note") + 1

@@ -45,7 +45,7 @@ Public Class Frm_E_Tamas
         With DB.Tables("DB")
             lblUser.Text = .Rows(0)("Name_User")
             lblDate.Text = .Rows(0)("Date_IT")
-            lblTime.Text = Format(.Rows(0)("Time_IT"), "hh:mm")
+            lblTime.Text = Format(.Rows(0)("Time_IT"), "HH:mm")
             ' Stored urgency is shown one higher, so a stored 0 displays as 1; the next line does
             ' the same for classification.
             lblFori.Text = (.Rows(0)("Fori") + 1)
