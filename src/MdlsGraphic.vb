@@ -119,7 +119,9 @@ Module MdlsGraphic
         If xImage.Length > 0 Then
             Using ms As New MemoryStream(xImage, True)
                 ms.Write(xImage, 0, xImage.Length)
-                Return New Bitmap(New Bitmap(ms))
+                Using Tmp As New Bitmap(ms)
+                    Return New Bitmap(Tmp)
+                End Using
             End Using
         Else
             Return Nothing
@@ -150,7 +152,10 @@ Module MdlsGraphic
         If myimage.Length > 0 Then
             ms = New MemoryStream(myimage, True)
             ms.Write(myimage, 0, myimage.Length)
-            Dim xBitmap As Image = New Bitmap(New Bitmap(ms))
+            Dim xBitmap As Image
+            Using Tmp As New Bitmap(ms)
+                xBitmap = New Bitmap(Tmp)
+            End Using
             ms.Close()
             Return xBitmap
         End If
