@@ -46,7 +46,7 @@ Public Class Frm_G_Anbar
                 Dim TMP_Before As String = Nothing
                 If CHB_Date.Checked Then
                     TMP_Before = E_Public.Get_TMP_Name("CR_Rpt_", False)
-                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Before & " AS Select V_S_Faktor.* from V_S_Faktor Where V_S_Faktor.Code_Faktor > 0 " & SQL & " AND V_S_Faktor.Date_Komak < '" & Z_Date1.Text.Replace("'", "''") & "' ") Then Exit Sub
+                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Before & " AS Select V_S_Faktor.* from V_S_Faktor Where V_S_Faktor.Code_Faktor > 0 " & SQL & " AND V_S_Faktor.Date_Komak < '" & Z_Date1.Text.Replace("'", "''") & "' ") Then Exit Select
                 End If
                 MDL_Form_Load(Me, New Frm_Prv(TMP_Table, Frm_Prv.Enum_Noe_Prv.S_Report_Anbar_Mojodi, CmdReport_Mojodi.Text, TMP_Before, Nothing), False, True)
                 If TMP_Before <> Nothing Then E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Before)
@@ -55,7 +55,7 @@ Public Class Frm_G_Anbar
                 Dim SQL_Chart As String = " Create View " & TMP_Chart & " AS Select cast(S.Num_F * S.Price as bigint) as Price,S.Date_Komak as Date_Chart"
                 SQL_Chart &= ",K.Name_K as [کالا],K.Name_A_T_Groh as [گروه کالا],(Select Name_AN From A_T_Anbar Where A_T_Anbar.Code_AN = S.Code_AN) as [انبار]"
                 SQL_Chart &= ",Case S.Noe_FF When 1 then N'وارده' else N'صادره' end as [نوع سند] From " & TMP_Table & " S Inner Join V_T_Kala K On S.Code_K = K.Code_K"
-                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Select
                 Mdls_Report.MDL_Chart_Load(Me, TMP_Chart, True, "ریال")
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Chart)
         End Select

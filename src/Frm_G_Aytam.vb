@@ -153,9 +153,9 @@ Public Class Frm_G_Aytam
                 SQL_C += ",dbo.Get_Child(Code_SL_Shive) as [شیوه پرداخت]"
                 SQL_C &= " From " & TMP_Name & " "
 
-                If Not E_Data.ExecuteNonquery(Me, SQL_C) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQL_C) Then Exit Select
                 MDL_Chart_Load(Me, CR_Name, True, "ریال")
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & CR_Name) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & CR_Name) Then Exit Select
             Case cmdSMS.Name
                 Dim CR_Name = E_Public.Get_TMP_Name("C_Rpt_", False)
 
@@ -165,10 +165,10 @@ Public Class Frm_G_Aytam
                 ' message list.
                 SQL_C &= " From " & TMP_Name & " K_Aytam Inner Join K_Khayer K On K.Code_KH = K_Aytam.Code_KH Where len(K.Mobile) > 3 "
 
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & CR_Name & " AS " & SQL_C) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & CR_Name & " AS " & SQL_C) Then Exit Select
                 Dim Filds = Mdls_SMS.MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Aytam)
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(CR_Name, MdiMainForm.Z_SMS1, Filds, Nothing, Nothing), True, True)
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & CR_Name) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & CR_Name) Then Exit Select
         End Select
         ' This removes the report view after any of the four actions.
         If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Name) Then

@@ -52,14 +52,14 @@ Public Class Frm_G_Class
                 ' The students or the sessions of the chosen classes.
                 Dim Table As String = IIf(sender.Name = CmdReport_Items.Name, "M_Class_Item", "M_Class_Attendance")
                 Dim TMP_DTL As String = E_Public.Get_TMP_Name("CR_Rpt_", False)
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_DTL & " AS Select " & Table & ".* from " & Table & " Where " & Table & ".Code_Class In (Select Code_Class From " & TMP_Table & ")") Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_DTL & " AS Select " & Table & ".* from " & Table & " Where " & Table & ".Code_Class In (Select Code_Class From " & TMP_Table & ")") Then Exit Select
                 MDL_Form_Load(Me, New Frm_Prv(TMP_DTL, IIf(sender.Name = CmdReport_Items.Name, Frm_Prv.Enum_Noe_Prv.M_Class_Items, Frm_Prv.Enum_Noe_Prv.M_Class_Attend), sender.Text, Nothing, Nothing), False, True)
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_DTL)
             Case Cmd_Chart.Name
                 Dim TMP_Chart As String = E_Public.Get_TMP_Name("C_Rpt_", False)
                 Dim SQL_Chart As String = " Create View " & TMP_Chart & " AS Select 0 as Price,Date_Class as Date_Chart"
                 SQL_Chart &= ",dbo.Get_Child(Code_SL_ClassType) as [نوع کلاس],Jalase_Class as [تعداد جلسات],dbo.Get_Name_Shobe(Code_Shobe) as [شعبه] From " & TMP_Table
-                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Select
                 Mdls_Report.MDL_Chart_Load(Me, TMP_Chart, False, "کلاس")
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Chart)
             Case cmdSMS.Name
@@ -67,7 +67,7 @@ Public Class Frm_G_Class
                 Dim TMP_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
                 Dim SQL_SMS As String = "Select A.Code_MA as Code_SMS,Case A.IS_Man When 1 then N'جناب آقای' else N'سرکار خانم' end as Onvan,A.Name_M + ' ' + A.Fame_M as Name_SMS,A.Mobile_MA as Mobile,I.Code_Class as Code_SMS2," & CInt(Noe_Form) & " as Noe_Form" &
                                         " From M_Class_Item I Inner Join M_Afrad A On I.Code_MA = A.Code_MA Where I.Code_Class In (Select Code_Class From " & TMP_Table & ") AND len(A.Mobile_MA) > 3 "
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Select
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(TMP_SMS, My.Forms.MdiMainForm.Z_SMS1, MDL_SMS_Set_List(Noe_Form), Nothing, Nothing), True, True)
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_SMS)
         End Select

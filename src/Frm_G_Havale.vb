@@ -76,7 +76,7 @@ Public Class Frm_G_Havale
         If CHB_Matn.Checked Then Q &= " AND Sharh_KA Like '%" & Replace(txt_Matn_BGN.Text, "'", "''") & "%'"
         If CHB_Serial.Checked Then Q &= " AND K_Havale.SN_KA Between " & txt_Serial_1.Z_Val & " AND " & txt_Serial_2.Z_Val
         ' Z_Select_Tree_Groh.ID must give a bracketed list that can follow "in".
-        If CHB_Groh.Checked Then Q &= "AND V_T_Kala.Code_A_T_Groh in " & Z_Select_Tree_Groh.ID
+        If CHB_Groh.Checked Then Q &= " AND V_T_Kala.Code_A_T_Groh in " & Z_Select_Tree_Groh.ID
         Q &= Z_Costume1.SQL_Report
         Dim TableName_2 As String = E_Public.Get_TMP_Name("CR_Rpt_", False)
         ' Every action reads this temporary view; a failed create stops here, and the view is
@@ -96,11 +96,11 @@ Public Class Frm_G_Havale
                 CMD &= ",dbo.Get_Name_HS(Code_HS) as [سرفصل] "
                 CMD &= ",Name_A_T_Groh as [گروه] "
                 CMD &= " From " & TableName_2 & " AS T "
-                If Not E_Data.ExecuteNonquery(Me, CMD) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, CMD) Then Exit Select
                 MDL_Chart_Load(Me, TMP_Name, True, "ریال")
                 ' The view is dropped as soon as MDL_Chart_Load returns, so the chart must read
                 ' its data before then.
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Name) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Name) Then Exit Select
             Case Cmd_Chart_Kala.Name
                 Dim TMP_Name As String = E_Public.Get_TMP_Name("C_Rpt_", False)
                 ' Line value is quantity × factor × price, e.g. 3 × 2 × 50000 = 300000, cast to
@@ -110,9 +110,9 @@ Public Class Frm_G_Havale
                 CMD &= ",Name_A_KNoe as [نوع کالا] "
                 CMD &= ",Name_K as [نام کالا] "
                 CMD &= " From " & TableName_2 & " AS T "
-                If Not E_Data.ExecuteNonquery(Me, CMD) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, CMD) Then Exit Select
                 MDL_Chart_Load(Me, TMP_Name, True, "ریال")
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Name) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Name) Then Exit Select
             Case cmdSMS.Name
                 Dim TMP_Name As String = E_Public.Get_TMP_Name("C_SMS_", False)
                 ' Distinct gives one row per donor and slip, and donors whose mobile has 3
@@ -123,11 +123,11 @@ Public Class Frm_G_Havale
                 " From " & TableName_2 & " K_Havale Inner Join K_Khayer K" & _
                                     " On K.Code_KH = K_Havale.Code_KH" & _
                                     " Where len(K.Mobile) > 3 "
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Name & " AS " & CmdSrr) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Name & " AS " & CmdSrr) Then Exit Select
                 Dim Temp = Mdls_SMS.MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Havale)
                 Call MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(TMP_Name, MdiMainForm.Z_SMS1, Temp, Nothing, Nothing), True, True)
                 ' The donor list view is dropped once MDL_Form_Load returns.
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Name) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Name) Then Exit Select
         End Select
         If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TableName_2) Then Exit Sub
     End Sub

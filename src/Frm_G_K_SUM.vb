@@ -53,14 +53,14 @@ Public Class Frm_G_K_SUM
                 Dim SQL_Chart As String = " Create View " & TMP_Chart & " AS Select cast(Sum_Price as bigint) as Price,Max_Date as Date_Chart,Count_Price as [تعداد کمک]"
                 SQL_Chart &= ",dbo.Get_Child(K.Code_SL_Masir) as [مسیر],dbo.Get_K_Groh(K.Code_K_Groh) as [گروه],dbo.Get_Name_Shobe(K.Code_Shobe) as [شعبه]"
                 SQL_Chart &= " From " & TMP_Table & " N Inner Join K_Khayer K On N.Code_KH = K.Code_KH"
-                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Select
                 Mdls_Report.MDL_Chart_Load(Me, TMP_Chart, True, "ریال")
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Chart)
             Case cmdSMS.Name
                 Dim TMP_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
                 Dim SQL_SMS As String = "Select K.Code_KH as Code_SMS,dbo.Get_Child(K.Code_SL_Onvan) as Onvan,K.Name_KH + ' ' + K.Fame_KH as Name_SMS,K.Mobile,K.Code_KH as Code_SMS2," & CInt(Z_SH.Noe_SMA.K_Kol) & " as Noe_Form" &
                                         " From " & TMP_Table & " N Inner Join K_Khayer K On N.Code_KH = K.Code_KH Where len(K.Mobile) > 3 "
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Select
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(TMP_SMS, My.Forms.MdiMainForm.Z_SMS1, MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Kol), Nothing, Nothing), True, True)
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_SMS)
         End Select

@@ -163,13 +163,13 @@ Partial Public Class Frm_G_Khayer
                         ' The rial chart: the donors' aid of every kind (V_K_Komak).
                         SQL_Chart = "Select cast(V.Price as bigint) as Price,V.Date_Komak as Date_Chart,V.Komak as [نوع کمک]" & Groups & " From V_K_Komak V Inner Join " & TMP_Table & " AS K On V.Code_KH = K.Code_KH"
                     End If
-                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Chart & " AS " & SQL_Chart) Then Exit Sub
+                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Chart & " AS " & SQL_Chart) Then Exit Select
                     Mdls_Report.MDL_Chart_Load(Me, TMP_Chart, sender.Name = Cmd_Chart2.Name, IIf(sender.Name = Cmd_Chart2.Name, "ریال", "خیر"))
                     E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Chart)
                 Case cmdSMS.Name
                     Dim TMP_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
                     Dim SQL_SMS As String = "Select Code_KH as Code_SMS,dbo.Get_Child(Code_SL_Onvan) as Onvan,Name_KH + ' ' + Fame_KH as Name_SMS,Mobile,Code_KH as Code_SMS2," & CInt(Z_SH.Noe_SMA.K_Khayer) & " as Noe_Form From " & TMP_Table & " Where len(Mobile) > 3 "
-                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Sub
+                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Select
                     MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(TMP_SMS, My.Forms.MdiMainForm.Z_SMS1, MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Khayer), Nothing, Nothing), True, True)
                     E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_SMS)
                 Case cmdEmail.Name

@@ -153,13 +153,13 @@ Public Class Frm_G_M_HG_Kasr
                 SqlC &= " From " & Tabel_Name & " AS T "
 
                 If Not E_Data.ExecuteNonquery(Me, SqlC) Then
-                    Exit Sub
+                    Exit Select
                 End If
                 MDL_Chart_Load(Me, Tabel_Name_C, True, "ریال")
                 ' The view is dropped as soon as the call returns, so the chart must read it
                 ' before returning.
                 If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Tabel_Name_C) Then
-                    Exit Sub
+                    Exit Select
                 End If
             Case cmdSMS.Name
                 Dim Tabel_Name_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
@@ -169,13 +169,13 @@ Public Class Frm_G_M_HG_Kasr
                 Sql_SMS &= "Inner Join K_Khayer K On K.Code_KH = M_Kasr.Code_KH Where len(K.Mobile) > 3 "
 
                 If Not E_Data.ExecuteNonquery(Me, " Create View " & Tabel_Name_SMS & " AS " & Sql_SMS) Then
-                    Exit Sub
+                    Exit Select
                 End If
                 Dim Z_List() As ESH.Public.Magic_SMS = MDL_SMS_Set_List(Z_SH.Noe_SMA.M_HG_Kasr)
 
                 MDL_Form_Load(Me, New frm_SMS_All(Tabel_Name_SMS, My.Forms.MdiMainForm.Z_SMS1, Z_List, Nothing, Nothing), True, True)
                 If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Tabel_Name_SMS) Then
-                    Exit Sub
+                    Exit Select
                 End If
         End Select
         ' The report view is dropped after whichever branch ran.

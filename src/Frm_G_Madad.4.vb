@@ -167,13 +167,13 @@ Partial Public Class Frm_G_Madad
                             ",dbo.Get_Child(Code_SL_Sahm) as [سهم],dbo.Get_Child(Code_SL_Salamati) as [سلامتی],dbo.Get_Child(Code_SL_Tahsilat) as [تحصیلات]" &
                             ",dbo.Get_Child(Code_SL_Jop) as [شغل],dbo.Get_Child(Code_SL_Vaziat_MA) as [وضعیت],Left(Date_T,4) as [سال تولد] From " & TMP_A
                     End If
-                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Chart & " AS " & SQL_Chart) Then Exit Sub
+                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Chart & " AS " & SQL_Chart) Then Exit Select
                     Mdls_Report.MDL_Chart_Load(Me, TMP_Chart, False, IIf(sender.Name = Cmd_Chart_M.Name, "پرونده", "نفر"))
                     E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Chart)
                 Case cmdSMS.Name
                     Dim TMP_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
                     Dim SQL_SMS As String = "Select Code_MA as Code_SMS,Case IS_Man When 1 then N'جناب آقای' else N'سرکار خانم' end as Onvan,Name_M + ' ' + Fame_M as Name_SMS,Mobile_MA as Mobile,Code_M as Code_SMS2," & CInt(Z_SH.Noe_SMA.M_Afrad) & " as Noe_Form From " & TMP_A & " Where len(Mobile_MA) > 3 "
-                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Sub
+                    If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Select
                     MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(TMP_SMS, My.Forms.MdiMainForm.Z_SMS1, MDL_SMS_Set_List(Z_SH.Noe_SMA.M_Afrad), Nothing, Nothing), True, True)
                     E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_SMS)
             End Select

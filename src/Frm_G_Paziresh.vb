@@ -48,13 +48,13 @@ Public Class Frm_G_Paziresh
                 Dim SQL_Chart As String = " Create View " & TMP_Chart & " AS Select 0 as Price,Date_Paziresh as Date_Chart"
                 SQL_Chart &= ",dbo.Get_Child(Code_SL_Mohageg) as [محقق],dbo.Get_Child(Code_SL_Sahm) as [سهم],Case IS_MAN When 1 then N'مرد' else N'زن' end as [جنسیت]"
                 SQL_Chart &= ",Left(Date_Tavalod,4) as [سال تولد],dbo.Get_Name_Shobe(Code_Shobe) as [شعبه] From " & TMP_Table
-                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Select
                 Mdls_Report.MDL_Chart_Load(Me, TMP_Chart, False, "نفر")
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Chart)
             Case cmdSMS.Name
                 Dim TMP_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
                 Dim SQL_SMS As String = "Select Code_Paziresh as Code_SMS,Case IS_MAN When 1 then N'جناب آقای' else N'سرکار خانم' end as Onvan,Name_Paziresh + ' ' + Fame_Paziresh as Name_SMS,Mobile,Code_Paziresh as Code_SMS2," & CInt(Z_SH.Noe_SMA.M_Paziresh) & " as Noe_Form From " & TMP_Table & " Where len(Mobile) > 3 "
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Select
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(TMP_SMS, My.Forms.MdiMainForm.Z_SMS1, MDL_SMS_Set_List(Z_SH.Noe_SMA.M_Paziresh), Nothing, Nothing), True, True)
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_SMS)
         End Select

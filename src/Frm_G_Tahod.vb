@@ -103,9 +103,9 @@ Public Class Frm_G_Tahod
                 SQL_Cr &= ",dbo.Get_Child(Code_SL_Shive) as [شیوه پرداخت] "
                 SQL_Cr &= ",dbo.Get_Name_KT(Code_KT) as [تحصیلدار] "
                 SQL_Cr &= " From " & tmpTable & " AS T "
-                If Not E_Data.ExecuteNonquery(Me, SQL_Cr) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQL_Cr) Then Exit Select
                 Call Mdls_Report.MDL_Chart_Load(Me, tmpTable_Chart, True, "ریال")
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & tmpTable_Chart) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & tmpTable_Chart) Then Exit Select
             Case cmdSMS.Name
                 Dim tmpTable_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
                 Dim SQL_SMS As String = "Select K.Code_KH as Code_SMS,dbo.Get_Child(K.Code_SL_Onvan) as Onvan , " & _
@@ -113,10 +113,10 @@ Public Class Frm_G_Tahod
                                         " as Noe_Form From " & tmpTable & " K_Tahod" & _
                                         " Inner Join K_Khayer K On K.Code_KH = K_Tahod.Code_KH" & _
                                         " Where len(K.Mobile) > 3 "
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & tmpTable_SMS & " AS " & SQL_SMS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & tmpTable_SMS & " AS " & SQL_SMS) Then Exit Select
                 Dim M_SMS As ESH.Public.Magic_SMS() = MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Tahod)
                 Call subMain.MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(tmpTable_SMS, MdiMainForm.Z_SMS1, M_SMS, Nothing, Nothing), True, True)
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & tmpTable_SMS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & tmpTable_SMS) Then Exit Select
         End Select
         If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & tmpTable) Then Exit Sub
     End Sub

@@ -108,9 +108,9 @@ Public Class Frm_G_Tahod_M
                 Q &= ",dbo.Get_Child(Code_SL_Shive) as [شیوه پرداخت] "
                 Q &= ",dbo.Get_Name_KT(Code_KT) as [تحصیلدار] "
                 Q &= " From " & StrPRV_Table & " AS T "
-                If Not E_Data.ExecuteNonquery(Me, Q) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, Q) Then Exit Select
                 MDL_Chart_Load(Me, StrC_Table, True, "ریال")
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & StrC_Table) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & StrC_Table) Then Exit Select
             Case cmdSMS.Name
                 Dim StrS = E_Public.Get_TMP_Name("C_SMS_", False)
                 Dim l = "Select K.Code_KH as Code_SMS,dbo.Get_Child(K.Code_SL_Onvan) as Onvan "
@@ -120,13 +120,13 @@ Public Class Frm_G_Tahod_M
                 l &= 26 & " as Noe_Form From " & StrPRV_Table & " K_Tahod_M Inner Join K_Khayer K On K.Code_KH = K_Tahod_M.Code_KH Where len(K.Mobile) > 3 "
 
 
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & StrS & " AS " & l) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & StrS & " AS " & l) Then Exit Select
 
                 Dim Magic_SMS_List = MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Tahod_M)
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(
                               StrS, MdiMainForm.Z_SMS1, Magic_SMS_List, Nothing, Nothing), True, True)
 
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & StrS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & StrS) Then Exit Select
         End Select
 
         If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & StrPRV_Table) Then

@@ -58,13 +58,13 @@ Public Class Frm_G_Takhlie_Not
                 Dim SQL_Chart As String = " Create View " & TMP_Chart & " AS Select 0 as Price,Date_Next as Date_Chart"
                 SQL_Chart &= ",dbo.Get_Child(Code_SL_Masir) as [مسیر],dbo.Get_Child(Code_SL_Noe) as [نوع صندوق],dbo.Get_Child(Code_SL_Mohal) as [محل صندوق]"
                 SQL_Chart &= ",dbo.Get_Name_KT(Code_KT) as [تحصیلدار],dbo.Get_Modat(Modat) as [مدت تخلیه] From " & TMP_Table
-                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Select
                 Mdls_Report.MDL_Chart_Load(Me, TMP_Chart, False, "صندوق")
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Chart)
             Case cmdSMS.Name
                 Dim TMP_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
                 Dim SQL_SMS As String = "Select Code_S as Code_SMS,dbo.Get_Child(Code_SL_Onvan) as Onvan,Name_S + ' ' + Fame_S as Name_SMS,Mobile,Code_S as Code_SMS2," & CInt(Z_SH.Noe_SMA.K_Sandogh) & " as Noe_Form From " & TMP_Table & " Where len(Mobile) > 3 "
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Select
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(TMP_SMS, My.Forms.MdiMainForm.Z_SMS1, MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Sandogh), Nothing, Nothing), True, True)
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_SMS)
         End Select

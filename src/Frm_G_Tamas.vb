@@ -61,7 +61,7 @@ Public Class Frm_G_Tamas
                 MDL_Form_Load(Me, New Frm_Prv(TMP_Table, Frm_Prv.Enum_Noe_Prv.S_Tamas, Me.Text, Nothing, Nothing), False, True)
             Case CmdReport_Erja.Name
                 Dim TMP_Erja As String = E_Public.Get_TMP_Name("CR_Rpt_", False)
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Erja & " AS Select R_Erja.* from R_Erja Where R_Erja.Code_R_Tamas In (Select Code_R_Tamas From " & TMP_Table & ")") Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_Erja & " AS Select R_Erja.* from R_Erja Where R_Erja.Code_R_Tamas In (Select Code_R_Tamas From " & TMP_Table & ")") Then Exit Select
                 MDL_Form_Load(Me, New Frm_Prv(TMP_Erja, Frm_Prv.Enum_Noe_Prv.S_Erja, CmdReport_Erja.Text, Nothing, Nothing), False, True)
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Erja)
             Case Cmd_Chart.Name
@@ -69,14 +69,14 @@ Public Class Frm_G_Tamas
                 Dim SQL_Chart As String = " Create View " & TMP_Chart & " AS Select 0 as Price,Date_R_Tamas as Date_Chart"
                 SQL_Chart &= ",dbo.Get_Child(Code_SL_Noe) as [نوع تماس],dbo.Get_Child(Code_SL_Elat) as [علت تماس],dbo.Get_Child(Code_SL_Natije) as [نتیجه تماس]"
                 SQL_Chart &= ",dbo.Get_Name_User(Code_User) as [کاربر],dbo.Get_Name_Shobe(Code_Shobe) as [شعبه] From " & TMP_Table
-                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Select
                 Mdls_Report.MDL_Chart_Load(Me, TMP_Chart, False, "تماس")
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_Chart)
             Case cmdSMS.Name
                 ' The callers whose number is a mobile one.
                 Dim TMP_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
                 Dim SQL_SMS As String = "Select Code_R_Tamas as Code_SMS,'' as Onvan,Name_R_Tamas as Name_SMS,Tel_R_Tamas as Mobile,Code_R_Tamas as Code_SMS2," & CInt(Z_SH.Noe_SMA.S_Tamas) & " as Noe_Form From " & TMP_Table & " Where Tel_R_Tamas Like '09%'"
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Sub
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_SMS & " AS " & SQL_SMS) Then Exit Select
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(TMP_SMS, My.Forms.MdiMainForm.Z_SMS1, MDL_SMS_Set_List(Z_SH.Noe_SMA.S_Tamas), Nothing, Nothing), True, True)
                 E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_SMS)
         End Select
