@@ -118,6 +118,20 @@ Public Class AccountFormsTests
     End Sub
 
     <Fact>
+    Public Sub Khadamat_Line_TotalTypedWithADiscount_GivesTheUnitPrice()
+        With_Form(Function() New Frm_S_Khadamat_Dtl(Nothing, 0, "S_Khadamat_DTL"),
+                  Sub(D)
+                      D.txtNUM.Text = "2"
+                      D.Price_Takhfif.z_Price = 10000
+                      ' The total typed: (unit - discount) * quantity = 180,000.
+                      D.Price_Jame.z_Price = 180000
+                      GetType(Frm_S_Khadamat_Dtl).GetMethod("Price_Jame_Z_Change", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D, {D.Price_Jame, EventArgs.Empty})
+                      Assert.Equal(100000.0, D.Price_Vahed.z_Price)
+                      Assert.Equal(180000.0, D.Price_Jame.z_Price)
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Sanad_DonorCash_DebitsTheCashBoxAndCreditsTheIncome()
         Exec("DELETE FROM K_Naghd WHERE Code_K_Naghd = 914101")
         Exec("INSERT INTO K_Naghd (Code_K_Naghd, Date_K_Naghd, Code_KH, Price_K_Naghd, Code_HS, Code_SN, Noe_Pardakht, ACC_BGN, BGN, Code_User, Code_Shobe, Level_U) VALUES (914101, '1390/03/03', " &

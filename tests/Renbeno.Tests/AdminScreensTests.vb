@@ -92,6 +92,17 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
+    Public Sub User_CopyOfAnOlderUser_TakesANewCode()
+        ' An older user row: no Android rights (EN_X NULL).
+        Exec("Delete From User_Setting Where Code_User = 9176")
+        Exec("INSERT INTO User_Setting (Code_User, Name_User, Code_User_S, Level_U, Code_S_Vahed, IS_Private_Edit, IS_Private_Delete, IS_Mobile_View_K) VALUES (9176, N'کاربر قدیمی 9176', 1, 4, 1, 0, 0, 0)")
+        With_Form(Function() New Frm_ST_User(9176, True), Sub(F)
+                                                              Assert.NotEqual(9176L, CLng(F.txtCode.Z_Val))
+                                                          End Sub)
+        Exec("Delete From User_Setting Where Code_User = 9176")
+    End Sub
+
+    <Fact>
     Public Sub S02_User_Setting_ChangesTheUsersOwnDetails()
         Fill_And_Save(Of Frm_ST_User_Setting)(Sub(F)
                                                   Assert.Equal("1", F.txtPass.Text)

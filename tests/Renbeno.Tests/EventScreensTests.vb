@@ -79,8 +79,8 @@ Public Class EventScreensTests
         Exec("DELETE FROM R_Tamas WHERE Code_R_Tamas = " & Code)
         Exec("INSERT INTO R_Tamas (Code_R_Tamas, Code_IT, Date_IT, Time_IT, Tel_IT, Noe_IT, Fori, Security, Matn, Code_C_Elat, Code_C_Natije, Code_C_Proje, Code_User) VALUES (" &
              Code & ", " & Code & ", '" & MeDate & "', GETDATE(), '02100917150', 0, 0, 0, N'تماس رویداد آزمون', " & Code & ", " & Code & ", " & Code & ", 1)")
-        Exec("INSERT INTO R_Erja (Date_R_Erja, Code_User_Erja, Code_SL_Mozo, Code_R_Tamas, Fori_R_Erja, Security_R_Erja, is_Read, BGS, Matn_R_Erja, BGN, Code_User) VALUES ('" &
-             MeDate & "', 1, " & Code & ", " & Code & ", 1, 0, 0, 1, N'ارجاع رویداد آزمون', 1, 1)")
+        Exec("INSERT INTO R_Erja (Date_R_Erja, Code_User_Erja, Code_SL_Mozo, Code_R_Tamas, Fori_R_Erja, Security_R_Erja, is_Read, BGS, Matn_R_Erja, BGN, Code_User, Date_Update) VALUES ('" &
+             MeDate & "', 1, " & Code & ", " & Code & ", 1, 0, 0, 1, N'ارجاع رویداد آزمون', 1, 1, '2024-03-25 15:30')")
         Dim Erja As Long = Count("Select Code_R_Erja From R_Erja Where Matn_R_Erja = N'ارجاع رویداد آزمون'")
         Dim Mozo As String = Nothing, Tamas As String = Nothing
         Fill_And_Save(Of Frm_R_Paraf)(Sub(P)
@@ -93,7 +93,7 @@ Public Class EventScreensTests
                                                  End Sub)
         ProgramHarness.WhenShown(Of Frm_E_Erja)(Sub(E)
                                                     Try
-                                                        Mozo = E.lblMozo.Text
+                                                        Mozo = E.lblMozo.Text & "|" & E.lblTime.Text
                                                         E.cmdTamas.PerformClick()
                                                         E.cmdParaf.PerformClick()
                                                     Finally
@@ -106,7 +106,7 @@ Public Class EventScreensTests
                                 Dim Row As Integer = Main.DGW_Erja.Rows.Cast(Of DataGridViewRow).First(Function(R) Val(R.Cells(0).Value) = Erja).Index
                                 GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.DGW_Erja, New Object() {New DataGridViewCellEventArgs(1, Row)})
                             End Sub)
-        Assert.Equal("موضوع رویداد آزمون", Mozo)
+        Assert.Equal("موضوع رویداد آزمون|15:30", Mozo)
         Assert.Equal("تماس رویداد آزمون|موضوع رویداد آزمون", Tamas)
         Assert.Equal(1L, Count("Select Count(*) From R_Paraf Where Code_Erja = " & Erja & " AND Code_User = 1 AND Matn_R_Paraf = N'انجام شد رویداد آزمون'"))
         Assert.Equal("3|2", Find("Select Cast(BGN As varchar(3)) + '|' + Cast(BGS As varchar(3)) From R_Erja Where Code_R_Erja = " & Erja))
@@ -140,6 +140,9 @@ Public Class EventScreensTests
         Assert.True(Code_Mail > 0, "the mail was not received: " & ESH_Error.Last_Message)
         Dim Pop As Frm_Event_Show = Tick_Event("ایمیل رسیده", Code_Mail)
         Assert.True(Pop IsNot Nothing, "the mail's event did not pop up: " & ESH_Error.Last_Message)
+        ' A mail of some days back: the letter is received on the mail's date.
+        Dim Kept As String = IO.Path.Combine(ESH.Email.Z_Email.Recive_Folder, Code_Mail & ".eml")
+        IO.File.WriteAllText(Kept, System.Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(Kept), "(?m)^Date: [^\r\n]*", "Date: Mon, 25 Mar 2024 10:00:00 +0000"))
         Dim Code_ANR As Long
         Fill_And_Save(Of Frm_AN_Recive)(Sub(F)
                                              Code_ANR = CLng(F.txtCode.Z_Val)
@@ -157,7 +160,7 @@ Public Class EventScreensTests
                                 Pop.Dispose()
                             End Sub)
         Assert.Equal("ایمیل در دبیرخانه ثبت شد", ESH_Error.Last_Message)
-        Assert.Equal(1L, Count("Select Count(*) From AN_Recive Where Code_ANR = " & Code_ANR & " AND Code_TC = " & Code_TC & " AND KeyMatn = N'" & Subject & "'"))
+        Assert.Equal(1L, Count("Select Count(*) From AN_Recive Where Code_ANR = " & Code_ANR & " AND Code_TC = " & Code_TC & " AND KeyMatn = N'" & Subject & "' AND Date_ANR_S = '1403/01/06'"))
         Assert.Equal(1L, Count("Select Count(*) From E_Atachment.dbo.E_Atach Where Table_Name = 'AN_Recive' AND ID_Data = " & Code_ANR & " AND FileName = 'Mail_917150.txt'"))
         Assert.Equal(1L, Count("Select Count(*) From R_Event Where Code_Mail = " & Code_Mail & " AND Code_User = 1 AND Noe_Event = " & CInt(Event_Class.Event_Type.Email_Recive) & " AND Status_Event = 2"))
         Exec("DELETE FROM R_Event WHERE Code_Mail = " & Code_Mail & " OR Code_ANR = " & Code_ANR)

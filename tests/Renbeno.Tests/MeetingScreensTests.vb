@@ -113,6 +113,8 @@ Public Class MeetingScreensTests
                                              Code = CLng(F.txtCode.Z_Val)
                                              F.Z_Sl_Noe.ID = SL_Mozo
                                              F.txt_name.Text = "جلسه آزمون هیئت امنا"
+                                             F.txt_Mozo.Text = "بودجه آزمون"
+                                             F.txt_Makan.Text = "سالن آزمون"
                                              F.Z_Users_Rais.ID = 1
                                              F.Z_SL_Davat.ID = SL_Davat.ToString
                                              Add_Invitee(F.TabControl1, F.TabPage4, F.Z_Lists_SH_K)
@@ -124,6 +126,10 @@ Public Class MeetingScreensTests
         End Try
         Has_Row("Select Count(*) From AN_Jalase Where Code_AN_Jalase = " & Code & " AND Name_AN_Jalase = N'جلسه آزمون هیئت امنا' AND Code_SL_Hamayesh = " & SL_Mozo & " AND Code_User_Rais = 1")
         Has_Row("Select Count(*) From AN_Jalase_DTL Where Code_AN_Jalase = " & Code & " AND Code_KH = " & Code_KH)
+        ' Opened again, its text edited and saved, the meeting keeps its subject and place.
+        Fill_And_Save(Of Frm_AN_Jalase)(Sub(F) F.txt_Matn.Text = "صورت جلسه آزمون")
+        ProgramHarness.OnUI(Sub() MDL_Form_Load(Renbeno.My.MyProject.Forms.MdiMainForm, New Frm_AN_Jalase(Code), True, True))
+        Has_Row("Select Count(*) From AN_Jalase Where Code_AN_Jalase = " & Code & " AND Matn_AN_Jalase = N'صورت جلسه آزمون' AND Mozo_AN_Jalase = N'بودجه آزمون' AND Makan_AN_Jalase = N'سالن آزمون'")
     End Sub
 
     <Fact>

@@ -136,6 +136,9 @@ Public Class NeedyScreensTests
                                               Code = CLng(F.txtCode.Z_Val)
                                               F.Z_Afrad.ID = Code_MA
                                               Assert.Equal(CDbl(Count("Select Sum(Price) From V_M_Komak Where Code_MA = " & Code_MA)), F.Z_SUM_Madad1.xTxtMande.z_Price) ' the member's aid so far
+                                              F.Z_Afrad.ID = ""
+                                              Assert.Equal(0.0, F.Z_SUM_Madad1.Price_Kol)       ' no member, no household total
+                                              F.Z_Afrad.ID = Code_MA
                                               F.Checkbox1.Checked = True
                                               F.Z_Price.z_Price = 300000
                                               F.Z_List_Darkhast.L_data("," & SL_Darkhast & ",")
@@ -398,6 +401,32 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
+    Public Sub Havale_SMS_ListsAReceiptOfTwoLinesOnce()
+        Exec("DELETE FROM M_Havale_DTL WHERE Code_MAH IN (Select Code_MAH From M_Havale Where Code_MA = 917501)")
+        Exec("DELETE FROM M_Havale WHERE Code_MA = 917501")
+        Exec("DELETE FROM M_Afrad WHERE Code_M = 9175")
+        Exec("DELETE FROM M_Madad WHERE Code_M = 9175")
+        Exec("INSERT INTO M_Madad (Code_M, Mobile_M, BGN, Code_User, Code_Shobe, Level_U) VALUES (9175, '09120917501', 1, 1, " & MdlUser.Code_Shobe & ", 0)")
+        Exec("INSERT INTO M_Afrad (Code_MA, Code_M, Code_MAM, Name_M, Fame_M, IS_Man, IS_Sarparast, BGN, Code_User, Code_Shobe, Level_U) VALUES (917501, 9175, 1, N'زهرا', N'احمدی', 0, 1, 1, 1, " & MdlUser.Code_Shobe & ", 0)")
+        Dim MAH As Long = Count("Select ISNULL(Max(Code_MAH),0) + 1 From M_Havale")
+        Exec("INSERT INTO M_Havale (Code_MAH, Date_MAH, Code_MA, Code_HS, Price_Kol, BGN) VALUES (" & MAH & ", '1390/02/01', 917501, " & Code_HS & ", 2000, 1)")
+        For i As Integer = 1 To 2
+            Exec("INSERT INTO M_Havale_DTL (Code_MAH, Code_Dore, Code_AN, Code_K, Num_F, Zarib, Price) Select " & MAH & ", Code_Dore, 1, 9171, 1, 1, 1000 From V_T_Kala Where Code_K = 9171")
+        Next
+        Dim Rows As Integer = -1
+        ProgramHarness.WhenShown(Of ESH.SMS.frm_SMS_All)(Sub(S)
+                                                            Rows = DirectCast(S.Controls.OfType(Of DataGridView).First.DataSource, DataTable).Rows.Count
+                                                            S.Close()
+                                                        End Sub)
+        ProgramHarness.WhenShown(Of Frm_G_M_Havale)(Sub(F)
+                                                        F.CmdReport_Click(F.cmdSMS, EventArgs.Empty)
+                                                        F.Close()
+                                                    End Sub)
+        ProgramHarness.OnUI(Sub() MDL_Form_Load(Main(), New Frm_G_M_Havale(" AND M_Madad.Code_M = 9175 "), True, True))
+        Assert.Equal(1, Rows)
+    End Sub
+
+    <Fact>
     Public Sub M10_Taghvim_FromTheMenu_SavesTheDaysFamilySize()
         Dim Day As String = Nothing
         Exec("DELETE FROM M_Taghvim WHERE Date_M_Taghvim = '" & Left(MeDate, 8) & "10'")
@@ -434,6 +463,43 @@ Public Class NeedyScreensTests
                                        End Sub)
         ProgramHarness.OnUI(Sub() MDL_Form_Load(Main(), New Frm_M_Vam_G(Code_Vam, 0), True, True))
         Saved("M_Vam_G Where Code_M_VAM = " & Code_Vam & " AND Code_G_Vam = 2 AND Date_G_Vam = '1402/06/10' AND Price_G_Vam = 200000 AND BGN = 10")
+    End Sub
+
+    <Fact>
+    Public Sub Vam_G_EditingAnInstalment_KeepsAPaymentsDateAndNote_DatesADueOneToday()
+        Const Vam As Long = Code_Vam + 1
+        Exec("DELETE FROM M_Vam WHERE Code_M_Vam = " & Vam)
+        Exec("INSERT INTO M_Vam (Code_M_Vam, Code_MA, BGN) VALUES (" & Vam & ", " & Code_MA & ", 1)")
+        Exec("INSERT INTO M_Vam_G (Code_M_VAM, Code_G_Vam, Price_G_Vam, Date_G_Vam, Date_G_Pardakht, Matn_G_Vam, Code_SN, BGN) VALUES (" &
+             Vam & ", 1, 200000, '1402/05/10', '1402/05/12', N'پرداخت با چک', " & Code_SN & ", 10), (" & Vam & ", 2, 200000, '1402/06/10', NULL, NULL, " & Code_SN & ", 1)")
+        For Each G As Integer In {1, 2}
+            Dim ID As Long = Count("Select ID_G_Vam From M_Vam_G Where Code_M_VAM = " & Vam & " AND Code_G_Vam = " & G)
+            Fill_And_Save(Of Frm_M_Vam_G)(Sub(F) Assert.Equal(200000.0, F.Z_Price_D.z_Price))
+            ProgramHarness.OnUI(Sub() MDL_Form_Load(Main(), New Frm_M_Vam_G(Vam, ID), True, True))
+        Next
+        Saved("M_Vam_G Where Code_M_VAM = " & Vam & " AND Code_G_Vam = 1 AND Date_G_Pardakht = '1402/05/12' AND Matn_G_Vam = N'پرداخت با چک'")
+        Saved("M_Vam_G Where Code_M_VAM = " & Vam & " AND Code_G_Vam = 2 AND Date_G_Pardakht = '" & MeDate & "' AND BGN = 10")
+    End Sub
+
+    <Fact>
+    Public Sub Taghvim_NextFromAMonthsLastDay_ShowsTheNextMonth()
+        Dim Texts As New List(Of String)
+        ProgramHarness.WhenShown(Of Frm_M_A_Taghvim)(Sub(F)
+                                                         F.cmdNext.PerformClick()
+                                                         Texts.Add(F.Text)
+                                                         F.Close()
+                                                     End Sub)
+        ProgramHarness.OnUI(Sub() MDL_Form_Load(Main(), New Frm_M_A_Taghvim("1402/10/30"), True, True))
+        ProgramHarness.WhenShown(Of Frm_M_Taghvim)(Sub(F)
+                                                       F.cmdNext.PerformClick()
+                                                       Texts.Add(F.Text)
+                                                       F.CmdSave_Click(Nothing, EventArgs.Empty)
+                                                       Texts.Add(F.Text)                   ' the save keeps the month shown
+                                                       F.Close()
+                                                   End Sub)
+        ProgramHarness.OnUI(Sub() MDL_Form_Load(Main(), New Frm_M_Taghvim(1, "1402/10/30"), True, True))
+        Assert.Equal(3, Texts.Count)
+        Assert.All(Texts, Sub(T) Assert.EndsWith("بهمن 1402", T))     ' month 11 follows month 10
     End Sub
 
     <Fact>

@@ -132,6 +132,21 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
+    Public Sub Khadamat_List_ServiceGoneWhileOpen_IsSavedAsEntered()
+        ' The service opened for editing was deleted meanwhile (by another user): what is entered is saved.
+        Exec("DELETE FROM S_Khadamat_List WHERE Code_KHDS = 9162")
+        With_Form(Function() New Frm_S_Khadamat_List(9162), Sub(F)
+                                                                 F.txtCode.Text = "9162"
+                                                                 F.txtName.Text = "خدمت آزمون 9162"
+                                                                 F.Z_Sl_Vahed.ID = SL_Vahed
+                                                                 F.CmdSave_Click(Nothing, Nothing)
+                                                                 Assert.Equal(DialogResult.Yes, F.DialogResult)
+                                                             End Sub)
+        Assert.Equal(1L, Count("Select Count(*) From S_Khadamat_List Where Code_KHDS = 9162 AND Name_KHDS = N'خدمت آزمون 9162' AND Code_SL_Vahed = " & SL_Vahed))
+        Exec("DELETE FROM S_Khadamat_List WHERE Code_KHDS = 9162")
+    End Sub
+
+    <Fact>
     Public Sub D07_Anbar_NewWarehouse()
         New_From_Menu(Of Frm_A_Anbar)(Function(M) M.Mt_T_Anbar, Sub(F) F.txtName.Text = "انبار دفتر آزمون", "A_T_Anbar", "Code_AN", "Name_AN = N'انبار دفتر آزمون'")
     End Sub
@@ -287,6 +302,56 @@ Public Class OfficeScreensTests
         Assert.Contains("قبلا عملیات", ESH_Error.Last_Message)
     End Sub
 
+    ''' <summary>
+    ''' The codes in the cheque-operations list (from the main menu) of a payment of its own: operation 31691 is
+    ''' active, 31692 archived, and 31693, 31694 and 31695 were saved by users of unit 9170, of its sub-unit 9172
+    ''' and of the unrelated unit 91709 (NG paths as the unit tree writes them).
+    ''' </summary>
+    Private Shared Function Cheque_Ops_Listed() As List(Of Long)
+        Dim U As String = ", " & MdlUser.Code_Shobe & ", 0)"
+        Exec("DELETE FROM S_Pardakht WHERE Code_S_Pardakht = 916102")
+        Exec("INSERT INTO S_Pardakht (Code_S_Pardakht, Date_S_Pardakht, Noe_S_Pardakht, Price_S_Pardakht, ACC_BGN, BGN, Code_User, Code_Shobe, Level_U) VALUES (916102, '1390/05/05', 1, 1000, 1, 1, 1" & U)
+        Exec("DELETE FROM S_Vahed WHERE Code_S_Vahed IN (9170, 9172, 91709)")
+        Exec("INSERT INTO S_Vahed (Code_S_Vahed, Name_S_Vahed, NG) VALUES (9170, N'واحد آزمون', '0-9170'), (9172, N'زیرواحد آزمون', '0-9170-9172'), (91709, N'واحد دیگر آزمون', '0-91709')")
+        Exec("DELETE FROM User_Setting WHERE Code_User IN (31691, 31692, 31693)")
+        Exec("INSERT INTO User_Setting (Code_User, Name_User, Code_S_Vahed, BGN, Code_Shobe, Level_U) VALUES (31691, N'کاربر واحد', 9170, 1" & U &
+             ", (31692, N'کاربر زیرواحد', 9172, 1" & U & ", (31693, N'کاربر واحد دیگر', 91709, 1" & U)
+        Exec("DELETE FROM S_Pardakht_Check WHERE Code_S_Pardakht = 916102")
+        Exec("INSERT INTO S_Pardakht_Check (Code_Check, Code_S_Pardakht, Date_Check, Noe_Check, ACC_BGN, BGN, Code_User, Code_Shobe, Level_U) VALUES " &
+             "(31691, 916102, '1390/06/01', 1, 1, 1, 1" & U & ", (31692, 916102, '1390/06/02', 1, 1, 2, 1" & U & ", (31693, 916102, '1390/06/03', 1, 1, 1, 31691" & U &
+             ", (31694, 916102, '1390/06/04', 1, 1, 1, 31692" & U & ", (31695, 916102, '1390/06/05', 1, 1, 1, 31693" & U)
+        Dim Codes As List(Of Long) = Nothing
+        Menu_Click(Function(M) M.TS_S_Pardakht_Check, Sub(L) Codes = L.MSH.Rows.Select(Function(R) CLng(R(0))).ToList)
+        Return Codes
+    End Function
+
+    <Fact>
+    Public Sub ChequeOperations_ListLeavesOutTheArchived()
+        Dim Codes As List(Of Long) = Cheque_Ops_Listed()
+        Assert.Contains(31691L, Codes)
+        Assert.DoesNotContain(31692L, Codes)
+    End Sub
+
+    <Fact>
+    Public Sub ChequeOperations_UnitUserSeesHisUnitAndItsSubUnits()
+        Dim Vahed As Long = E_User.z_User.Vahed, Level As ESH.Public.User.ZS_User_Levle = E_User.z_User.Level_User
+        ProgramHarness.OnUI(Sub()
+                                E_User.z_User.Vahed = 9170
+                                E_User.z_User.Level_User = ESH.Public.User.ZS_User_Levle.User_Modir
+                            End Sub)
+        Try
+            Dim Codes As List(Of Long) = Cheque_Ops_Listed()
+            Assert.Contains(31693L, Codes)
+            Assert.Contains(31694L, Codes)
+            Assert.DoesNotContain(31695L, Codes)
+        Finally
+            ProgramHarness.OnUI(Sub()
+                                    E_User.z_User.Vahed = Vahed
+                                    E_User.z_User.Level_User = Level
+                                End Sub)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Q01_S_Daryaft_CashReceiptFromTheShortcut()
         Dim Code As Long
@@ -324,10 +389,13 @@ Public Class OfficeScreensTests
 
     <Fact>
     Public Sub R03_Android_Chat_ShowsTheCollectorsMessageAndSavesTheReply()
-        Exec("DELETE FROM Android_Chat WHERE Code_U_Android = " & Code_UA)
+        Exec("DELETE FROM Android_Chat WHERE Code_U_Android = " & Code_UA & " OR Matn_Message = N'پیام پیش از انتخاب کاربر'")
         Exec("INSERT INTO Android_Chat (Code_User, Code_U_Android, Matn_Message, IS_U, Status, Date_Create) VALUES (1, " & Code_UA & ", N'قبض ۱۲ وصول شد', 0, 1, GETDATE())")
         Dim Shown As Integer = -1
         ProgramHarness.WhenShown(Of Frm_Android_Chat)(Sub(F)
+                                                          ' Sent before a user is chosen, a message is stored for no one.
+                                                          CType(F.RadChat1.Controls.Find("Message_Text", True).Single, System.Windows.Forms.TextBox).Text = "پیام پیش از انتخاب کاربر"
+                                                          CType(F.RadChat1.Controls.Find("Send", True).Single, System.Windows.Forms.Button).PerformClick()
                                                           F.ListView1.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "تحصیلدار همراه آزمون").Selected = True
                                                           Shown = F.RadChat1.ChatElement.MessagesViewElement.Items.Count
                                                           CType(F.RadChat1.Controls.Find("Message_Text", True).Single, System.Windows.Forms.TextBox).Text = "ممنون، ثبت شد"
@@ -338,6 +406,7 @@ Public Class OfficeScreensTests
         Assert.Equal(1, Shown)
         Assert.Equal(3L, Count("Select Status From Android_Chat Where Code_U_Android = " & Code_UA & " AND IS_U = 0"))
         Has_Row("Select Count(*) From Android_Chat Where Code_User = 1 AND Code_U_Android = " & Code_UA & " AND IS_U = 1 AND Matn_Message = N'ممنون، ثبت شد'")
+        Assert.Equal(0L, Count("Select Count(*) From Android_Chat Where Matn_Message = N'پیام پیش از انتخاب کاربر'"))
     End Sub
 
     <Fact>

@@ -221,6 +221,65 @@ Public Class ReportFormsTests
     End Sub
 
     <Fact>
+    Public Sub Anbar_Mojodi_FromADate_CarriesEachWarehousesOwnStock()
+        Dim U As String = ", 1, " & MdlUser.Code_Shobe & ", 0)"
+        Exec("DELETE FROM A_Eftetahie WHERE Code_AE BETWEEN 915102 AND 915104")
+        Exec("DELETE FROM A_T_Kala WHERE Code_K = 9152")
+        Exec("DELETE FROM A_T_Anbar WHERE Code_AN = 9152")
+        Exec("INSERT INTO A_T_Anbar (Code_AN, Name_AN, BGN, Code_User, Code_Shobe, Level_U) VALUES (9152, N'انبار دوم گزارش', 1" & U)
+        Exec("INSERT INTO A_T_Kala (Code_K, Name_K, BGN, Code_User, Code_Shobe, Level_U) VALUES (9152, N'کالای دو انبار', 1" & U)
+        ' Before the first date 12 in the first warehouse and 5 in the second; after it 2 more in the first.
+        Exec("INSERT INTO A_Eftetahie (Code_AE, Date_EF, Code_AN, Code_K, Num_F, Price, BGN, Code_User, Code_Shobe, Level_U) VALUES (915102, '1390/01/01', 9151, 9152, 12, 500, 1" & U &
+             ", (915103, '1390/01/01', 9152, 9152, 5, 500, 1" & U & ", (915104, '1401/01/01', 9151, 9152, 2, 500, 1" & U)
+        Dim Row As DataRow = Nothing
+        WhenShown(Of Frm_Prv)(Sub(P)
+                                  Row = P.MSH.Rows.Single
+                                  P.Close()
+                              End Sub)
+        OnUI(Sub()
+                 Dim F As New Frm_G_Anbar()
+                 Try
+                     F.Show()
+                     F.CHB_Kala.Checked = True
+                     F.Z_Kala.ID = 9152
+                     F.CHB_Date.Checked = True
+                     F.Z_Date1.Text = "1400/01/01"
+                     F.Z_Date2.Text = "1402/12/29"
+                     F.CmdReport_Click(F.CmdReport_Mojodi, EventArgs.Empty)
+                 Finally
+                     F.Dispose()
+                 End Try
+             End Sub)
+        ' The first warehouse carries its own 12, not the 17 of both.
+        Assert.Equal(12.0, CDbl(Row(3)))
+        Assert.Equal(14.0, CDbl(Row(6)))
+    End Sub
+
+    <Fact>
+    Public Sub Madad_PensionSlips_PrintOnlyTheFamilysInstalments()
+        Dim U As String = ", 1, " & MdlUser.Code_Shobe & ", 0)"
+        ' Each family's slip of 1401/01 carries a loan with an instalment due that month.
+        Exec("DELETE FROM M_HG WHERE Code_M_HG IN (915101, 915102)")
+        Exec("DELETE FROM M_Vam WHERE Code_M_Vam IN (9151, 9152)")
+        Exec("INSERT INTO M_Vam (Code_M_Vam, Date_M_Vam, Code_MA, Price_M_Vam, BGN, Code_User, Code_Shobe, Level_U) VALUES (9151, '1400/01/01', 915101, 1000, 1" & U & ", (9152, '1400/01/01', 915201, 1000, 1" & U)
+        Exec("INSERT INTO M_Vam_G (Code_G_Vam, Code_M_VAM, Price_G_Vam, Date_G_Vam) VALUES (1, 9151, 100, '1401/01/15'), (1, 9152, 100, '1401/01/15')")
+        Exec("INSERT INTO M_HG (Code_M_HG, Date_M_HG, Code_M, Price_M_HG, Code_M_Vam, BGN, Code_User, Code_Shobe, Level_U) VALUES (915101, '1401/01/01', 9151, 500, 9151, 1" & U & ", (915102, '1401/01/01', 9152, 500, 9152, 1" & U)
+        Exec("INSERT INTO M_HG_DTL (Code_M_HG, Title_HG, Price) VALUES (915101, N'مستمری', 500), (915102, N'مستمری', 500)")
+        Dim Pages As String = Nothing
+        WhenShown(Of Frm_Prv)(Sub(P)
+                                  ListButtonsTests.When_Form(Function(R) R.Name = "Rpt_M_HG", Sub(R) Pages = String.Join("|", R.Controls.OfType(Of TabControl).Single.TabPages.Cast(Of TabPage).Select(Function(T) T.Text)))
+                                  P.cmdPrint_Click(P.cmdPrint, EventArgs.Empty)
+                                  P.Close()
+                              End Sub)
+        Menu_Dialog(Of Frm_G_Madad)(Function(M) M.MT_M_Reprot, Sub(F)
+                                                                   F.CHB_Madad.Checked = True
+                                                                   F.Z_Madad.ID = 9151
+                                                                   F.CmdReport_Click(F.CmdReport_Ghabz, EventArgs.Empty)
+                                                               End Sub)
+        Assert.Contains("اقساط (1)", Pages)
+    End Sub
+
+    <Fact>
     Public Sub Mali_Text_ReportsBothSidesOfThePayments()
         Assert.Equal(4, Menu_Rows(Of frm_G_Mali)(Function(M) M.TS_S_Report_Maly,
                                 Sub(F)
