@@ -148,6 +148,15 @@ Public Class AccountFormsTests
     End Sub
 
     <Fact>
+    Public Sub Sanad_DonorCashDepositedWithNoCashBox_CreditsTheIncome()
+        Exec("DELETE FROM K_Naghd WHERE Code_K_Naghd = 914102")
+        Exec("INSERT INTO K_Naghd (Code_K_Naghd, Date_K_Naghd, Code_KH, Price_K_Naghd, Code_HS, Code_Bank, Noe_Pardakht, ACC_BGN, BGN, Code_User, Code_Shobe, Level_U) VALUES (914102, '1390/03/03', " &
+             Code_KH & ", 70000, " & Code_HS & ", " & Code_Bank & ", 1, 1, 1, 1, " & MdlUser.Code_Shobe & ", 0)")
+        With_Form(Function() New Frm_S_Sanad(" AND Code_Komak = 914102 AND Noe_Komak in (0,15)", Frm_S_Sanad.Noe_Sanad_enum.Khayerin, "1390/03/01", "1390/03/31"),
+                  Sub(F) Assert.Equal(1, CType(F.DGV_Sanad.DataSource, DataTable).Select("[کد حساب] = '9141001' AND [بستانکار] = 70000").Length))
+    End Sub
+
+    <Fact>
     Public Sub Sanad_Maly_SendsTheDocumentsOfItsDates()
         Exec("DELETE FROM S_Pardakht WHERE Code_S_Pardakht IN (914101, 914102)")
         For Each R As String() In {New String() {"914101", "1390/04/04"}, New String() {"914102", "1390/06/06"}}

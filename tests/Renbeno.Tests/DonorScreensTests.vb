@@ -88,6 +88,37 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
+    Public Sub Naghd_AChequePartlyUsed_ShowsWhatIsLeftOfIt()
+        Exec("DELETE FROM K_Naghd WHERE Code_K_Naghd = 918107")
+        Exec("INSERT INTO K_Naghd (Code_K_Naghd, Date_K_Naghd, Code_KH, Price_K_Naghd, Code_HS, Noe_Pardakht, Code_SN, Code_Fish, Price_Check, BGN, Code_User, Code_Shobe, Level_U) VALUES (918107, '1402/01/01', " & Code_KH & ", 3000000, " & Code_HS & ", 3, " & Code_SN & ", '918107', 8000000, 1, 1, " & MdlUser.Code_Shobe & ", 0)")
+        With_Form(Function() New Frm_K_Naghd(),
+                  Sub(F)
+                      F.txtCheck.Text = "918107"
+                      F.CMB_Shive.SelectedIndex = 3
+                      Assert.Equal(5000000.0, F.Z_Price3.z_Price)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Naghd_NextToAReceiptWithoutABill_LeavesTheOthersBillSettled()
+        Exec("DELETE FROM K_Naghd WHERE Code_K_Naghd IN (918108, 918109)")
+        Exec("DELETE FROM KD_Ghabz WHERE Code_KD_Ghabz = 918108")
+        Exec("INSERT INTO KD_Ghabz (Code_KD_Ghabz, SN_KD_Ghabz, Code_KT, Date_KD_Tahvil, BGN, Code_User, Code_Shobe, Level_U) VALUES (918108, 918108, " & Code_KT & ", '1402/01/01', 3, 1, " & MdlUser.Code_Shobe & ", 0)")
+        ' Receipt 918108 is tied to the printed bill 918108; the next receipt, 918109, to none.
+        Dim V As String = ", 0, " & CInt(Z_SH.Noe_SMA.K_Naghd) & ", 0, 1, '1402/01/01', " & Code_KH & ", 1000, " & Code_HS & ", " & Code_SN & ", N'قبض صفحه', 1, 1, " & MdlUser.Code_Shobe & ", 0, 1, "
+        Exec("INSERT INTO K_Naghd (Code_K_Naghd, Code_Ghabz, Noe_Naghd, Noe_Pardakht, Code_SL_Monasebat, Date_K_Naghd, Code_KH, Price_K_Naghd, Code_HS, Code_SN, Matn_K_Naghd, BGN, Code_User, Code_Shobe, Level_U, ACC_BGN, Code_KD_Ghabz) VALUES (918108" & V & "918108), (918109" & V & "NULL)")
+        With_Form(Function() New Frm_K_Naghd(918108),
+                  Sub(F)
+                      F.Cmd_Next.PerformClick()
+                      Assert.Equal("918109", F.txtCode.Text)
+                      F.IS_Ghabz.Checked = False
+                      F.CmdSave_Click(F.CmdSave, EventArgs.Empty)
+                  End Sub)
+        Saved("K_Naghd Where Code_K_Naghd = 918109 AND Code_KD_Ghabz IS NULL")
+        Saved("KD_Ghabz Where Code_KD_Ghabz = 918108 AND BGN = 3")
+    End Sub
+
+    <Fact>
     Public Sub K19_Zebh_FromTheMenu_SavesTheOrderAndSettlesItInCash()
         Dim Code As Long
         ProgramHarness.WhenShown(Of Frm_K_Zebh)(Sub(F)
@@ -163,6 +194,33 @@ Public Class DonorScreensTests
         Menu_Click(Function(M) M.MT_K_Ghabz)
         Assert.Equal(1, Rows)
         Saved("K_Ghabz Where Code_KH = 918102 AND Price = 100000 AND Noe_Ghabz = 25 AND BGN = 1 AND Code_KT = " & Code_KT & " AND Code_HS = " & Code_HS & " AND Babat = N'قبض ماهانه صفحه'")
+    End Sub
+
+    <Fact>
+    Public Sub G_Sodor_APledgeOnTheLastDayOfA31DayMonth_GetsItsReceipt()
+        Exec("DELETE FROM K_Ghabz WHERE Code_KH = 918107")
+        Exec("DELETE FROM K_Tahod WHERE Code_KH = 918107")
+        Exec("DELETE FROM K_Khayer WHERE Code_KH = 918107")
+        Exec("INSERT INTO K_Khayer (Code_KH, Name_KH, Fame_KH, BGN, Code_User, Code_Shobe, Level_U) VALUES (918107, N'سارا', N'روز آخر صفحه', 1, 1, " & MdlUser.Code_Shobe & ", 0)")
+        Exec("INSERT INTO K_Tahod (Code_K_Tahod, Date_K_Tahod, Code_KH, Price_K_Tahod, Code_HS, BGN, Code_User, Code_Shobe, Level_U) VALUES (918107, '1402/01/31', 918107, 300000, " & Code_HS & ", 1, 1, " & MdlUser.Code_Shobe & ", 0)")
+        Donor_Filter(918107, 918107)
+        ProgramHarness.WhenShown(Of Frm_K_G_Sodor)(Sub(F)
+                                                       F.CMB_List.SelectedIndex = 0
+                                                       F.CHB_SUM_Ghabz.Checked = False
+                                                       F.CHB_SUM_Tahod.Checked = True
+                                                       F.txtSal.Text = "1402"
+                                                       F.CMB_Mah.SelectedIndex = 0
+                                                       F.Cmd_Filter.PerformClick()
+                                                       F.CmdReport_Click(F.CmdReport, EventArgs.Empty)
+                                                       If F.Visible Then F.Close()
+                                                   End Sub)
+        ProgramHarness.WhenShown(Of Frm_S_Pr)(Sub(P)
+                                                  P.CmdSave_Click(P.CmdSave, EventArgs.Empty)
+                                                  If P.Visible Then P.Close()
+                                              End Sub)
+        Fill_And_Save(Of Frm_K_G_Sodor_Dtl)(Sub(D) D.Z_Tahsildar.ID = Code_KT)
+        Menu_Click(Function(M) M.MT_K_Ghabz)
+        Saved("K_Ghabz Where Code_K_Tahod = 918107 AND Code_KH = 918107 AND Price = 300000 AND Noe_Ghabz = 19")
     End Sub
 
     ''' <summary>
@@ -301,6 +359,7 @@ Public Class DonorScreensTests
         Exec("INSERT INTO KD_Ghabz (Code_KD_Ghabz, SN_KD_Ghabz, Code_KT, Date_KD_Tahvil, Matn_KD_Tahvil, BGN, Code_User, Code_Shobe, Level_U) VALUES (918105, 918105, " & Code_KT & ", '1402/01/01', N'تحویل صفحه', 2, 1, " & MdlUser.Code_Shobe & ", 0)")
         Fill_And_Save(Of Frm_KD_Tasvie)(Sub(F)
                                             Assert.Equal("918105", F.txt_Code.Text)
+                                            F.Z_Date2.Text = "1402/02/15"
                                             F.Z_Price.z_Price = 30000
                                             F.txtMatn.Text = "تسویه صفحه"
                                         End Sub)
@@ -308,7 +367,7 @@ Public Class DonorScreensTests
                                                   Assert.True(L.MSH.Rows.Any(Function(R) CLng(R(0)) = 918105), "the receipt is not in its list")
                                                   L.SMN(918105)
                                               End Sub)
-        Saved("KD_Ghabz Where Code_KD_Ghabz = 918105 AND BGN = 3 AND Price_KD_Ghabz = 30000 AND Matn_KD_Tasvie = N'تسویه صفحه' AND Date_KD_Tasvie = '" & MeDate & "'")
+        Saved("KD_Ghabz Where Code_KD_Ghabz = 918105 AND BGN = 3 AND Price_KD_Ghabz = 30000 AND Matn_KD_Tasvie = N'تسویه صفحه' AND Date_KD_Tasvie = '1402/02/15'")
     End Sub
 
     <Fact>
@@ -321,7 +380,6 @@ Public Class DonorScreensTests
         Fill_And_Save(Of Frm_K_Naghd)(Sub(F)
                                           Assert.False(F.Z_Khayer.Enabled)
                                           Code = CLng(F.txtCode.Z_Val)
-                                          F.CMB_Shive.SelectedIndex = 0        ' this constructor leaves the payment mode unchosen
                                           F.Z_Price.z_Price = 120000
                                           F.Z_Hesab.ID = Code_HS
                                           F.Z_Sandogh.ID = Code_SN
