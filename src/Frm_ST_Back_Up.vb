@@ -16,7 +16,7 @@ Public Class Frm_ST_Back_Up
     End Sub
     Sub CmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSave.Click
         E_Public.Mdl_Wait(Me, "در حال پشتيبانگيري...")
-        If CmdSave.Enabled = False Then Exit Sub
+        If CmdSave.Enabled = False Then E_Public.Mdl_Wait_Remove(Me) : Exit Sub
         E_Back.Back_Data(Me, Back_Db_Name, txtDir.Text, True)
         E_Public.Mdl_Wait_Remove(Me)
     End Sub
