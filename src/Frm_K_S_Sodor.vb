@@ -91,6 +91,7 @@ Public Class Frm_K_S_Sodor
             E_Data.ExecuteNonquery(Me, " Drop Table " & Table)
             E_Public.Mdl_Wait_Remove(Me)
         End If
+        Fram.Dispose()
     End Sub
 
     Private Sub Cmd_Filter_Click(sender As System.Object, e As System.EventArgs) Handles Cmd_Filter.Click

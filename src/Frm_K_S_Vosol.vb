@@ -68,6 +68,7 @@ Public Class Frm_K_S_Vosol
                 Call E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP)
                 Call E_Public.Mdl_Wait_Remove(Me)
         End Select
+        frm.Dispose()
     End Sub
 
     Private Shared Function Sql_Number(ByVal Value As Object) As String

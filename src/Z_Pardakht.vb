@@ -57,6 +57,7 @@ Public Class Z_Pardakht
             Frm = New Frm_K_Naghd(0, Code_KH, Code_NN, CLng(Math.Max(Mande(), 0)), Noe_NN, Code_HS)
         End If
         MDL_Form_Load(FindForm(), Frm, True, True)
+        Frm.Dispose()
         SMA(Name_Code)
     End Sub
 
