@@ -175,7 +175,7 @@ Partial Public Class Frm_G_Khayer
                 Case cmdEmail.Name
                     ' One message to the addresses of the chosen donors, as the lists send theirs.
                     Dim DT As New DataTable
-                    If Not E_Data.Open_Data(Me, DT, "Select Email_KH From " & TMP_Table & " Where len(Email_KH) > 3", True) Then Exit Sub
+                    If Not E_Data.Open_Data(Me, DT, "Select Email_KH From " & TMP_Table & " Where len(Email_KH) > 3", True) Then Exit Select
                     Dim Strto As String = Nothing
                     For i As Integer = 0 To DT.Rows.Count - 1
                         Strto &= IIf(i = 0, "", ";" & vbCrLf) & DT.Rows(i).Item(0).ToString

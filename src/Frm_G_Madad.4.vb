@@ -148,7 +148,7 @@ Partial Public Class Frm_G_Madad
             Dim TMP_M As String = E_Public.Get_TMP_Name("CR_Rpt_", False)
             Dim TMP_A As String = E_Public.Get_TMP_Name("CR_Rpt_", False)
             If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_M & " AS Select M_Madad.* From M_Madad Where M_Madad.Code_M > 0 " & SQL) Then Exit Sub
-            If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_A & " AS Select M_Afrad.* From M_Afrad Inner Join M_Madad On M_Afrad.Code_M = M_Madad.Code_M Where M_Afrad.Code_MA > 0 " & SQL_MA) Then Exit Sub
+            If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_A & " AS Select M_Afrad.* From M_Afrad Inner Join M_Madad On M_Afrad.Code_M = M_Madad.Code_M Where M_Afrad.Code_MA > 0 " & SQL_MA) Then E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_M) : Exit Sub
             Select Case sender.Name
                 Case CmdReport.Name
                     ' The members' conditions keep the families that have such a member.
