@@ -88,6 +88,7 @@ eroor:
     Private Function Save_Data() As Boolean
         Dim SQL_St As String = ""
         Dim par As New Databank.ESH_ParametrCollection
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         ' A positive TableCode updates and 0 inserts. A negative value matches neither case and
         ' leaves SQL_St empty.
         Select Case TableCode

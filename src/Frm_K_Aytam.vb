@@ -80,6 +80,7 @@ Public Class Frm_K_Aytam
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "K_Aytam", "Code_K_Aytam", TableCode)
 
         Dim SqL As String = Nothing

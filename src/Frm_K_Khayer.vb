@@ -113,6 +113,7 @@ Public Class Frm_K_Khayer
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "K_Khayer", "Code_KH", TableCode)
 
         Dim SqL As String = Nothing

@@ -100,6 +100,7 @@ Public Class Frm_K_Other
 
     End Sub
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "K_Other", "Code_K_Other", TableCode)
 
         Dim SqL As String = Nothing

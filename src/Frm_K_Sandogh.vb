@@ -98,6 +98,7 @@ Public Class Frm_K_Sandogh
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "K_Sandogh", "Code_S", TableCode)
 
         Dim SqL As String = Nothing

@@ -103,6 +103,7 @@ Public Class Frm_K_Tahod_H
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "K_Tahod_H", "Code_K_Tahod_H", TableCode)
 
         Dim SqL As String = Nothing

@@ -93,6 +93,7 @@ Public Class Frm_K_Tahod_M
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "K_Tahod_M", "Code_K_Tahod_M", TableCode)
 
         Dim SqL As String = Nothing

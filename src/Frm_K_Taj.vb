@@ -118,6 +118,7 @@ Public Class Frm_K_Taj
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "K_Taj", "Code_K_Taj", TableCode)
 
         Dim SqL As String = Nothing

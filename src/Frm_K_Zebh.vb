@@ -231,6 +231,7 @@ Public Class Frm_K_Zebh
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "K_Zebh", "Code_K_Zebh", TableCode)
         Dim sql As String = Nothing
         Select Case TableCode

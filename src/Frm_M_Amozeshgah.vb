@@ -69,6 +69,7 @@ Public Class Frm_M_Amozeshgah
         End Try
     End Sub
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Amozeshgah", "Code_Amozeshgah", TableCode)
         Dim Sql_S As String = Nothing
         ' Select Case True runs the first case that is true: a positive TableCode updates and zero

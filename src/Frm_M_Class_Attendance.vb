@@ -102,6 +102,7 @@ Public Class Frm_M_Class_Attendance
 
     Private Function Save_Data() As Boolean
         DGV_Item.EndEdit()
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Class_Attendance", "Code_Class_Attendance", TableCode)
         Dim Str As String = ""
         Select Case TableCode

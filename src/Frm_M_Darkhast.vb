@@ -121,6 +121,7 @@ Public Class Frm_M_Darkhast
     Private Function Save_Data() As Boolean
         'اين بخش براي ثبت اطلاعات در بانک اطلاعاتي استفاده مي شود
         Dim _Query As String
+        If Me.TableCode > 0 AndAlso EditMode = False Then Me.TableCode = 0
         'با استفاده از اين تابع زير يک شماره انتخاب شده و مطمئن
         'مي شويم که شماره تکراري ثبت نخواهيم کرد
         _Query = Nothing

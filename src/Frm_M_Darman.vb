@@ -81,6 +81,7 @@ Public Class Frm_M_Darman
     End Sub
     Private Function Save_Data() As Boolean
         Dim SQL As String = Nothing
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
 
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Darman", "Code_M_Darman", TableCode)
 

@@ -168,6 +168,7 @@ Public Class Frm_M_Doctor
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         ''''''''''''''''''''''''''''''''''''
         'كنترل كد تكراري نباشد و اگر باشد پيغام دهد
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Doctor", "Code_Dr", TableCode)

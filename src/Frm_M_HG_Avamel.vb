@@ -123,7 +123,8 @@ Public Class Frm_M_HG_Avamel
     End Sub
     Private Function Save_Data() As Boolean
         Dim St_Qry As String = Nothing
-        ' TableCode alone chooses between UPDATE and INSERT. The UPDATE matches the row through
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
+        ' TableCode chooses between UPDATE and INSERT. The UPDATE matches the row through
         ' @STID, which holds the code the form was opened with, so the code itself can be changed
         ' on save.
         Select Case TableCode

@@ -94,6 +94,7 @@ Public Class Frm_M_HG_Kasr
         End Try
     End Sub
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Kasr", "Code_M_Kasr", TableCode)
         Dim SQLCommand As String = Nothing
         Select Case TableCode

@@ -103,6 +103,7 @@ Err:
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         Call E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Madarek", "Code_SMD", TableCode)
 
         Dim Q As String = ""

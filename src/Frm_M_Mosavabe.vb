@@ -88,6 +88,7 @@ Public Class Frm_M_Mosavabe
 
     Private Function Save_Data() As Boolean
         Dim _Query As String = Nothing
+        If Me.TableCode > 0 AndAlso EditMode = False Then Me.TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Mosavabe", "Code_M_Mosavabe", Me.TableCode)
         Select Case Me.TableCode
             Case Is > 0

@@ -143,6 +143,7 @@ Public Class Frm_M_Naghd
 
     Private Function Save_Data() As Boolean
         Dim SQL_STR As String = Nothing
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Naghd", "Code_M_Naghd", TableCode)
         Select Case TableCode
             Case Is > 0

@@ -103,6 +103,7 @@ Public Class Frm_M_Other
 
     Private Function Save_Data() As Boolean
         Dim SQL_STR As String
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Other", "Code_M_Other", TableCode)
         SQL_STR = Nothing
         ' TableCode above 0 updates the row whose code was TableCode, so the receipt number itself

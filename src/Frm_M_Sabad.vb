@@ -90,6 +90,7 @@ Public Class Frm_M_Sabad
 
     Private Function Save_Data() As Boolean
         Dim SQL_STR As String = Nothing
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Sabad", "Code_Sabad", TableCode)
         Select Case TableCode
             Case Is > 0

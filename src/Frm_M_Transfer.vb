@@ -85,6 +85,7 @@ Public Class Frm_M_Transfer
 
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Transfer", "Code_Transfer", TableCode)
         Dim SQL As String = Nothing
         Select Case TableCode

@@ -82,6 +82,7 @@ Public Class Frm_M_Vam_Kasr
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         MdlsPoblic.E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Vam_Kasr", "Code_M_Vam_Kasr", TableCode)
         Dim Str_SQL As String = Nothing
         If TableCode > 0 Then

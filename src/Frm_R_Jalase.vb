@@ -66,6 +66,7 @@ Public Class Frm_R_Jalase
     End Sub
 
     Private Function Save_Data() As Boolean
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "M_Darkhast", "Code_M_Darkhast", TableCode)
         Dim Qry As String = Nothing
         ' The UPDATE matches on @STID, the code the record was opened with, so changing txtCode

@@ -77,6 +77,7 @@ L0:
     Private Function Save_Data() As Boolean
         Dim SQLString As String = Nothing
         Dim Code_R_Note As Long
+        If TableCode > 0 AndAlso EditMode = False Then TableCode = 0
         ' Each selected user gets their own row, and an empty list writes nothing but still
         ' returns True.
         For I As Integer = 0 To Z_List_Users.ID_List.Length - 1

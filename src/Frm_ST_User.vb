@@ -207,6 +207,7 @@ Public Class Frm_ST_User
         Dim ESh_User As String = E_Public.Mdl_EncryptStr(Save_Check(TP_User), Encript_Level & Code)
         Dim ESh_X As String = E_Public.Mdl_EncryptStr(Save_Check(TP_Android), Encript_Level & Code)
         Dim ESh_P As String = E_Public.Mdl_EncryptStr(txtPass.Text, Encript_Pass & Code)
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         Select Case TableCode
 
             Case Is > 0

@@ -48,7 +48,6 @@ Public Class Frm_S_Bank
         Try
             With dt
                 If .Rows.Count = 0 Then Exit Sub
-                ' Save_Data picks insert or update from TableCode, not from EditMode.
                 EditMode = True
                 txtCode.Text = CStr(.Rows(0)("Code_Bank"))
                 txtName.Text = .Rows(0)("Name_Bank").ToString
@@ -70,6 +69,7 @@ Public Class Frm_S_Bank
 
     Private Function Save_Data() As Boolean
         Dim SQL As String = vbNullString
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         ' A TableCode above zero updates the row, and zero inserts a new one.
         Select Case TableCode
             Case Is > 0

@@ -47,8 +47,6 @@ Public Class Frm_S_Dore
             With TB
                 ' With no matching row, the fields keep their designer defaults.
                 If .Rows.Count = 0 Then Exit Sub
-                ' Save branches on TableCode, not EditMode, so a missing row still leads to an
-                ' UPDATE.
                 EditMode = True
                 txtCode.Text = .Rows(0).Item("Code_Dore")
                 txtName.Text = .Rows(0).Item("Name_Dore").ToString
@@ -63,7 +61,7 @@ Public Class Frm_S_Dore
     '------------------------------------------------------------------------------
     Private Function Save_Data() As Boolean
         Dim SQL As String = Nothing
-        Select Case TableCode
+        Select Case If(EditMode, TableCode, 0)
             Case Is > 0
                 ' The row is found by @STID, the code the dialog was opened with, so the code
                 ' itself may be changed while editing.

@@ -62,6 +62,7 @@ Public Class Frm_S_Hesab
 #Region "Save Data"
     Private Function Save_Data() As Boolean
         Dim Sp As String = Nothing
+        If TableCode > 0 AndAlso Not Me.EditMode Then TableCode = 0
         Select Case TableCode
             Case Is > 0
                 ' The row is matched on the code it was opened with (@STID), so the code itself

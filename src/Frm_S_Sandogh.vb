@@ -68,6 +68,7 @@ Public Class Frm_S_Sandogh
 
     Private Function Save_Data() As Boolean
         Dim Sql As String = Nothing
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         Select Case TableCode
             Case Is > 0
                 ' Rows are matched on @STID, the code the form was opened with, so the user can

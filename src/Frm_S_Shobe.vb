@@ -33,8 +33,7 @@ Public Class Frm_S_Shobe
         If Not MdlsPoblic.E_Data.Open_Data(Me, dt, "Select * from S_Shobe Where Code_Shobe = " & Val(TableCode), True) Then Exit Sub
         Try
             With dt
-                ' With no matching row the fields stay empty, but TableCode is still above zero,
-                ' so Save later runs an UPDATE.
+                ' With no matching row the fields stay empty and EditMode stays False.
                 If .Rows.Count = 0 Then Exit Sub
 
                 EditMode = True
@@ -85,6 +84,7 @@ Public Class Frm_S_Shobe
     Private Function Save_Data() As Boolean
         Dim SQL As String = Nothing
         Dim Code As Long
+        If TableCode > 0 AndAlso Not EditMode Then TableCode = 0
         Select Case TableCode
             ' TableCode above zero means edit (UPDATE) and zero means new (INSERT).
             Case Is > 0

@@ -75,6 +75,7 @@ Public Class Frm_S_Tahsildar
     Private Function Save_Data() As Boolean
         Dim sSQL As String = Nothing
 
+        If Me.TableCode > 0 AndAlso EditMode = False Then Me.TableCode = 0
         E_Data.Get_Code_Tekrar(Me, txtCode.Text, "S_Tahsildar", "Code_KT", Me.TableCode)
 
         Select Case Me.TableCode

@@ -76,6 +76,7 @@ Public Class frm_S_Costume_View
 #Region "Save Data"
     Private Function Save_Data() As Boolean
         Dim QS As String = Nothing
+        If Me.TableCode > 0 AndAlso Not Me.EditMode Then Me.TableCode = 0
         '//کوئری نهایی و مقداردهی آن
         Select Case Me.TableCode
             Case Is > 0
