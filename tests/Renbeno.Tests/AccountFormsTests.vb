@@ -4,7 +4,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The forms of accounts, calls and settings (issue 14), behind the licence check: each saves what it
+''' The forms of accounts, calls and settings, behind the licence check: each saves what it
 ''' is for and the test reads the rows back; a form that a main-menu item (or its list) opens is opened
 ''' so. The rows they look up (accounts, a cash box, a bank with a cheque book, a donor, list items,
 ''' areas, a conference) have codes of their own (9141...).

@@ -6,7 +6,7 @@ Imports Xunit
 
 ''' <summary>
 ''' The start-up login, the administration menu, the main window's own panels, shortcuts and timers,
-''' and the generic list and report grid (issue 16), behind the licence check: each job runs from the
+''' and the generic list and report grid, behind the licence check: each job runs from the
 ''' menu item or the entry point the user reaches it by, on records the test makes (codes 9171...).
 ''' </summary>
 <Collection("Database")>

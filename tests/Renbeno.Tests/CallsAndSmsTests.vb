@@ -7,7 +7,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' A call's card from its referral and the fields of a smart SMS (issue 21), run as the user runs them: a
+''' A call's card from its referral and the fields of a smart SMS, run as the user runs them: a
 ''' call with a referral saved from the menu opens from the desktop's referrals; an incoming letter's SMS
 ''' with a field chosen from the SMS box goes to the gateway stand-in (SMS/Sent.txt). The rows the tests
 ''' make have codes of their own (9218...).

@@ -5,7 +5,7 @@ Imports Xunit
 Imports System.Linq
 
 ''' <summary>
-''' The donors' own forms (issue 11): donor, box, orphan sponsor, pledges, wreath order, goods
+''' The donors' own forms: donor, box, orphan sponsor, pledges, wreath order, goods
 ''' received, merge and card. Behind the licence check, each form saves its record from its fields,
 ''' reads it back, edits it and refuses an empty required field; the record is then deleted as
 ''' Frm_MSH deletes it. The rows the forms look up have codes of their own (9121...).

@@ -4,8 +4,8 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The box-emptying, participation-receipt, printed-receipt and warehouse-slip forms of the donors
-''' (issue 12), each on records the test makes, checked by the rows the form wrote. The program runs
+''' The box-emptying, participation-receipt, printed-receipt and warehouse-slip forms of the donors,
+''' each on records the test makes, checked by the rows the form wrote. The program runs
 ''' behind its licence check (ProgramHarness); the forms are driven on its UI thread, opened from their
 ''' main-menu item where they have one.
 ''' </summary>

@@ -5,7 +5,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The donors' screens of the first commit (issue 16, JOBS.md 2.1), opened as the user opens them: the
+''' The donors' screens of the first commit, opened as the user opens them: the
 ''' main menu's item (or MDL_Form_Load / MDL_Form_SMA where the program opens them so), filled and saved,
 ''' and the rows they wrote read back; the donor report forms show the records the test made. The rows
 ''' the screens look up (donors, an account, a cash box, a collector) have codes of their own (9181...).

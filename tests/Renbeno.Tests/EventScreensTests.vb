@@ -6,7 +6,7 @@ Imports Xunit
 Imports System.Linq
 
 ''' <summary>
-''' The users' events and the desktop panel's items (issue 16), run as the program runs them: the main
+''' The users' events and the desktop panel's items, run as the program runs them: the main
 ''' window's event timer pops up the user's new events, whose buttons forward them and open their item;
 ''' a double click on the desktop's referrals opens one, with its call, and signs it off; a mail taken
 ''' from the mail server is the user's event and is registered as an incoming letter. The rows the tests

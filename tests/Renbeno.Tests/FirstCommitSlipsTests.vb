@@ -5,7 +5,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' Slips of first-commit files that gave a wrong result (issue 22), each job run as the user runs it: the
+''' Slips of first-commit files that gave a wrong result, each job run as the user runs it: the
 ''' orphan sponsors' report of a branch user, the charity-box report's SMS, the users' activity report after
 ''' a user is saved, and a needy request edited from its list. The rows have codes of their own (9241...),
 ''' in branch 9241.

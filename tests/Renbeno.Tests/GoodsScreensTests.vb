@@ -6,7 +6,7 @@ Imports System.Linq
 Imports WinButton = System.Windows.Forms.Button
 
 ''' <summary>
-''' The goods of the warehouse and the box kartex (issue 16), run as the user runs them: the main menu's
+''' The goods of the warehouse and the box kartex, run as the user runs them: the main menu's
 ''' goods item opens the goods list, whose New and Edit open the entry form of a good (its group field adds
 ''' a group); a report's goods field picks a good from the same list; the report of the boxes not emptied
 ''' opens a box's kartex. The records the tests make have codes of their own (9173...).

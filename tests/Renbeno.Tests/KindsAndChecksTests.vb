@@ -5,7 +5,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The kinds the program numbers and the checks it applies (issue 21): a recurring pledge's receipt keeps
+''' The kinds the program numbers and the checks it applies: a recurring pledge's receipt keeps
 ''' the recurring pledge's kind from its issue to its collection, and the payments' error check applies
 ''' only the active formulas. The rows they need have codes of their own (9231...).
 ''' </summary>

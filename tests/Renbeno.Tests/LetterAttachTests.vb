@@ -5,7 +5,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' A letter saved with an attachment (issue 20, item 4): the attachment is written by the program's own command
+''' A letter saved with an attachment: the attachment is written by the program's own command
 ''' (Atach_Save_SQL) inside the letter's transaction, and is kept with the letter. The contact has code 9185.
 ''' </summary>
 <Collection("Database")>

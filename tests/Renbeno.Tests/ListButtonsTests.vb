@@ -8,7 +8,7 @@ Imports Xunit
 
 ''' <summary>
 ''' The buttons of the lists (Frm_MSH) and of the report grid (Frm_Prv), the birthday greetings of the
-''' status bar and the phone line (issue 16): each button is clicked on a list or report opened from the
+''' status bar and the phone line: each button is clicked on a list or report opened from the
 ''' main menu, and what it wrote is read back: a message of the SMS gateway stand-in (SMS_Send), a mail in
 ''' the pickup folder, a call placed on the VOIP stand-in (VOIP/Calls.txt), R_Tamas and K_Naghd rows, or
 ''' the window it showed. The records have codes of their own (9175...).

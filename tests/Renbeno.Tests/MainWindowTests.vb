@@ -6,7 +6,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The main window's own work (issue 16) behind the licence check: its start-up timers, the update check, the SMS
+''' The main window's own work behind the licence check: its start-up timers, the update check, the SMS
 ''' gateway's connection, restore and exit from the administration menu, and the splash's command-line login. A job
 ''' that ends the program (End) runs in a test process of its own (Run_Child): the test runs again there, in the role
 ''' RENBENO_CHILD names, on the database that process makes anew as every test process does, and this process checks

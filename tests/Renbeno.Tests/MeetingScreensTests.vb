@@ -5,7 +5,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' Calls with their referral, conferences and meetings (issue 16), run as the program runs them: the
+''' Calls with their referral, conferences and meetings, run as the program runs them: the
 ''' main menu's item (or MDL_Form_Load, as the program opens a form), the entry form filled and saved,
 ''' and the rows it wrote read back. The rows the forms look up have codes of their own (91725x).
 ''' </summary>

@@ -126,7 +126,7 @@ Public Module MenuWindows
 End Module
 
 ''' <summary>
-''' The main-menu items no other test clicks (issue 16): the dashboard, the address tree, the FTP backup, the
+''' The main-menu items no other test clicks: the dashboard, the address tree, the FTP backup, the
 ''' SQL console, the Excel import, the payments' error check and the read-only lists, each clicked as the
 ''' user clicks it, on records the test makes (codes 9176...), checked by what the job wrote or showed.
 ''' </summary>

@@ -4,7 +4,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The needy side's forms (issue 13), behind the licence check: each saves its record, reads it back,
+''' The needy side's forms, behind the licence check: each saves its record, reads it back,
 ''' edits it, and refuses an empty required field; the record is then deleted as Frm_MSH deletes it.
 ''' The rows the forms look up (a family, an account, a cash box, a store and a goods with stock, a
 ''' class, a request, list items) have codes of their own (9131...).

@@ -7,7 +7,7 @@ Imports Xunit
 Imports System.Linq
 
 ''' <summary>
-''' The SMS and email menu (issue 16, N01-N18), run from the main menu's items as the user runs them:
+''' The SMS and email menu, run from the main menu's items as the user runs them:
 ''' the settings dialogs save the line, the panel and the sender; messages go to the stand-in gateway
 ''' (SMS/Sent.txt) and the pickup folder (Email/Pickup) and into SMS_Send; the gateway's inbox comes into
 ''' SMS_Recive; the lists and the report show the rows the tests make (numbers 09129177xx, codes 9177xx,
@@ -91,7 +91,7 @@ Public Class NotifyMenuTests
     Public Sub N01_N02_N13_Settings_AreSavedFromTheirMenuItems()
         File.Delete(ESH.SMS.Z_SMS.Setting_File)
         File.Delete(ESH.Email.Z_Email.Setting_File)
-        ' N02: the modem's line.
+        ' The modem's line.
         Answer(Of ESH.SMS.frm_SMS_Setting)(Sub(F)
                                                Fld(Of TextBox)(F, "txt_Line").Text = "09129177001"
                                                Fld(Of TextBox)(F, "txt_Interval").Text = "0"
@@ -99,7 +99,7 @@ Public Class NotifyMenuTests
                                            End Sub)
         Menu_Click(Function(M) M.Mt_SMS_Modem_Setting)
         Assert.True(ESH.SMS.Z_SMS.Setting("Modem_Line") = "09129177001", Why())
-        ' N01: a panel picked from the SMS_I_Panel list, its line given in the panel's form.
+        ' A panel picked from the SMS_I_Panel list, its line given in the panel's form.
         Exec("DELETE FROM SMS_I_Panel WHERE Code_IPn = 917701")
         Exec("INSERT INTO SMS_I_Panel (Code_IPn, Name_IPn, BGN, Code_User) VALUES (917701, N'پنل پیام آزمون', 1, 1)")
         Answer(Of ESH.SMS.frm_SMS_Panel)(Sub(F)
@@ -120,7 +120,7 @@ Public Class NotifyMenuTests
         Assert.True(ESH.SMS.Z_SMS.Setting("Code_IPn") = "917701", Why())
         Assert.Equal("09129177002", ESH.SMS.Z_SMS.Setting("Panel_917701_Line"))
         Exec("DELETE FROM SMS_I_Panel WHERE Code_IPn = 917701")
-        ' N13: the general sender.
+        ' The general sender.
         Answer(Of ESH.Email.frm_Email_Setting)(Sub(F)
                                                    Fld(Of TextBox)(F, "txt_From").Text = "office917701@test.example"
                                                    Button_Of(F, "ذخیره").PerformClick()

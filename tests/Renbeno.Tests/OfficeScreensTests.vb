@@ -5,7 +5,7 @@ Imports Xunit
 Imports System.Linq
 
 ''' <summary>
-''' The screens of the secretariat, finance, notification, definitions and Android menus (issue 16), run
+''' The screens of the secretariat, finance, notification, definitions and Android menus, run
 ''' as the user runs them: the main menu's item (or the shortcut) opens the list or the form, the test
 ''' fills the entry form the list opens and saves it, and reads back what the job wrote or showed. The
 ''' rows the forms look up have codes of their own (9161...).

@@ -5,7 +5,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The program's own controls and modules (issue 9), behind the licence check, on the forms that place
+''' The program's own controls and modules, behind the licence check, on the forms that place
 ''' them: Z_SH finds a donor by its code and by its list, Z_Date keeps only real days, Mdls_Event records
 ''' a note's event and MDL_Paraf signs it off, Mdl_Reprot_Load shows the rows of a view; then the rules
 ''' these rest on. The rows the tests make have codes of their own (9191...).

@@ -4,7 +4,7 @@ Imports System.Linq
 Imports Renbeno
 
 ''' <summary>
-''' Starts the program behind its licence check, as shared/DESIGN.md says: the splash's stages run one
+''' Starts the program behind its licence check: the splash's stages run one
 ''' by one on the program's UI thread, except that the lock object is set without Check_Lock; then the
 ''' first user logs in through Mdl_UserCheck and MdiMainForm is shown. Tests run their UI code through
 ''' OnUI, and answer the program's modal forms through WhenShown.

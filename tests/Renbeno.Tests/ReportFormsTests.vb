@@ -3,7 +3,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The report forms (issues 10 and 14), behind the licence check: each (from its main-menu item where it
+''' The report forms, behind the licence check: each (from its main-menu item where it
 ''' has one), with a filter checked, builds its view from records the test makes, and the rows Frm_Prv
 ''' shows are counted. The donor and family forms also return their filter as the receipts', boxes' and
 ''' pensions' forms read it. The records have codes of their own (9151...).

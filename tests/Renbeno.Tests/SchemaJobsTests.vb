@@ -4,7 +4,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' What the schema gives the lists' Delete (issue 21): a record saved without a level is open to the
+''' What the schema gives the lists' Delete: a record saved without a level is open to the
 ''' administrator, and a record deleted from its list takes its detail rows with it (codes 9195...).
 ''' </summary>
 <Collection("Database")>

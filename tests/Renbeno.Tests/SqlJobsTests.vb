@@ -5,7 +5,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' Jobs that stopped on the T-SQL they send (issues 20 and 21): the trial balance's ledger (SELECT ... INTO with a
+''' Jobs that stopped on the T-SQL they send: the trial balance's ledger (SELECT ... INTO with a
 ''' UNION), the medical referrals' print (FROM .M_Doctor), the shortcut editor's letter hotkeys, and an empty text
 ''' into a whole-number column. The records have codes of their own (9247...).
 ''' </summary>

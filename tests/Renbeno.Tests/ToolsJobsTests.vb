@@ -4,7 +4,7 @@ Imports Renbeno
 Imports Xunit
 
 ''' <summary>
-''' The jobs that the base controls stopped (issue 20): a cash donation saved with "save and new" and no printed receipt
+''' The jobs that the base controls stopped: a cash donation saved with "save and new" and no printed receipt
 ''' number (a blank text box's Z_Val), and a letter whose copies dialog closes itself with Dispose (a modal ESH.Tools.Form).
 ''' The rows the screens look up have codes of their own (9211...).
 ''' </summary>
