@@ -52,7 +52,7 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
-    Public Sub S01_User_NewUserFromItsList_LogsInWithItsPassword_ThenDeleted()
+    Public Sub User_NewUserFromItsList_LogsInWithItsPassword_ThenDeleted()
         Exec("Delete From User_Setting Where Name_User = N'کاربر آزمون'")
         Dim Code As Long
         Fill_And_Save(Of Frm_ST_User)(Sub(F)
@@ -103,7 +103,7 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
-    Public Sub S02_User_Setting_ChangesTheUsersOwnDetails()
+    Public Sub User_Setting_ChangesTheUsersOwnDetails()
         Fill_And_Save(Of Frm_ST_User_Setting)(Sub(F)
                                                   Assert.Equal("1", F.txtPass.Text)
                                                   F.txtMobile.Text = "09120009172"
@@ -117,7 +117,7 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
-    Public Sub S03_G_User_ReportsTheActivityOfItsText()
+    Public Sub G_User_ReportsTheActivityOfItsText()
         Exec("Delete From User_Opr Where Matn_SU Like N'%فرم آزمون 9173%'")
         Exec("INSERT INTO User_Opr (Code_User, DTF, Name_Com, Code_SU, Matn_SU, Noe_SU) VALUES (1, '1401/01/01', 'PC', '0', N'فرم آزمون 9173', 1), (1, '1401/01/02', 'PC', '0', N'فرم آزمون 9173 دوم', 2)")
         Dim Rows As Integer = -1
@@ -136,7 +136,7 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
-    Public Sub S04_Setting_SavesTheCompanyAndVoipSettings()
+    Public Sub Setting_SavesTheCompanyAndVoipSettings()
         Dim Titr As String = Convert.ToString(Find("Select Titr_Report From Setting Where Code_Set = 1"))
         Fill_And_Save(Of Frm_ST_Setting)(Sub(F)
                                              F.txtname.Text = "خیریه آزمون 9174"
@@ -153,7 +153,7 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
-    Public Sub S05_Back_Up_WritesTheDatabaseToTheFileChosen()
+    Public Sub Back_Up_WritesTheDatabaseToTheFileChosen()
         Dim Bak As String = Path.Combine(Path.GetTempPath(), "Renbeno_9175.BAK")
         If File.Exists(Bak) Then File.Delete(Bak)
         ProgramHarness.WhenShown(Of Frm_ST_Back_Up)(Sub(F)
@@ -169,7 +169,7 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
-    Public Sub S08_Back_Up_Setting_SavesTheFolderAndFlags()
+    Public Sub Back_Up_Setting_SavesTheFolderAndFlags()
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "Renbeno_9176")
         Directory.CreateDirectory(Dir)
         Fill_And_Save(Of Frm_ST_Back_UP_Setting)(Sub(F)
@@ -187,7 +187,7 @@ Public Class AdminScreensTests
         End Try
     End Sub
     <Fact>
-    Public Sub Q16_Desktop_TheTimersRefreshShowsTheUsersReferralsAndNotes()
+    Public Sub Desktop_TheTimersRefreshShowsTheUsersReferralsAndNotes()
         Exec("Delete From R_Note Where Code_R_Note = 917101")
         Exec("INSERT INTO R_Note (Code_R_Note, Date_R_Note, Time_R_Note, Onvan_R_Note, Fori_R_Note, BGN, Code_User) VALUES (917101, '" & MeDate & "', getdate(), N'یادداشت آزمون 9171', 2, 1, 1)")
         Exec("Delete From R_Erja Where Matn_R_Erja = N'ارجاع آزمون 9171'")
@@ -201,7 +201,7 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
-    Public Sub Q17_Report_Save_SavedReportButtonRunsEditedDeleted()
+    Public Sub Report_Save_SavedReportButtonRunsEditedDeleted()
         Exec("Delete From User_Save_Report Where Name_SR Like N'گزارش آزمون 9172%'")
         Exec("Delete From User_Opr Where Matn_SU = N'اجرای گزارش 9172'")
         Exec("INSERT INTO User_Save_Report (Code_User, Name_SR, Description_SR, IS_Public, IS_Main, Noe_Report, SQL_Del, SQL_Create, SQL_Create2, Parametr, BGN) VALUES (1, N'گزارش آزمون 9172', N'', 0, 1, " &
@@ -229,7 +229,7 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
-    Public Sub Q18_Shotcut_NewButtonSavedReloadedAndRun()
+    Public Sub Shortcut_NewButtonSavedReloadedAndRun()
         Exec("Delete From User_ShortCut Where Code_User = 1")
         Dim Caption As String = OnUI(Function() Enumerable.Range(0, 551).Select(Function(i) E_User.Short_z_Obj(i)).First(Function(O) O.zName = "K_Khayer").zCaption)
         ProgramHarness.WhenShown(Of Frm_ST_Shotcut)(Sub(F)
@@ -256,7 +256,7 @@ Public Class AdminScreensTests
     End Sub
 
     <Fact>
-    Public Sub Q03_G_Taghvim_CalendarShowsTheMonthsOccasionsAndNotes()
+    Public Sub G_Taghvim_CalendarShowsTheMonthsOccasionsAndNotes()
         Dim Day As String = OnUI(Function() MeDate)
         Exec("Delete From ST_Taghvim Where ID_STG = 917101")
         Exec("INSERT INTO ST_Taghvim (ID_STG, Date_STG, Name_Noe_STG, BGN) VALUES (917101, '1300" & Day.Substring(4) & "', N'مناسبت آزمون', 1)")

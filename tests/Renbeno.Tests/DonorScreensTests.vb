@@ -73,7 +73,7 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
-    Public Sub K04_Naghd_FromTheMenu_SavesTheCashAid()
+    Public Sub Naghd_FromTheMenu_SavesTheCashAid()
         Dim Code As Long
         Fill_And_Save(Of Frm_K_Naghd)(Sub(F)
                                           Code = CLng(F.txtCode.Z_Val)
@@ -119,7 +119,7 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
-    Public Sub K19_Zebh_FromTheMenu_SavesTheOrderAndSettlesItInCash()
+    Public Sub Zebh_FromTheMenu_SavesTheOrderAndSettlesItInCash()
         Dim Code As Long
         ProgramHarness.WhenShown(Of Frm_K_Zebh)(Sub(F)
                                                     Code = CLng(F.txtCode.Z_Val)
@@ -143,7 +143,7 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
-    Public Sub K22_Other_FromTheMenu_SavesTheMiscDonation()
+    Public Sub Other_FromTheMenu_SavesTheMiscDonation()
         Dim Code As Long
         Fill_And_Save(Of Frm_K_Other)(Sub(F)
                                           Code = CLng(F.txtCode.Z_Val)
@@ -170,7 +170,7 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
-    Public Sub K07_G_Sodor_FromTheMenu_IssuesTheMonthlyReceiptOfTheFilteredDonor()
+    Public Sub G_Sodor_FromTheMenu_IssuesTheMonthlyReceiptOfTheFilteredDonor()
         Exec("DELETE FROM K_Ghabz WHERE Code_KH = 918102")
         Exec("DELETE FROM K_Khayer WHERE Code_KH = 918102")
         Exec("INSERT INTO K_Khayer (Code_KH, Name_KH, Fame_KH, IS_K, Price_K, Modat_K, Code_HS_K, Date_KM, BGN, Code_User, Code_Shobe, Level_U) VALUES (918102, N'مریم', N'مشارکت صفحه', 1, 100000, 30, " & Code_HS & ", '1400/01/01', 1, 1, " & MdlUser.Code_Shobe & ", 0)")
@@ -258,7 +258,7 @@ Public Class DonorScreensTests
     End Function
 
     <Fact>
-    Public Sub K26_K33_DonorHub_EachAidReportShowsTheDonorsRecords()
+    Public Sub DonorHub_EachAidReportShowsTheDonorsRecords()
         ' Aids (cash, goods, box emptying) and debts (pledge, wreath, qurbani, receipt) of the donor.
         Assert.Equal(Count("Select Count(*) From V_K_Komak Where Code_KH = 918103") + Count("Select Count(*) From V_K_Bedehi Where Code_KH = 918103"), CLng(From_Hub(Of Frm_G_Komak)(Function(G) G.CmdReport_Komak)))
         Assert.Equal(1, From_Hub(Of Frm_G_Naghd)(Function(G) G.CmdReport_Naghd))
@@ -271,7 +271,7 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
-    Public Sub K24_K34_Sandogh_ReportsTheBoxAndItsEmptyings()
+    Public Sub Sandogh_ReportsTheBoxAndItsEmptyings()
         Dim Box As Action(Of Frm_G_Sandogh) = Sub(F)
                                                   F.CHB_Code_CC.Checked = True
                                                   F.txtCC1.Text = "918103"
@@ -288,7 +288,7 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
-    Public Sub K25_Aytam_ReportsTheSponsorship()
+    Public Sub Aytam_ReportsTheSponsorship()
         Assert.Equal(1, Report_Rows(Of Frm_G_Aytam)(Function(M) M.Mt_Report_K_Aytam, Nothing, Sub(F)
                                                                                             F.CHB_Contact.Checked = True
                                                                                             F.txtCode1.Text = "918103"
@@ -297,7 +297,7 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
-    Public Sub K08_G_Vosol_FromTheMenu_CollectsTheFilteredDonorsReceiptInCash()
+    Public Sub G_Vosol_FromTheMenu_CollectsTheFilteredDonorsReceiptInCash()
         Exec("DELETE FROM K_Naghd WHERE Code_KH = 918104")
         Exec("DELETE FROM K_Ghabz WHERE Code_KH = 918104")
         Exec("DELETE FROM K_Khayer WHERE Code_KH = 918104")
@@ -328,7 +328,7 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
-    Public Sub K08_G_Ghabz_EditedFromTheCollectionList_SavesTheReceipt()
+    Public Sub G_Ghabz_EditedFromTheCollectionList_SavesTheReceipt()
         Exec("DELETE FROM K_Ghabz WHERE Code_KH = 918106")
         Exec("DELETE FROM K_Khayer WHERE Code_KH = 918106")
         Exec("INSERT INTO K_Khayer (Code_KH, Name_KH, Fame_KH, BGN, Code_User, Code_Shobe, Level_U) VALUES (918106, N'سارا', N'ویرایش قبض', 1, 1, " & MdlUser.Code_Shobe & ", 0)")
@@ -354,7 +354,7 @@ Public Class DonorScreensTests
     End Sub
 
     <Fact>
-    Public Sub K15_KD_Tasvie_FromTheListOfPrintedReceipts_SettlesTheReceipt()
+    Public Sub KD_Tasvie_FromTheListOfPrintedReceipts_SettlesTheReceipt()
         Exec("DELETE FROM KD_Ghabz WHERE Code_KD_Ghabz = 918105")
         Exec("INSERT INTO KD_Ghabz (Code_KD_Ghabz, SN_KD_Ghabz, Code_KT, Date_KD_Tahvil, Matn_KD_Tahvil, BGN, Code_User, Code_Shobe, Level_U) VALUES (918105, 918105, " & Code_KT & ", '1402/01/01', N'تحویل صفحه', 2, 1, " & MdlUser.Code_Shobe & ", 0)")
         Fill_And_Save(Of Frm_KD_Tasvie)(Sub(F)

@@ -36,7 +36,7 @@ Public Class EventScreensTests
     End Function
 
     <Fact>
-    Public Sub Q21_Event_Show_NoteEventPopsUp_ForwardedItPopsUpAgainOpensTheNoteAndIsArchived()
+    Public Sub Event_Show_NoteEventPopsUp_ForwardedItPopsUpAgainOpensTheNoteAndIsArchived()
         Exec("DELETE FROM R_Event WHERE Code_R_Note = " & Code)
         Exec("DELETE FROM R_Note WHERE Code_R_Note = " & Code)
         Exec("INSERT INTO R_Note (Code_R_Note, Date_R_Note, Time_R_Note, Onvan_R_Note, Code_User_Note, Code_User, Fori_R_Note, Security_R_Note, is_Read, BGS, BGN, Matn_R_Note) VALUES (" &
@@ -72,7 +72,7 @@ Public Class EventScreensTests
     End Sub
 
     <Fact>
-    Public Sub Q16_E_Erja_DoubleClickedReferralShowsItsCallAndIsSignedOffAndArchived()
+    Public Sub E_Erja_DoubleClickedReferralShowsItsCallAndIsSignedOffAndArchived()
         Exec("DELETE FROM R_Erja WHERE Matn_R_Erja = N'ارجاع رویداد آزمون'")
         Exec("DELETE FROM ST_Child WHERE Code_ST_Child = " & Code)
         Exec("INSERT INTO ST_Child (Code_ST_Child, Name_ST_Child, Code_ST_GH, BGN) VALUES (" & Code & ", N'موضوع رویداد آزمون', 0, 1)")
@@ -118,7 +118,7 @@ Public Class EventScreensTests
     End Sub
 
     <Fact>
-    Public Sub Q20_Email_ReceivedMailPopsUpAndIsRegisteredAsAnIncomingLetter()
+    Public Sub Email_ReceivedMailPopsUpAndIsRegisteredAsAnIncomingLetter()
         Const Subject As String = "درخواست رویداد آزمون"
         Exec("DELETE FROM T_Contact WHERE Code_TC = " & Code_TC)
         Exec("INSERT INTO T_Contact (Code_TC, Name_TC, Email, BGN, Code_User, Code_Shobe, Level_U) VALUES (" & Code_TC & ", N'فرستنده رویداد آزمون', 'rooydad917150@test.example', 1, 1, " & MdlUser.Code_Shobe & ", 0)")

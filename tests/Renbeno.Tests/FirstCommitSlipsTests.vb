@@ -63,7 +63,7 @@ Public Class FirstCommitSlipsTests
     End Function
 
     <Fact>
-    Public Sub K25_Aytam_BranchUser_ReportsTheBranchsSponsorship()
+    Public Sub Aytam_BranchUser_ReportsTheBranchsSponsorship()
         Dim Shobe_On As Boolean = Mdls_Amval.IS_Shobe, Code_Shobe As Long = MdlUser.Code_Shobe
         Mdls_Amval.IS_Shobe = True : MdlUser.Code_Shobe = Branch
         Try
@@ -79,7 +79,7 @@ Public Class FirstCommitSlipsTests
     End Sub
 
     <Fact>
-    Public Sub K24_Sandogh_SMS_GoesToTheBoxesOfTheFilteredDonorsOnly()
+    Public Sub Sandogh_SMS_GoesToTheBoxesOfTheFilteredDonorsOnly()
         Dim Mobiles As String() = Nothing
         ProgramHarness.WhenShown(Of Frm_G_Khayer)(Sub(G)
                                                       G.CHB_Code_KH.Checked = True
@@ -102,7 +102,7 @@ Public Class FirstCommitSlipsTests
     End Sub
 
     <Fact>
-    Public Sub S01_User_SavedFromItsList_IsReportedAsANewSave()
+    Public Sub User_SavedFromItsList_IsReportedAsANewSave()
         Exec("Delete From User_Setting Where Name_User = N'کاربر لغزش'")
         Exec("Delete From User_Opr Where Matn_SU = N'تعريف كاربران'")
         Dim Code_User As Long
@@ -129,7 +129,7 @@ Public Class FirstCommitSlipsTests
     End Sub
 
     <Fact>
-    Public Sub M12_Darkhast_EditedFromItsList_StaysActive()
+    Public Sub Darkhast_EditedFromItsList_StaysActive()
         Fill_And_Save(Of Frm_M_Darkhast)(Sub(F) F.txtMatn.Text = "اصلاح لغزش")
         Menu_List(Function(M) M.Mt_M_Darkhast_Edit, Sub(L)
                                                         L.MSH.CurrentRowIndex = Array.FindIndex(L.MSH.Rows, Function(R) CLng(R(0)) = Code)

@@ -69,7 +69,7 @@ Public Class GoodsScreensTests
     End Function
 
     <Fact>
-    Public Sub D08_Kala_NewGoodInANewGroupFromTheMenu()
+    Public Sub Kala_NewGoodInANewGroupFromTheMenu()
         Exec("DELETE FROM A_T_Kala WHERE Name_K = N'کالای آزمون تازه'")
         Exec("DELETE FROM A_T_Groh WHERE Name_A_T_Groh = N'گروه کالای آزمون'")
         ' The entry form's group field opens the groups' tree, where a group is added under the root and chosen.
@@ -118,7 +118,7 @@ Public Class GoodsScreensTests
     End Sub
 
     <Fact>
-    Public Sub D08_Kala_EditOfAGoodInUse_LocksItsUnitAndKeepsItsFields()
+    Public Sub Kala_EditOfAGoodInUse_LocksItsUnitAndKeepsItsFields()
         Exec("UPDATE A_T_Kala SET Name_K = N'کالای آزمون در حواله' WHERE Code_K = " & Code_K)
         Dim Unit_Locked As Boolean
         Fill_And_Save(Of Frm_A_T_Kala)(Sub(F)
@@ -136,7 +136,7 @@ Public Class GoodsScreensTests
     End Sub
 
     <Fact>
-    Public Sub D08_Kala_Sel_ReportsGoodsFieldPicksAGoodFromTheList()
+    Public Sub Kala_Sel_ReportsGoodsFieldPicksAGoodFromTheList()
         Dim Select_Shown As Boolean
         Goods_List(Sub(L)
                        Select_Shown = L.CmdSelect.Visible
@@ -156,7 +156,7 @@ Public Class GoodsScreensTests
     End Sub
 
     <Fact>
-    Public Sub K12_S_Kartex_ShowsTheBoxAndItsEmptyingsFromTheReportOfBoxesNotEmptied()
+    Public Sub S_Kartex_ShowsTheBoxAndItsEmptyingsFromTheReportOfBoxesNotEmptied()
         Dim Name As String = Nothing, Sum As Double = -1, Num As Double = -1
         ProgramHarness.WhenShown(Of Frm_Prv)(Sub(P)
                                                  Try

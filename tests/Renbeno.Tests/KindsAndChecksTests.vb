@@ -36,7 +36,7 @@ Public Class KindsAndChecksTests
     End Sub
 
     <Fact>
-    Public Sub K07_K08_RecurringPledgesReceipt_IsIssuedAndCollectedAsARecurringPledge()
+    Public Sub RecurringPledgesReceipt_IsIssuedAndCollectedAsARecurringPledge()
         Dim U As String = ", 1, 1, " & MdlUser.Code_Shobe & ", 0)"
         Exec("DELETE FROM K_Ghabz WHERE Code_KH = " & Code_KH)
         Exec("DELETE FROM K_Tahod_M WHERE Code_KH = " & Code_KH)
@@ -80,7 +80,7 @@ Public Class KindsAndChecksTests
     End Sub
 
     <Fact>
-    Public Sub F11_Maly_Error_LeavesTheFaultsOfInactiveAndDeletedFormulas()
+    Public Sub Maly_Error_LeavesTheFaultsOfInactiveAndDeletedFormulas()
         ' A payment with every fault of SP_Maly_Check: no amount, no first and no second party.
         Exec("DELETE FROM S_Pardakht WHERE Code_S_Pardakht = 923101")
         Exec("INSERT INTO S_Pardakht (Code_S_Pardakht, Date_S_Pardakht, Noe_S_Pardakht, Type_Bed, Type_Bes, Price_S_Pardakht, BGN, Code_User, Code_Shobe, Level_U, ACC_BGN) VALUES (923101, '1403/01/01', 0, 0, 0, 0, 1, 1, " & MdlUser.Code_Shobe & ", 0, 1)")

@@ -304,7 +304,7 @@ Public Class ListButtonsTests
 
 #Region "Birthdays and the phone line"
     <Fact>
-    Public Sub Q04_Birthday_StatusBarGreetsTheDonorsBornToday()
+    Public Sub Birthday_StatusBarGreetsTheDonorsBornToday()
         Dim KH As ToolStripItem = ProgramHarness.OnUI(Function()
                                                           Dim M As MdiMainForm = Renbeno.My.MyProject.Forms.MdiMainForm
                                                           GetType(MdiMainForm).GetMethod("MDL_SMS_Date", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M, Nothing)
@@ -318,7 +318,7 @@ Public Class ListButtonsTests
     End Sub
 
     <Fact>
-    Public Sub Q19_IncomingCall_IsNamedAndSavedWithTheDonor()
+    Public Sub IncomingCall_IsNamedAndSavedWithTheDonor()
         Dim L As ESH.VOIP.CallLine = Line()
         File.WriteAllText(Path.Combine(Harness.AppDir, "VOIP", "Incoming.txt"), Mobile & vbLf)
         ' The line takes the waiting call on its next tick (2 s) and rings.

@@ -58,7 +58,7 @@ Public Class MainWindowTests
     End Function
 
     <Fact>
-    Public Sub Q22_Time_First_Load_LaysOutTheSavedDesktopAndChartsTheYearsIncome()
+    Public Sub Time_First_Load_LaysOutTheSavedDesktopAndChartsTheYearsIncome()
         Dim Sal As String = OnUI(Function() MeDate).Substring(0, 4)
         Exec("Delete From User_Desktop Where Code_User = 1")
         Exec("INSERT INTO User_Desktop (Code_User, xTag, xTop, xLeft, xWidth, xHeight, xVisible, xParent) VALUES (1, 'GR_Erja', 17, 9, 174, 101, 1, 0)")
@@ -92,7 +92,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub S14_Update_TheCheckShowsTheServersNewVersion_TheUpdateWindowOffersIt()
+    Public Sub Update_TheCheckShowsTheServersNewVersion_TheUpdateWindowOffersIt()
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "Renbeno_917402")
         Directory.CreateDirectory(Dir)
         File.WriteAllLines(Path.Combine(Dir, "Renbeno.txt"), {"99.0.0.0", "Renbeno_Setup.exe"})
@@ -149,10 +149,10 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub S07_Restore_BringsTheBackUpBack_EndsTheProgram_LaterSavesWork()
+    Public Sub Restore_BringsTheBackUpBack_EndsTheProgram_LaterSavesWork()
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "Renbeno_917404") & Path.DirectorySeparatorChar
         Dim Bak As String = Nothing
-        If Child = "S07_Restore_BringsTheBackUpBack_EndsTheProgram_LaterSavesWork" Then
+        If Child = "Restore_BringsTheBackUpBack_EndsTheProgram_LaterSavesWork" Then
             ' In the process of its own (its database made anew): the backup folder is set, the file dialog is answered
             ' with the backup, the question with Yes.
             Set_Back_Dir(Dir)
@@ -174,7 +174,7 @@ Public Class MainWindowTests
         Menu_Click(Function(M) M.Mt_S_B_BackDore)
         Assert.True(Bak.EndsWith(".BAK") AndAlso File.Exists(Bak), Bak)
         Exec("Delete From T_Contact Where Code_TC = 917404")
-        Dim Out As String = Run_Child("S07_Restore_BringsTheBackUpBack_EndsTheProgram_LaterSavesWork")
+        Dim Out As String = Run_Child("Restore_BringsTheBackUpBack_EndsTheProgram_LaterSavesWork")
         ' End stopped that process before the runner's summary (Mono may still report an error of its own shutdown).
         Assert.True(Out.Contains("exit=") AndAlso Not Out.Contains("Total:"), Out)
         Assert.Equal(1L, Count("Select Count(*) From T_Contact Where Code_TC = 917404 AND Name_TC = N'مخاطب آزمون 917404'"))
@@ -188,16 +188,16 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub X01_Exit_LogsTheExitBacksUpAndEndsTheProgram()
+    Public Sub Exit_LogsTheExitBacksUpAndEndsTheProgram()
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "Renbeno_917405")
-        If Child = "X01_Exit_LogsTheExitBacksUpAndEndsTheProgram" Then
+        If Child = "Exit_LogsTheExitBacksUpAndEndsTheProgram" Then
             Exec("Update Setting Set Back_Auto = 1")
             Set_Back_Dir(Dir)
             Menu_Click(Function(M) M.MT_Exit)
             Assert.True(False, "the exit did not end the program: " & ESH_Error.Last_Message)
         End If
         If Directory.Exists(Dir) Then Directory.Delete(Dir, True)
-        Dim Out As String = Run_Child("X01_Exit_LogsTheExitBacksUpAndEndsTheProgram")
+        Dim Out As String = Run_Child("Exit_LogsTheExitBacksUpAndEndsTheProgram")
         Assert.True(Out.Contains("exit=") AndAlso Not Out.Contains("Total:"), Out)
         Assert.Equal(1L, Count("Select Count(*) From User_Opr Where Code_User = 1 AND Noe_SU = " & CInt(ESH.Public.User.ZS_User_Log.ZS_Exit)))
         Assert.Single(Directory.GetFiles(Dir, "ESH_Renbeno(*).BAK"))
@@ -206,7 +206,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub X01_S07_AnsweredNo_TheProgramRunsOn()
+    Public Sub Exit_Restore_AnsweredNo_TheProgramRunsOn()
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "Renbeno_917406")
         Dim Bak As String = Path.Combine(Dir, "Renbeno_917406.BAK")
         Directory.CreateDirectory(Dir)

@@ -45,7 +45,7 @@ Public Class MeetingScreensTests
     End Sub
 
     <Fact>
-    Public Sub A03_Tamas_CallWithItsReferral_FromTheMenu()
+    Public Sub Tamas_CallWithItsReferral_FromTheMenu()
         Dim Code As Long
         Exec("DELETE FROM R_Erja WHERE Matn_R_Erja = N'جلسه آزمون: پیگیری شود'")
         Fill_And_Save(Of Frm_R_Erja)(Sub(E)
@@ -65,7 +65,7 @@ Public Class MeetingScreensTests
     End Sub
 
     <Fact>
-    Public Sub N19_Hamayesh_ConferenceWithAnInvitee_FromTheMenu_ThenPrintedFromItsList()
+    Public Sub Hamayesh_ConferenceWithAnInvitee_FromTheMenu_ThenPrintedFromItsList()
         Dim Code As Long, Pages As String = Nothing
         Fill_And_Save(Of Frm_H_Hamayesh)(Sub(F)
                                               Code = CLng(F.txtCode.Z_Val)

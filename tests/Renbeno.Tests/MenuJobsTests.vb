@@ -150,7 +150,7 @@ Public Class MenuJobsTests
     End Property
 
     <Fact>
-    Public Sub B01_Dashboard_ShowsWhatItsFoldersQueryReads()
+    Public Sub Dashboard_ShowsWhatItsFoldersQueryReads()
         Exec("DELETE FROM K_Khayer WHERE Code_KH = 917601")
         Exec("INSERT INTO K_Khayer (Code_KH, Name_KH, Fame_KH, BGN, Code_User, Code_Shobe, Level_U) VALUES (917601, N'خیر', N'داشبورد آزمون'" & U)
         Dim Dir As String = Path.Combine(Harness.AppDir, "Dashboard")
@@ -170,7 +170,7 @@ Public Class MenuJobsTests
     End Sub
 
     <Fact>
-    Public Sub D09_ADD_Edit_RenamesAnAreaOfTheTree()
+    Public Sub ADD_Edit_RenamesAnAreaOfTheTree()
         Exec("DELETE FROM ST_ADD WHERE Code_ST_ADD = 917601")
         Exec("INSERT INTO ST_ADD (Code_ST_ADD, Name_ST_ADD, Code_ST_GH, NG) VALUES (917601, N'محله آزمون', 0, '0-917601')")
         Menu_Dialog(Of ESH.Tools.frm_ST_Groh)(Function(M) M.Mt_S_ADD_Edit,
@@ -202,7 +202,7 @@ Public Class MenuJobsTests
     End Sub
 
     <Fact>
-    Public Sub S06_BackFTP_SendsTheBackupToTheServer()
+    Public Sub BackFTP_SendsTheBackupToTheServer()
         Dim Server As String = Path.Combine(Path.GetTempPath(), "Renbeno_FTP_917601")
         If Directory.Exists(Server) Then Directory.Delete(Server, True)
         Exec("DELETE FROM FTP_Server WHERE Code_FTP = 917601")
@@ -215,7 +215,7 @@ Public Class MenuJobsTests
     End Sub
 
     <Fact>
-    Public Sub S09_SQL_RunsTheCommandAndLogsItUnderTheUser()
+    Public Sub SQL_RunsTheCommandAndLogsItUnderTheUser()
         Exec("DELETE FROM S_Personel WHERE Code_Personel = 917602")
         Exec("INSERT INTO S_Personel (Code_Personel, Name_Personel, Fame_Personel, BGN, Code_User, Code_Shobe, Level_U) VALUES (917602, N'کارمند', N'فرمان آزمون'" & U)
         Dim Sql As String = "UPDATE S_Personel SET Semat = N'انباردار' WHERE Code_Personel = 917602"
@@ -229,7 +229,7 @@ Public Class MenuJobsTests
     End Sub
 
     <Fact>
-    Public Sub S10_Import_InsertsTheSheetsRowsUnderTheUser()
+    Public Sub Import_InsertsTheSheetsRowsUnderTheUser()
         Exec("DELETE FROM S_Personel WHERE Code_Personel = 917603")
         Dim Sheet As String = Path.Combine(Path.GetTempPath(), "Renbeno_917603.csv")
         File.WriteAllText(Sheet, "Code_Personel,Name_Personel,Fame_Personel" & vbLf & "917603,کارمند,اکسل آزمون" & vbLf)
@@ -249,7 +249,7 @@ Public Class MenuJobsTests
     End Sub
 
     <Fact>
-    Public Sub F11_Maly_Error_MarksTheFaultyPaymentAndListsIt()
+    Public Sub Maly_Error_MarksTheFaultyPaymentAndListsIt()
         Exec("DELETE FROM S_Pardakht WHERE Code_S_Pardakht = 917602")
         Exec("INSERT INTO S_Pardakht (Code_S_Pardakht, Date_S_Pardakht, Noe_S_Pardakht, Type_Bed, Type_Bes, Price_S_Pardakht, BGN, Code_User, Code_Shobe, Level_U, ACC_BGN) VALUES (917602, '1403/01/01', 0, 0, 0, 0, 1, 1, " & MdlUser.Code_Shobe & ", 0, 1)")
         Menu_List(Function(M) M.TS_S_Maly_Error, Sub(L) Assert.True(L.MSH.Rows.Any(Function(R) CLng(R(0)) = 917602), "the payment is not in the list"))
@@ -257,7 +257,7 @@ Public Class MenuJobsTests
     End Sub
 
     <Fact>
-    Public Sub D12_R04_R05_M05_F16_ReadOnlyLists_ShowTheRowsMade()
+    Public Sub ReadOnlyLists_ShowTheRowsMade()
         Exec("DELETE FROM S_Personel WHERE Code_Personel = 917601")
         Exec("INSERT INTO S_Personel (Code_Personel, Name_Personel, Fame_Personel, BGN, Code_User, Code_Shobe, Level_U) VALUES (917601, N'کارمند', N'فهرست آزمون'" & U)
         Exec("INSERT INTO Android_Logins (Code_U_Android, IP_Login) VALUES (917601, '10.9.176.1')")
@@ -278,7 +278,7 @@ Public Class MenuJobsTests
     End Sub
 
     <Fact>
-    Public Sub R02_Android_GPS_ShowsTheCollectorsLastPlace()
+    Public Sub Android_GPS_ShowsTheCollectorsLastPlace()
         Exec("DELETE FROM Android_Users WHERE Code_U_Android = 917601")
         Exec("INSERT INTO Android_Users (Code_U_Android, Name_U_Android, BGN, Code_User, Code_Shobe, Level_U) VALUES (917601, N'تحصیلدار نقشه آزمون'" & U)
         Exec("DELETE FROM Android_GPS WHERE Code_U_Android = 917601")
@@ -298,7 +298,7 @@ Public Class MenuJobsTests
         End Try
     End Sub
     <Fact>
-    Public Sub Q02_Map_TheShortcutIsRefusedWithoutTheGISLicence()
+    Public Sub Map_TheShortcutIsRefusedWithoutTheGISLicence()
         ESH_Error.Last_Message = ""
         OnUI(Sub() MDL_Short_Run("Frm_Map"))
         Assert.Contains("مجوز", ESH_Error.Last_Message)

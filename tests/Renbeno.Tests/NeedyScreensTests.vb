@@ -117,7 +117,7 @@ Public Class NeedyScreensTests
     End Function
 
     <Fact>
-    Public Sub M06_Paziresh_FromTheMenu_SavesTheApplicant()
+    Public Sub Paziresh_FromTheMenu_SavesTheApplicant()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Paziresh)(Sub(F)
                                               Code = CLng(F.txtCode.Z_Val)
@@ -130,7 +130,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M12_Darkhast_FromTheMenu_SavesTheRequest()
+    Public Sub Darkhast_FromTheMenu_SavesTheRequest()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Darkhast)(Sub(F)
                                               Code = CLng(F.txtCode.Z_Val)
@@ -148,7 +148,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M14_Doctor_FromTheMenu_SavesTheDoctor()
+    Public Sub Doctor_FromTheMenu_SavesTheDoctor()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Doctor)(Sub(F)
                                             Code = CLng(F.txtCode.Z_Val)
@@ -162,7 +162,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M15_Darman_FromTheMenu_SavesTheReferral()
+    Public Sub Darman_FromTheMenu_SavesTheReferral()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Darman)(Sub(F)
                                             Code = CLng(F.txtCode.Z_Val)
@@ -178,7 +178,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M21_Madarek_FromTheMenu_SavesTheDocument()
+    Public Sub Madarek_FromTheMenu_SavesTheDocument()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Madarek)(Sub(F)
                                              Code = CLng(F.txtCode.Z_Val)
@@ -190,7 +190,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M22_Tahghigh_FromTheMenu_SavesTheVisit()
+    Public Sub Tahghigh_FromTheMenu_SavesTheVisit()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Tahghigh)(Sub(F)
                                               Code = CLng(F.txtCode.Z_Val)
@@ -205,7 +205,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M23_Tahsili_FromTheMenu_SavesTheSchoolRecord()
+    Public Sub Tahsili_FromTheMenu_SavesTheSchoolRecord()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Tahsili)(Sub(F)
                                              Code = CLng(F.txtCode.Z_Val)
@@ -219,7 +219,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub Q09_Amozeshgah_NewFromTheList_SavesTheSchoolAndListsIt()
+    Public Sub Amozeshgah_NewFromTheList_SavesTheSchoolAndListsIt()
         Dim Code As Long, Rows As Integer
         Fill_And_Save(Of Frm_M_Amozeshgah)(Sub(F)
                                                 Code = CLng(F.txtCode.Z_Val)
@@ -241,7 +241,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M24_Class_FromTheMenu_SavesTheClass()
+    Public Sub Class_FromTheMenu_SavesTheClass()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Class)(Sub(F)
                                            Code = CLng(F.txtCode.Z_Val)
@@ -254,7 +254,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M11_Other_FromTheMenu_SavesTheAid()
+    Public Sub Other_FromTheMenu_SavesTheAid()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Other)(Sub(F)
                                            Code = CLng(F.txtCode.Z_Val)
@@ -269,7 +269,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M16_HG_Avamel_FromTheMenu_SavesTheFactor()
+    Public Sub HG_Avamel_FromTheMenu_SavesTheFactor()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_HG_Avamel)(Sub(F)
                                                Code = CLng(F.txtCode.Z_Val)
@@ -285,7 +285,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M17_HG_Zakhire_FromTheMenu_SavesTheReserve()
+    Public Sub HG_Zakhire_FromTheMenu_SavesTheReserve()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_HG_Zakhire)(Sub(F)
                                                 Code = CLng(F.txtCode.Z_Val)
@@ -298,7 +298,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M18_HG_Kasr_FromTheMenu_SavesTheDeduction()
+    Public Sub HG_Kasr_FromTheMenu_SavesTheDeduction()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_HG_Kasr)(Sub(F)
                                              Code = CLng(F.txtCode.Z_Val)
@@ -314,7 +314,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M27_Vam_Kasr_FromTheMenu_SavesTheDepositWithdrawalNegative()
+    Public Sub Vam_Kasr_FromTheMenu_SavesTheDepositWithdrawalNegative()
         Dim Code As Long
         Fill_And_Save(Of Frm_M_Vam_Kasr)(Sub(F)
                                               Code = CLng(F.txtCode.Z_Val)
@@ -329,7 +329,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M03_Recode_FromTheMenu_RenumbersTheFamilyAndItsRecords()
+    Public Sub Recode_FromTheMenu_RenumbersTheFamilyAndItsRecords()
         Fill_And_Save(Of Frm_M_Recode)(Sub(F)
                                             F.Z_Madad.ID = 9172
                                             F.txtCode.Text = "9173"
@@ -342,7 +342,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M04_Transfer_NewFromTheList_SavesTheTransferAndListsIt()
+    Public Sub Transfer_NewFromTheList_SavesTheTransferAndListsIt()
         Dim Code As Long, Rows As Integer
         Fill_And_Save(Of Frm_M_Transfer)(Sub(F)
                                               Code = CLng(F.txtCode.Z_Val)
@@ -360,7 +360,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M19_HG_Sodor_FiltersCalculatesAndIssuesThePensionSlip()
+    Public Sub HG_Sodor_FiltersCalculatesAndIssuesThePensionSlip()
         Dim Rows As Integer = -1
         ' The filter dialog (Frm_G_Madad) picks the family; Frm_S_Pr lists the calculated lines and its
         ' Save opens Frm_M_HG_Save, which writes the slips.
@@ -390,7 +390,7 @@ Public Class NeedyScreensTests
         Saved("M_HG_DTL Where Code_M_HG = (Select Code_M_HG From M_HG Where Code_M = 9174) AND Price = 250000")
     End Sub
     <Fact>
-    Public Sub M31_To_M36_NeedyReports_ShowTheFamilysRecords()
+    Public Sub NeedyReports_ShowTheFamilysRecords()
         Dim Of_MA As String = " Where Code_MA = " & Code_MA
         Assert.Equal(Count("Select Count(*) From V_M_Komak" & Of_MA), CLng(Report_Rows(Function(S) New Frm_G_M_Komak(S))))
         Assert.Equal(Count("Select Count(*) From M_Havale" & Of_MA), CLng(Report_Rows(Function(S) New Frm_G_M_Havale(S))))
@@ -427,7 +427,7 @@ Public Class NeedyScreensTests
     End Sub
 
     <Fact>
-    Public Sub M10_Taghvim_FromTheMenu_SavesTheDaysFamilySize()
+    Public Sub Taghvim_FromTheMenu_SavesTheDaysFamilySize()
         Dim Day As String = Nothing
         Exec("DELETE FROM M_Taghvim WHERE Date_M_Taghvim = '" & Left(MeDate, 8) & "10'")
         ' With the program's setting for screens inside the main window (IS_Modal off), the menu item opens

@@ -88,7 +88,7 @@ Public Class NotifyMenuTests
     End Function
 
     <Fact>
-    Public Sub N01_N02_N13_Settings_AreSavedFromTheirMenuItems()
+    Public Sub Settings_AreSavedFromTheirMenuItems()
         File.Delete(ESH.SMS.Z_SMS.Setting_File)
         File.Delete(ESH.Email.Z_Email.Setting_File)
         ' The modem's line.
@@ -130,7 +130,7 @@ Public Class NotifyMenuTests
     End Sub
 
     <Fact>
-    Public Sub N04_N10_InstantSms_IsSentAndListed()
+    Public Sub InstantSms_IsSentAndListed()
         Answer(Of ESH.SMS.Frm_SMS_One)(Sub(F)
                                            Fld(Of TextBox)(F, "txt_Mobile").Text = "09129177011"
                                            Fld(Of TextBox)(F, "txt_Matn").Text = "پیام آزمون فوری"
@@ -146,7 +146,7 @@ Public Class NotifyMenuTests
     End Sub
 
     <Fact>
-    Public Sub N05_Ussd_GoesToTheModem()
+    Public Sub Ussd_GoesToTheModem()
         ESH_Error.AutoAnswer = Nothing
         Answer(Of ESH_Error.Frm_Msg)(Sub(F)
                                          ESH_Error.AutoAnswer = Function(m) DialogResult.Yes
@@ -158,7 +158,7 @@ Public Class NotifyMenuTests
     End Sub
 
     <Fact>
-    Public Sub N06_N07_Outbox_IsSentAndDelivered()
+    Public Sub Outbox_IsSentAndDelivered()
         Exec("INSERT INTO SMS_Send (Code_User, Mobile, Matn_Send, BGN) VALUES (1, '09129177021', N'پیام آزمون صندوق', 1)")
         Dim Listed As Boolean
         Answer(Of ESH.SMS.frm_SMS_Send_List)(Sub(F)
@@ -173,7 +173,7 @@ Public Class NotifyMenuTests
     End Sub
 
     <Fact>
-    Public Sub N08_N09_Received_IsFetchedAndListed()
+    Public Sub Received_IsFetchedAndListed()
         Exec("DELETE FROM SMS_Recive WHERE Mobile = '09129177031'")
         File.AppendAllText(Path.Combine(Harness.AppDir, "SMS", "Inbox.txt"), "2024-05-01 10:00:00" & vbTab & "09129177031" & vbTab & "پیام آزمون دریافتی" & vbLf)
         Menu_Click(Function(M) M.Mt_SMS_Recive)
@@ -186,7 +186,7 @@ Public Class NotifyMenuTests
     End Sub
 
     <Fact>
-    Public Sub N11_SentReport_ShowsTheMessage()
+    Public Sub SentReport_ShowsTheMessage()
         Exec("INSERT INTO SMS_Send (Code_User, Mobile, Matn_Send, BGN) VALUES (1, '09129177041', N'پیام آزمون گزارش', 2)")
         Dim Rows As Integer = -1
         ProgramHarness.WhenShown(Of Frm_Prv)(Sub(P)
@@ -202,7 +202,7 @@ Public Class NotifyMenuTests
     End Sub
 
     <Fact>
-    Public Sub N12_ExcelList_IsSentToEachRow()
+    Public Sub ExcelList_IsSentToEachRow()
         Dim Csv As String = Path.Combine(Path.GetTempPath(), "Renbeno_917751", "Renbeno_917751.csv")
         Directory.CreateDirectory(Path.GetDirectoryName(Csv))
         File.WriteAllText(Csv, "Mobile,Name" & vbLf & "09129177051,علی" & vbLf & "09129177052,مریم" & vbLf)
@@ -218,7 +218,7 @@ Public Class NotifyMenuTests
     End Sub
 
     <Fact>
-    Public Sub N14_N16_N18_Email_IsSentFromTheUsersAddressAndListed()
+    Public Sub Email_IsSentFromTheUsersAddressAndListed()
         File.Delete(ESH.Email.Z_Email.Setting_File)
         Answer(Of ESH.Email.frm_Email_User)(Sub(F)
                                                 Fld(Of TextBox)(F, "txt_Email").Text = "user917761@test.example"
@@ -243,7 +243,7 @@ Public Class NotifyMenuTests
     End Sub
 
     <Fact>
-    Public Sub N17_ReceivedEmails_AreListed()
+    Public Sub ReceivedEmails_AreListed()
         Exec("DELETE FROM Email_Recive WHERE Subject_Mail = N'پیام آزمون دریافتی'")
         Exec("INSERT INTO Email_Recive (From_Mail, Subject_Mail, Matn_Mail) VALUES ('sender917771@test.example', N'پیام آزمون دریافتی', N'متن')")
         In_Main(Of ESH.Email.frm_Email_Recive_List)(Function(M) M.Mt_Email_Reciv_List, Sub(F) Assert.Contains(Shown(F), Function(R) R("موضوع").ToString = "پیام آزمون دریافتی"))

@@ -79,7 +79,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub D01_Hesab_NewAccountFromItsList()
+    Public Sub Hesab_NewAccountFromItsList()
         New_From_Menu(Of Frm_S_Hesab)(Function(M) M.Mt_S_Hesab, Sub(F)
                                                                      F.txtName.Text = "هزینه دفتر آزمون"
                                                                      F.CMB_Noe.SelectedIndex = 1
@@ -87,7 +87,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub D02_Sandogh_NewCashBoxOnItsAccount()
+    Public Sub Sandogh_NewCashBoxOnItsAccount()
         New_From_Menu(Of Frm_S_Sandogh)(Function(M) M.Mt_S_Sandogh, Sub(F)
                                                                          F.txtName.Text = "تنخواه آزمون"
                                                                          F.Z_Hesab.ID = Code_HS
@@ -95,7 +95,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub D03_Tahsildar_NewCollector()
+    Public Sub Tahsildar_NewCollector()
         New_From_Menu(Of Frm_S_Tahsildar)(Function(M) M.Mt_S_Tahsildar, Sub(F)
                                                                              F.txtName.Text = "مهدی"
                                                                              F.txtFame.Text = "تحصیلدار آزمون"
@@ -105,7 +105,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub D04_Bank_NewBankAccount()
+    Public Sub Bank_NewBankAccount()
         New_From_Menu(Of Frm_S_Bank)(Function(M) M.Mt_S_Bank, Sub(F)
                                                                    F.txtName.Text = "بانک دفتر آزمون"
                                                                    F.txtFame.Text = "شعبه مرکزی"
@@ -114,7 +114,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub D05_Shobe_NewBranchInItsCity()
+    Public Sub Shobe_NewBranchInItsCity()
         New_From_Menu(Of Frm_S_Shobe)(Function(M) M.Mt_S_Shobe, Sub(F)
                                                                      F.txtName.Text = "شعبه آزمون"
                                                                      F.txtRais.Text = "رئیس آزمون"
@@ -123,7 +123,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub D06_Khadamat_List_NewServiceWithItsUnit()
+    Public Sub Khadamat_List_NewServiceWithItsUnit()
         New_From_Menu(Of Frm_S_Khadamat_List)(Function(M) M.Mt_khadamat, Sub(F)
                                                                                F.txtName.Text = "خدمت آزمون"
                                                                                F.Z_Sl_Vahed.ID = SL_Vahed
@@ -147,12 +147,12 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub D07_Anbar_NewWarehouse()
+    Public Sub Anbar_NewWarehouse()
         New_From_Menu(Of Frm_A_Anbar)(Function(M) M.Mt_T_Anbar, Sub(F) F.txtName.Text = "انبار دفتر آزمون", "A_T_Anbar", "Code_AN", "Name_AN = N'انبار دفتر آزمون'")
     End Sub
 
     <Fact>
-    Public Sub D11_Contact_NewContact()
+    Public Sub Contact_NewContact()
         New_From_Menu(Of Frm_AN_Contact)(Function(M) M.Mt_S_Contact, Sub(F)
                                                                           F.txtFame.Text = "اداره بهزیستی آزمون"
                                                                           F.Z_Sl_Takhasos.ID = SL_Contact
@@ -161,7 +161,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub R01_Android_Users_NewUserOfACollector()
+    Public Sub Android_Users_NewUserOfACollector()
         Dim Code As Long = New_From_Menu(Of Frm_Android_Users)(Function(M) M.MT_Android_Users, Sub(F)
                                                                                                    F.txt_name.Text = "کاربر اندروید آزمون"
                                                                                                    F.Code_KT.ID = Code_KT
@@ -174,7 +174,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub N03_SMS_Setting_TemplateForBoxesKeepsItsKindWhenEdited()
+    Public Sub SMS_Setting_TemplateForBoxesKeepsItsKindWhenEdited()
         Dim Code As Long = New_From_Menu(Of Frm_S_SMS_Setting)(Function(M) M.Mt_SMS_Setting_Send, Sub(F)
                                                                                                       F.txt_Name.Text = "یادآوری صندوق آزمون"
                                                                                                       F.CB_Form.SelectedIndex = 1
@@ -186,14 +186,14 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub S11_Costume_View_ListDefinedAndRunFromTheMenu()
+    Public Sub Costume_View_ListDefinedAndRunFromTheMenu()
         Dim Code As Long = New_From_Menu(Of frm_S_Costume_View)(Function(M) M.Mt_S_B_CV, Sub(F)
                                                                                               F.txtName.Text = "فهرست حسابهای آزمون"
                                                                                               F.txtSQL.Text = "Select Code_HS, Name_HS From S_Hesab Where Code_HS = " & Code_HS
                                                                                           End Sub, "S_Costume_View", "Code_CV", "Name_CV = N'فهرست حسابهای آزمون'")
     End Sub
     <Fact>
-    Public Sub C01_List_View_CustomListRunFromItsMenuItem()
+    Public Sub List_View_CustomListRunFromItsMenuItem()
         Exec("DELETE FROM S_Costume_View WHERE Code_CV = 9161")
         Exec("INSERT INTO S_Costume_View (Code_CV, Name_CV, SQL_CV, Money_Columns, User_List, BGN, Code_User, Code_Shobe, Level_U) VALUES (9161, N'حسابهای من آزمون', " &
              "'Select Code_HS, Name_HS From S_Hesab Where Code_HS = " & Code_HS & " AND Code_User = @Code_User', '', '', 1, 1, " & MdlUser.Code_Shobe & ", 0)")
@@ -226,7 +226,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub A01_AN_Recive_IncomingLetterWithACopyToAContact()
+    Public Sub AN_Recive_IncomingLetterWithACopyToAContact()
         Dim Code As Long
         Copy_To(False, Code_TC, "جهت اطلاع")
         Fill_And_Save(Of Frm_AN_Recive)(Sub(F)
@@ -243,7 +243,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub A02_AN_Send_OutgoingLetterWithACopyToAUser()
+    Public Sub AN_Send_OutgoingLetterWithACopyToAUser()
         Dim Code As Long
         Copy_To(True, 1, "پیگیری شود")
         Fill_And_Save(Of Frm_AN_Send)(Sub(F)
@@ -260,7 +260,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub A04_R_Note_NoteSavedThenItsParafsShownFromTheList()
+    Public Sub R_Note_NoteSavedThenItsParafsShownFromTheList()
         Fill_And_Save(Of Frm_R_Note)(Sub(F)
                                           F.txtOnvan.Text = "یادداشت آزمون"
                                           F.txtMatn.Text = "تماس با شهرداری"
@@ -284,7 +284,7 @@ Public Class OfficeScreensTests
         Assert.Equal(1, Parafs)
     End Sub
     <Fact>
-    Public Sub F06_S_Check_PassesAnIssuedCheque_OnlyOnce()
+    Public Sub S_Check_PassesAnIssuedCheque_OnlyOnce()
         Exec("DELETE FROM S_Pardakht_Check WHERE Code_S_Pardakht = " & Code_P)
         Fill_And_Save(Of Frm_S_Check)(Sub(F)
                                            F.CMB_Noe.SelectedIndex = 0
@@ -353,7 +353,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub Q01_S_Daryaft_CashReceiptFromTheShortcut()
+    Public Sub S_Daryaft_CashReceiptFromTheShortcut()
         Dim Code As Long
         Fill_And_Save(Of Frm_S_Daryaft)(Sub(F)
                                              Code = CLng(F.txtCode.Z_Val)
@@ -367,7 +367,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub Q11_S_Dore_NewFiscalPeriodFromTheShortcutsList()
+    Public Sub S_Dore_NewFiscalPeriodFromTheShortcutsList()
         Exec("DELETE FROM A_T_Dore WHERE Name_Dore = N'دوره آزمون'")
         Fill_And_Save(Of Frm_S_Dore)(Sub(F)
                                           F.txtName.Text = "دوره آزمون"
@@ -388,7 +388,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub R03_Android_Chat_ShowsTheCollectorsMessageAndSavesTheReply()
+    Public Sub Android_Chat_ShowsTheCollectorsMessageAndSavesTheReply()
         Exec("DELETE FROM Android_Chat WHERE Code_U_Android = " & Code_UA & " OR Matn_Message = N'پیام پیش از انتخاب کاربر'")
         Exec("INSERT INTO Android_Chat (Code_User, Code_U_Android, Matn_Message, IS_U, Status, Date_Create) VALUES (1, " & Code_UA & ", N'قبض ۱۲ وصول شد', 0, 1, GETDATE())")
         Dim Shown As Integer = -1
@@ -410,7 +410,7 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
-    Public Sub R06_Android_Setting_SavesVersionsAndTheEncryptedKey()
+    Public Sub Android_Setting_SavesVersionsAndTheEncryptedKey()
         Fill_And_Save(Of Frm_Android_Setting)(Sub(F)
                                                    F.txt_version_max.Text = "12"
                                                    F.txt_version_min.Text = "9"
