@@ -139,7 +139,7 @@ Public Class Frm_KD_Daste
         Dim S As String = "INSERT INTO KD_Ghabz(Code_KD_Ghabz ,Code_KD_Daste ,SN_KD_Ghabz ,Price_KD_Ghabz ,BGN ,Code_User ,Date_Update ,Save_Setting ,Code_Shobe ,Level_U ,ACC_BGN) " &
                           "Select @Code_KD_Ghabz ,@Code_KD_Daste ,@SN_KD_Ghabz ,0 ,1 ,@Code_User ,GetDate() ,@Save_Setting ,@Code_Shobe ,@Level_U ,1 " &
                           "Where Not Exists(Select Code_KD_Ghabz From KD_Ghabz Where Code_KD_Daste = @Code_KD_Daste AND SN_KD_Ghabz = @SN_KD_Ghabz)"
-        Dim Code_KD_Ghabz As Long = CLng(E_Data.Max_Data(Me, "KD_Ghabz", "Code_KD_Ghabz", 1))
+        Dim Code_KD_Ghabz As Long = E_Data.Max_Data(Me, "KD_Ghabz", "Code_KD_Ghabz", 1)
         Dim Affected As Long
         For SN As Long = txtFirst.Z_Val To txtEnd.Z_Val
             cmd.Add("@Code_KD_Ghabz", SqlDbType.BigInt, Code_KD_Ghabz, False, 0)

@@ -59,8 +59,8 @@ Public Class Frm_K_S_Sodor_Dtl
     Private Function Save_Data() As Boolean
         ' The receipts take the next codes and serials in the order of the list (N_Radif), and all of
         ' them share one K_Daste.
-        Dim First_Code As Long = CLng(E_Data.Max_Data(Me, "K_Takhlie", "Code_Takhlie", 1))
-        Dim K_Daste As Long = CLng(E_Data.Max_Data(Me, "K_Takhlie", "K_Daste", 1))
+        Dim First_Code As Long = E_Data.Max_Data(Me, "K_Takhlie", "Code_Takhlie", 1)
+        Dim K_Daste As Long = E_Data.Max_Data(Me, "K_Takhlie", "K_Daste", 1)
 
         Dim xSql As String = "INSERT INTO K_Takhlie" &
             "(Code_Takhlie,Code_S,Code_SS,Date_Sabt,Price_Takhlie,Code_KT,SN_Ghabz,K_Daste,Matn_Takhlie,BGN,Code_Shobe,Code_User,Date_Update,Save_Setting,Level_U,ACC_BGN) " &

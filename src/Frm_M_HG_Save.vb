@@ -39,7 +39,7 @@ Public Class Frm_M_HG_Save
 
     Private Function Save_Data() As Boolean
         Dim Sql_Q As String = Nothing, Sql_Q_D As String = Nothing
-        Max_Ghabz = CLng(E_Data.Max_Data(Me, "M_HG", "Code_M_HG", 1))
+        Max_Ghabz = E_Data.Max_Data(Me, "M_HG", "Code_M_HG", 1)
         Sql_Q = "INSERT INTO M_HG("
         Sql_Q += "Code_M_HG,Date_M_HG,Code_M,Price_M_HG,Matn_M_HG,BGN,ACC_BGN,Code_Shobe,Code_User,Date_Update,Save_Setting,Level_U "
         Sql_Q += ") "
@@ -57,8 +57,8 @@ Public Class Frm_M_HG_Save
         ' Apply the same IS_Zero_String filter as the header, or the ranks would shift.
         Sql_Q_D += " From " & Name_TMP_Data & IS_Zero_String
         Dim Cmd_Params As New Databank.ESH_ParametrCollection
-        Cmd_Params.Add("@Date_M_HG", SqlDbType.VarChar, CStr(Me.Z_Date1.Text), False, 0)
-        Cmd_Params.Add("@Matn_M_HG", SqlDbType.VarChar, CStr(Me.txtMatn.Text), False, 0)
+        Cmd_Params.Add("@Date_M_HG", SqlDbType.VarChar, Me.Z_Date1.Text, False, 0)
+        Cmd_Params.Add("@Matn_M_HG", SqlDbType.VarChar, Me.txtMatn.Text, False, 0)
         Cmd_Params.Add("@ACC_BGN", SqlDbType.TinyInt, 1, False, 0)
         Cmd_Params.Add("@BGN", SqlDbType.TinyInt, 1, False, 0)
         Me.Z_User_Combo1.Save_Data(Cmd_Params, "@Code_User")

@@ -161,7 +161,7 @@ Error_:
         ' On insert the key is computed here, so @ID_SSS gets the new value while @STID stays 0.
         ' For example, a new row gets @STID=0 and @ID_SSS set to the computed value, and editing
         ' row 7 sends 7 for both.
-        If ID_SSS = 0 Then lID = CLng(E_Data.Max_Data(Me, "SMS_Setting_Send", "ID_SSS", 1))
+        If ID_SSS = 0 Then lID = E_Data.Max_Data(Me, "SMS_Setting_Send", "ID_SSS", 1)
         lParam.Add("@STID", SqlDbType.Int, ID_SSS)
         lParam.Add("@ID_SSS", SqlDbType.Int, lID)
         lParam.Add("@Noe_Form", SqlDbType.TinyInt, Noe_Form)

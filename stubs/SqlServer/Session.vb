@@ -388,8 +388,7 @@ Partial Friend Class Session
         End If
         If t Is GetType(DateTime) Then Return rd.GetDateTime(k)
         If t Is GetType(DateOnly) Then Return rd.GetFieldValue(Of DateTime)(k)
-        Dim v = rd.GetValue(k)
-        Return v
+        Return rd.GetValue(k)
     End Function
 
     Private Shared ReadOnly Inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
