@@ -7,7 +7,7 @@ Public Class Frm_ST_Shotcut
 
     Public TableName As String
     Public TableCode As Long
-    Dim EditMode As Boolean = 0
+    Dim EditMode As Boolean = False
     Public WithEvents xBTN As New Button
     Dim Color_DLG As New ColorDialog
 
@@ -15,7 +15,7 @@ Public Class Frm_ST_Shotcut
         Me.Text = "مديريت ميانبرها"
         ComboBox1.Items.Clear()
         ComboBox2.Items.Clear()
-        For i As Integer = 0 To 550
+        For i As Integer = 0 To U_sc_Count
             If E_User.Short_z_Obj(i).zCaption <> "" And E_User.Short_z_Obj(i).Visible Then ComboBox1.Items.Add(E_User.Short_z_Obj(i).zCaption)
         Next
         With ComboBox2.Items
@@ -97,7 +97,7 @@ Public Class Frm_ST_Shotcut
         TextBox3.Text = xBTN.Text
         VcmdColor1.BackColor = xBTN.BackColor
         ComboBox2.Text = xBTN.ShortKey
-        For i As Integer = 0 To 550
+        For i As Integer = 0 To U_sc_Count
             ' Setting SelectedItem raises SelectedIndexChanged, which replaces the caption loaded
             ' into TextBox3 with the operation's caption. There is no Exit For, so the last
             ' matching entry wins.
@@ -108,7 +108,7 @@ Public Class Frm_ST_Shotcut
     End Sub
     Private Function Save_Data() As Boolean
         ' If nothing matches, Tag keeps its previous value.
-        For i As Integer = 0 To 550
+        For i As Integer = 0 To U_sc_Count
             If ComboBox1.SelectedItem = E_User.Short_z_Obj(i).zCaption Then
                 xBTN.Tag = E_User.Short_z_Obj(i).zName
                 Exit For

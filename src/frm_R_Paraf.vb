@@ -49,7 +49,7 @@ Public Class Frm_R_Paraf
             Case Else
         End Select
 
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Select Case sender.Name
                 Case txtMatn.Name
             End Select
