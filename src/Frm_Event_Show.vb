@@ -137,11 +137,10 @@ Public Class Frm_Event_Show
             Case Event_Class.Event_Type.AN_Send, Event_Class.Event_Type.AN_Send_E, Event_Class.Event_Type.AN_Send_Copy
                 MDL_Form_Load(MdiMainForm, New Frm_AN_Send(Code_Asl, False), Code_Asl <> 0, True)
             Case Event_Class.Event_Type.SMS_Recive
-                Dim Tel As Long = 0
-                Dim Matn As String = Nothing
-                Dim xTo As String = Nothing
-                xTo = E_Data.Find_Dual_Data(Me, "Select Matn_Rcv,Code_SMS,Mobile From SMS_Recive Where ID_RCV = " & Code_Asl, Tel, Matn, Nothing, Nothing, Nothing, Nothing)
-                Mdls_SMS.MDL_SMS_Send_Save(Me, 0, Z_SH.Noe_SMA.S_Tel, Tel, Matn, False, False)
+                Dim Code_SMS As Long = 0
+                Dim Mobile As String = Nothing
+                E_Data.Find_Dual_Data(Me, "Select Matn_Rcv,Code_SMS,Mobile From SMS_Recive Where ID_RCV = " & Code_Asl, Code_SMS, Mobile, Nothing, Nothing, Nothing, Nothing)
+                Mdls_SMS.MDL_SMS_Send_Save(Me, 0, Z_SH.Noe_SMA.S_Tel, Code_SMS, Mobile, False, False)
             Case Event_Class.Event_Type.Email_Recive
                 MdiMainForm.Z_Email1.Email_Recive_Show(Me, Code_Asl)
         End Select
