@@ -259,10 +259,7 @@ Public Class Frm_G_K_Zebh
                 SQL_Chart += ",dbo.Get_Child(Code_SL_Mohal) as [محل ذبح] "
                 SQL_Chart += ",dbo.Get_Child(Code_SL_Shive) as [شیوه پرداخت] "
                 SQL_Chart += " From " & TMP_NAME & " AS T "
-                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then
-                    E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_NAME)
-                    Exit Sub
-                End If
+                If Not E_Data.ExecuteNonquery(Me, SQL_Chart) Then Exit Select
                 MDL_Chart_Load(Me, TMP_NAME_C, True, "ریال")
                 ' The chart view is built on TMP_NAME, so it is removed here, before TMP_NAME
                 ' itself.
@@ -274,10 +271,7 @@ Public Class Frm_G_K_Zebh
                 ' aliases TMP_NAME as K_Zebh so that the join and column names resolve against it.
                 SQL_C = "Select K.Code_KH as Code_SMS,dbo.Get_Child(K.Code_SL_Onvan) as Onvan , " & _
                               " K.Name_KH + ' ' + K.Fame_KH as Name_SMS, K.Mobile,Code_K_Zebh as Code_SMS2," & 24 & " as Noe_Form From " & TMP_NAME & " K_Zebh Inner Join K_Khayer K On K.Code_KH = K_Zebh.Code_KH Where len(K.Mobile) > 3 "
-                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_NAME_C & " AS " & SQL_C) Then
-                    E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_NAME)
-                    Exit Sub
-                End If
+                If Not E_Data.ExecuteNonquery(Me, " Create View " & TMP_NAME_C & " AS " & SQL_C) Then Exit Select
                 Dim LST_DATA() As ESH.Public.Magic_SMS = MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Zebh)
                 MDL_Form_Load(Me, New SMS.frm_SMS_All(TMP_NAME_C, My.Forms.MdiMainForm.Z_SMS1, LST_DATA, Nothing, Nothing), True, True)
                 If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & TMP_NAME_C) Then Exit Select

@@ -115,8 +115,7 @@ Public Class Frm_G_M_Komak
                 Mdls_Report.MDL_Chart_Load(Me, Re_TblAdi_C, True, "ریال")
                 ' A failed Del_Filde on the chart view does not skip the Del_Filde call
                 ' for Re_TblAdi below.
-                If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Re_TblAdi_C) Then
-                End If
+                E_Data.ExecuteNonquery(Me, " Del_Filde " & Re_TblAdi_C)
             Case cmdSMS.Name
 
         End Select

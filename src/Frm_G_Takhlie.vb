@@ -114,13 +114,11 @@ Public Class Frm_G_Takhlie
                 SQL &= ",dbo.Get_Name_KT(T.Code_KT) as [تحصیلدار] "
                 SQL &= " From " & Table_TMP & " AS T  inner Join K_Sandogh On T.Code_S=K_Sandogh.Code_S "
                 If Not E_Data.ExecuteNonquery(Me, SQL) Then
-                    E_Data.ExecuteNonquery(Me, " Del_Filde " & Table_TMP)
-                    Exit Sub
+                    Exit Select
                 End If
                 Mdls_Report.MDL_Chart_Load(Me, Table_rpt, True, "ریال")
                 If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Table_rpt) Then
-                    E_Data.ExecuteNonquery(Me, " Del_Filde " & Table_TMP)
-                    Exit Sub
+                    Exit Select
                 End If
             Case cmdSMS.Name
                 Dim Table_SMS As String = E_Public.Get_TMP_Name("C_SMS_", False)
@@ -130,14 +128,12 @@ Public Class Frm_G_Takhlie
                 SQL &= "Inner Join K_Sandogh K On K.Code_S = K_Takhlie.Code_S "
                 SQL &= "Where len(K.Mobile) > 3 "
                 If Not E_Data.ExecuteNonquery(Me, " Create View " & Table_SMS & " AS " & SQL) Then
-                    E_Data.ExecuteNonquery(Me, " Del_Filde " & Table_TMP)
-                    Exit Sub
+                    Exit Select
                 End If
                 Dim Magic() As Magic_SMS = Mdls_SMS.MDL_SMS_Set_List(Z_SH.Noe_SMA.K_Takhlie)
                 MDL_Form_Load(Me, New ESH.SMS.frm_SMS_All(Table_SMS, My.Forms.MdiMainForm.Z_SMS1, Magic, Nothing, Nothing), True, True)
                 If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Table_SMS) Then
-                    E_Data.ExecuteNonquery(Me, " Del_Filde " & Table_TMP)
-                    Exit Sub
+                    Exit Select
                 End If
         End Select
         If Not E_Data.ExecuteNonquery(Me, " Del_Filde " & Table_TMP) Then
