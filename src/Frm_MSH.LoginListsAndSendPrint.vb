@@ -238,7 +238,10 @@ Partial Public Class Frm_MSH
             Case Z_SH.Noe_SMA.AN_Send
                 TableName = "AN_Send"
                 TitleName = "نامه های صادره"
-                If E_Data.Open_Data(Me, STR_Report, "SELECT Code_ER [کد رضایت نامه] ,Date_ER as [تاریخ]  ,dbo.Get_Child(Code_SL_Nesbat) as [نسبت] ,Name_ER as [نام] ,Fame_ER as [نام خانوادگی] ,Name_Father as [نام پدر] ,Code_Shenasname as [شماره شناسنامه] ,Date_Tavalod as [تاریخ تولد] ,Mohal_Tavalod as [محل تولد] ,Code_KHeli as [کد ملی] ,Code_KHahzar as [سند محضری] ,ADD_ER as [آدرس] ,Tel_ER as [تلفن] ,Mobile_ER as [همراه] ,Matn_ER as [توضیحات] ,Pic as [تصویر] ,Code_User as [کاربر] FROM C_Rezayat Where Code_ER =" & Code, Nothing, "رضایت نامه") = False Then Exit Sub
+                Dim P As New ESH.Data.Databank.ESH_ParametrCollection
+                P.Add("@Code_ANS", SqlDbType.Int, Code, False, 0)
+                If E_Data.Open_Data(Me, STR_Report, "SELECT Code_ANS as [شماره نامه] ,Code_Dabir as [شماره دبیرخانه] ,Date_ANS as [تاریخ] ,dbo.Get_Name_Contact(Code_TC) as [دریافت کننده] ,dbo.Get_Name_User(Code_User_D) as [درخواست کننده] ,dbo.Get_Name_User(Code_User_E) as [امضاء کننده] ,dbo.Get_Child(Code_SL_Mozo) as [موضوع نامه] ,dbo.Get_Child(Code_SL_Noe_Send) as [نحوه ارسال] ,Atf as [عطف به نامه] ,Peyro as [پیرو نامه] ,KeyMatn as [کلمات کلیدی] ,Code_KH as [کد خیر] ,Code_MA as [کد مددجو] ,Code_User as [کاربر] FROM AN_Send Where Code_ANS = @Code_ANS", P.Params, Nothing, TitleName) = False Then Exit Sub
+                Mdl_Reprot_Load(Me, STR_Report, TableName, TitleName)
             Case Z_SH.Noe_SMA.M_Madad
                 Mdl_Reprot_Load(Me, STR_Report, "M_Madad", "کارتکس پرونده", "", True, "-1", "-1", "-1", " Where Code_M =" & Code, " Where Code_M =" & Code, "K_Khayer", "M_Madad", "M_Afrad", "K_Sandogh")
             Case Z_SH.Noe_SMA.M_Afrad

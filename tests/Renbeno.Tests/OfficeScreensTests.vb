@@ -260,6 +260,21 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
+    Public Sub AN_Send_List_Print_ShowsTheSentLetter()
+        Exec("DELETE FROM AN_Send WHERE Code_ANS = 9161")
+        Exec("INSERT INTO AN_Send (Code_ANS, Date_ANS, Code_TC, Code_User_D, Code_User_E, KeyMatn, BGN, Code_User, Code_Shobe, Level_U) VALUES (9161, '1403/01/01', " & Code_TC & ", 1, 1, N'نامه چاپ آزمون', 1, 1, " & MdlUser.Code_Shobe & ", 0)")
+        Dim Letter As DataTable = Nothing
+        ListButtonsTests.When_Form(Function(F) F.Name = "Rpt_AN_Send", Sub(F) Letter = CType(CType(F.Controls.OfType(Of TabControl).First.TabPages(0).Controls(0), DataGridView).DataSource, DataTable))
+        Menu_List(Function(M) M.Mt_AN_Send_E, Sub(L)
+                                                 L.MSH.CurrentRowIndex = Array.FindIndex(L.MSH.Rows, Function(R) CLng(R(0)) = 9161)
+                                                 L.TMI_Print.PerformClick()
+                                             End Sub)
+        Assert.True(Letter IsNot Nothing, "no report of the sent letter: " & ESH_Error.Last_Message)
+        Assert.Equal("9161 نامه چاپ آزمون", Letter.Rows.Cast(Of DataRow).Select(Function(R) R(0) & " " & R("کلمات کلیدی")).Single)
+        Exec("DELETE FROM AN_Send WHERE Code_ANS = 9161")
+    End Sub
+
+    <Fact>
     Public Sub R_Note_NoteSavedThenItsParafsShownFromTheList()
         Fill_And_Save(Of Frm_R_Note)(Sub(F)
                                           F.txtOnvan.Text = "یادداشت آزمون"
