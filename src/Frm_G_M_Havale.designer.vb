@@ -757,7 +757,7 @@ Partial Class Frm_G_M_Havale
         Me.txt_BABAT.Enabled = False
         Me.txt_BABAT.IS_NextFocus = True
         Me.txt_BABAT.IS_No_Clear = False
-        Me.txt_BABAT.IS_Number = ESH.Tools.Textbox.Noe_Text.Integer
+        Me.txt_BABAT.IS_Number = ESH.Tools.Textbox.Noe_Text.All
         Me.txt_BABAT.IS_Validate = True
         Me.txt_BABAT.Location = New System.Drawing.Point(12, 18)
         Me.txt_BABAT.MaxLength = 15
