@@ -137,7 +137,7 @@ Module MdlsGraphic
         Dim DirPic As String
         MDL_Load_Image = Nothing
         If Dir_Pic = Nothing Then Exit Function
-        DirPic = Dir_Pic_ & Dir_Pic + "\" + Code_Data & ".jpg"
+        DirPic = Dir_Pic_ & Dir_Pic & "\" & Code_Data & ".jpg"
         If MdlsPoblic.E_Data.Open_Data(Meform, myTable, "Select * FROM OPENROWSET(BULK '" & Replace(DirPic, "'", "''") & "', SINGLE_BLOB) image ", False) = False Then
             MDL_Load_Image = Nothing
             Exit Function

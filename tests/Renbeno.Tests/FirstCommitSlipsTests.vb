@@ -7,8 +7,8 @@ Imports Xunit
 ''' <summary>
 ''' Slips of first-commit files that gave a wrong result, each job run as the user runs it: the
 ''' orphan sponsors' report of a branch user, the charity-box report's SMS, the users' activity report after
-''' a user is saved, and a needy request edited from its list. The rows have codes of their own (9241...),
-''' in branch 9241.
+''' a user is saved, a needy request edited from its list, and a picture looked up by its folder and code
+''' (which nothing calls). The rows have codes of their own (9241...), in branch 9241.
 ''' </summary>
 <Collection("Database")>
 Public Class FirstCommitSlipsTests
@@ -136,5 +136,10 @@ Public Class FirstCommitSlipsTests
                                                         L.CmdEdit_Click(Nothing, Nothing)
                                                     End Sub)
         Assert.Equal(1L, Count("Select Count(*) From M_Darkhast Where Code_M_Darkhast = " & Code & " AND Matn_M_Darkhast = N'اصلاح لغزش' AND BGN = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub Load_Image_OfAFolderAndACode_WithNoPictureIsNothing()
+        Assert.Null(ProgramHarness.OnUI(Function() MdlsGraphic.MDL_Load_Image(Main, "Khayer", Code)))
     End Sub
 End Class
