@@ -844,17 +844,16 @@ Partial Module Mdls_Amval
         E_User.Short_z_Obj(i).zCaption = "اصلاح نامه های دریافتی"
         E_User.Short_z_Obj(i).Visible = True
 
-        ' zName and caption are set independently for each slot, so the form name here does not
-        ' have to match the wording of the caption.
+        ' zName is the form the caption names: the right granted under a caption opens that form.
         i = 403
         E_User.Short_z_Obj(i).zID_Sc = i
-        E_User.Short_z_Obj(i).zName = "Frm_AN_Recive"
+        E_User.Short_z_Obj(i).zName = "Frm_AN_Send"
         E_User.Short_z_Obj(i).zCaption = "ثبت نامه های صادره"
         E_User.Short_z_Obj(i).Visible = True
 
         i = 404
         E_User.Short_z_Obj(i).zID_Sc = i
-        E_User.Short_z_Obj(i).zName = "Frm_AN_Send"
+        E_User.Short_z_Obj(i).zName = "Frm_AN_Recive"
         E_User.Short_z_Obj(i).zCaption = "ثبت نامه های دریافتی"
         E_User.Short_z_Obj(i).Visible = True
 

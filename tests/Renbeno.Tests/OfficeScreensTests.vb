@@ -275,6 +275,21 @@ Public Class OfficeScreensTests
     End Sub
 
     <Fact>
+    Public Sub AN_Letters_TheRightUnderEachCaptionOpensItsForm()
+        ' A user granted only the entry the users' form shows under a caption opens the form of that caption.
+        Dim Rights As String() = E_User.SC_ZObU
+        Dim Slot As Func(Of String, String()) = Function(Caption) {ProgramHarness.OnUI(Function() Enumerable.Range(400, 5).First(Function(i) E_User.Short_z_Obj(i).zCaption = Caption)).ToString}
+        Try
+            E_User.SC_ZObU = Slot("ثبت نامه های صادره")
+            Menu_Dialog(Of Frm_AN_Send)(Function(M) M.Mt_AN_Send, Sub(F) Assert.True(F.Visible))
+            E_User.SC_ZObU = Slot("ثبت نامه های دریافتی")
+            Menu_Dialog(Of Frm_AN_Recive)(Function(M) M.Mt_AN_Recive, Sub(F) Assert.True(F.Visible))
+        Finally
+            E_User.SC_ZObU = Rights
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub R_Note_NoteSavedThenItsParafsShownFromTheList()
         Fill_And_Save(Of Frm_R_Note)(Sub(F)
                                           F.txtOnvan.Text = "یادداشت آزمون"
