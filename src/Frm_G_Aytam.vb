@@ -84,6 +84,7 @@ Public Class Frm_G_Aytam
         ' This text goes right after the view's Where clause, so TableName must be Nothing or a
         ' condition that starts with AND.
         Sql = TableName & Filter_Shobe("K_Aytam")
+        If CHB_Shobe.Checked Then Sql += " AND K_Aytam.Code_Shobe = " & Z_Shobe.Val_ID
 
         If CHB_Contact.Checked Then
             ' Val turns an empty box into 0. If the lower bound is above the upper, Between

@@ -130,6 +130,7 @@ Public Class Frm_G_Sandogh
   Public Sub CmdReport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdReport.Click, Cmd_Chart.Click, CmdReport_Komak.Click, cmdReport_Not.Click, cmdSMS.Click, cmdReport_Tamas.Click
     Try
       Dim SQL As String = Filter_Shobe("K_Sandogh")
+      If CHB_Shobe.Checked = True Then SQL += " AND K_Sandogh.Code_Shobe = " & Z_Shobe.Val_ID()
       If CHB_Khayerin.Checked = True Then SQL += " AND K_Sandogh.Code_S = " & Z_Sandogh.Val_ID()
       If CHB_Onvan.Checked = True Then SQL += " AND K_Sandogh.Code_SL_Onvan In " & Z_List_Onvan.ID()
       If CHB_Masir.Checked = True Then SQL += " AND K_Sandogh.Code_SL_Masir In " & Z_List_Masir.ID()

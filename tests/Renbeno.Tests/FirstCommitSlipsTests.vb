@@ -6,7 +6,8 @@ Imports Xunit
 
 ''' <summary>
 ''' Slips of first-commit files that gave a wrong result, each job run as the user runs it: the
-''' orphan sponsors' report of a branch user, the charity-box report's SMS, the users' activity report after
+''' orphan sponsors' report of a branch user, the branch a head-office user picks there and in the
+''' charity-box report, the charity-box report's SMS, the users' activity report after
 ''' a user is saved, a needy request edited from its list, and a picture looked up by its folder and code
 ''' (which nothing calls). The rows have codes of their own (9241...), in branch 9241.
 ''' </summary>
@@ -37,6 +38,9 @@ Public Class FirstCommitSlipsTests
         Exec("DELETE FROM M_Afrad WHERE Code_M = " & Branch)
         Exec("DELETE FROM M_Madad WHERE Code_M = " & Branch)
         Exec("DELETE FROM ST_Child WHERE Code_ST_Child = " & Code)
+        Exec("DELETE FROM S_Shobe WHERE Code_Shobe = " & Branch)
+        ' The branch, which the reports' branch box looks up.
+        Exec("INSERT INTO S_Shobe (Code_Shobe, Name_Shobe, BGN) VALUES (" & Branch & ", N'شعبه لغزش', 1)")
         ' Two donors, each with a box; the donor filter keeps the first. The first sponsors an orphan.
         Exec("INSERT INTO K_Khayer (Code_KH, Name_KH, Fame_KH, Mobile, BGN, Code_User, Code_Shobe, Level_U) VALUES (924101, N'حسن', N'لغزش', '09120924101'" & U.Replace(")", "), ") &
              "(924102, N'رضا', N'لغزش', '09120924102'" & U)
@@ -62,17 +66,31 @@ Public Class FirstCommitSlipsTests
         Return N
     End Function
 
+    ''' <summary>A branch user gets his branch's sponsorship; a branch-100 user who picks branch 100 in the branch box
+    ''' gets neither the sponsorship nor the box of branch 9241.</summary>
     <Fact>
-    Public Sub Aytam_BranchUser_ReportsTheBranchsSponsorship()
+    Public Sub BranchReports_ShowTheUsersBranchOrTheBranchPicked()
         Dim Shobe_On As Boolean = Mdls_Amval.IS_Shobe, Code_Shobe As Long = MdlUser.Code_Shobe
+        Dim Aytam As Func(Of Integer) = Function() Prv_Rows(Of Frm_G_Aytam)(Function(M) M.Mt_Report_K_Aytam, Sub(F)
+                                                                                                                   If MdlUser.Code_Shobe = 100 Then F.CHB_Shobe.Checked = True : F.Z_Shobe.ID = 100
+                                                                                                                   F.CHB_Contact.Checked = True
+                                                                                                                   F.txtCode1.Text = CStr(Code)
+                                                                                                                   F.txtCode2.Text = CStr(Code)
+                                                                                                                   F.CmdReport_Click(F.CmdReport, EventArgs.Empty)
+                                                                                                               End Sub)
         Mdls_Amval.IS_Shobe = True : MdlUser.Code_Shobe = Branch
         Try
-            Assert.Equal(1, Prv_Rows(Of Frm_G_Aytam)(Function(M) M.Mt_Report_K_Aytam, Sub(F)
-                                                                                         F.CHB_Contact.Checked = True
-                                                                                         F.txtCode1.Text = CStr(Code)
-                                                                                         F.txtCode2.Text = CStr(Code)
-                                                                                         F.CmdReport_Click(F.CmdReport, EventArgs.Empty)
-                                                                                     End Sub))
+            Assert.Equal(1, Aytam())
+            MdlUser.Code_Shobe = 100
+            Assert.Equal(0, Aytam())
+            Assert.Equal(0, Prv_Rows(Of Frm_G_Sandogh)(Function(M) M.Mt_S_Report, Sub(F)
+                                                                                    F.CHB_Shobe.Checked = True
+                                                                                    F.Z_Shobe.ID = 100
+                                                                                    F.CHB_Code_CC.Checked = True
+                                                                                    F.txtCC1.Text = CStr(Code)
+                                                                                    F.txtCC2.Text = CStr(Code)
+                                                                                    F.CmdReport_Click(F.CmdReport, EventArgs.Empty)
+                                                                                End Sub))
         Finally
             Mdls_Amval.IS_Shobe = Shobe_On : MdlUser.Code_Shobe = Code_Shobe
         End Try
