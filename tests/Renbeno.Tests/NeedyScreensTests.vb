@@ -429,19 +429,12 @@ Public Class NeedyScreensTests
     <Fact>
     Public Sub Havale_Report_FiltersByTheDescriptionsWords()
         Exec("UPDATE M_Havale_DTL SET Sharh_K = N'پتو زمستانی' WHERE Code_MAH IN (Select Code_MAH From M_Havale Where Code_MA = " & Code_MA & ")")
-        Dim N As Integer = -1
-        ProgramHarness.WhenShown(Of Frm_Prv)(Sub(P)
-                                                 N = P.MSH.RowCount
-                                                 P.Close()
-                                             End Sub)
-        ProgramHarness.WhenShown(Of Frm_G_M_Havale)(Sub(F)
-                                                        F.CHB_BABAT.Checked = True
-                                                        F.txt_BABAT.Text = "پتو"
-                                                        F.CmdReport_Click(F.CmdReport, EventArgs.Empty)
-                                                        F.Close()
-                                                    End Sub)
-        ProgramHarness.OnUI(Sub() MDL_Form_Load(Main(), New Frm_G_M_Havale(" AND M_Madad.Code_M = " & Code_M & " AND M_Afrad.BGN = 1 "), True, True))
-        Assert.Equal(1, N)
+        Assert.Equal(1, Report_Rows(Function(S)
+                                        Dim F As New Frm_G_M_Havale(S)
+                                        F.CHB_BABAT.Checked = True
+                                        F.txt_BABAT.Text = "پتو"
+                                        Return F
+                                    End Function))
     End Sub
 
     <Fact>
